@@ -1,0 +1,197 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmListDovizKod
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmListDovizKod))
+        Dim ButtonImageOptions1 As DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions = New DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions()
+        Me.GroupControl1 = New DevExpress.XtraEditors.GroupControl()
+        Me.txtAra = New DevExpress.XtraEditors.ButtonEdit()
+        Me.GroupControl2 = New DevExpress.XtraEditors.GroupControl()
+        Me.GridControl1 = New DevExpress.XtraGrid.GridControl()
+        Me.GridViewDovList = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridColumn1 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn3 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn4 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn5 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn6 = New DevExpress.XtraGrid.Columns.GridColumn()
+        CType(Me.GroupControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl1.SuspendLayout()
+        CType(Me.txtAra.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl2.SuspendLayout()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridViewDovList, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'GroupControl1
+        '
+        Me.GroupControl1.Controls.Add(Me.txtAra)
+        Me.GroupControl1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.GroupControl1.GroupStyle = DevExpress.Utils.GroupStyle.Title
+        Me.GroupControl1.Location = New System.Drawing.Point(0, 0)
+        Me.GroupControl1.Name = "GroupControl1"
+        Me.GroupControl1.Size = New System.Drawing.Size(634, 54)
+        Me.GroupControl1.TabIndex = 0
+        Me.GroupControl1.Text = "Filtre"
+        '
+        'txtAra
+        '
+        Me.txtAra.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.txtAra.Location = New System.Drawing.Point(0, 22)
+        Me.txtAra.Name = "txtAra"
+        Me.txtAra.Properties.AutoHeight = False
+        Me.txtAra.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.txtAra.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete)})
+        Me.txtAra.Size = New System.Drawing.Size(634, 32)
+        Me.txtAra.TabIndex = 0
+        '
+        'GroupControl2
+        '
+        Me.GroupControl2.CaptionImageOptions.Image = CType(resources.GetObject("GroupControl2.CaptionImageOptions.Image"), System.Drawing.Image)
+        Me.GroupControl2.Controls.Add(Me.GridControl1)
+        ButtonImageOptions1.Image = My.Resources.Resources.exportfile_16x162
+        Me.GroupControl2.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Dışa Ver", True, ButtonImageOptions1, DevExpress.XtraBars.Docking2010.ButtonStyle.PushButton, "", -1, True, Nothing, True, False, True, Nothing, -1)})
+        Me.GroupControl2.CustomHeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.GroupControl2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupControl2.GroupStyle = DevExpress.Utils.GroupStyle.Title
+        Me.GroupControl2.Location = New System.Drawing.Point(0, 54)
+        Me.GroupControl2.Name = "GroupControl2"
+        Me.GroupControl2.Size = New System.Drawing.Size(634, 634)
+        Me.GroupControl2.TabIndex = 0
+        Me.GroupControl2.Text = "Liste"
+        '
+        'GridControl1
+        '
+        Me.GridControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GridControl1.Location = New System.Drawing.Point(0, 22)
+        Me.GridControl1.MainView = Me.GridViewDovList
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.Size = New System.Drawing.Size(634, 612)
+        Me.GridControl1.TabIndex = 0
+        Me.GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridViewDovList})
+        '
+        'GridViewDovList
+        '
+        Me.GridViewDovList.Appearance.HeaderPanel.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.GridViewDovList.Appearance.HeaderPanel.ForeColor = DevExpress.LookAndFeel.DXSkinColors.ForeColors.Critical
+        Me.GridViewDovList.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridViewDovList.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridViewDovList.Appearance.HeaderPanel.Options.UseTextOptions = True
+        Me.GridViewDovList.Appearance.HeaderPanel.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridViewDovList.ColumnPanelRowHeight = 35
+        Me.GridViewDovList.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn1, Me.GridColumn2, Me.GridColumn3, Me.GridColumn4, Me.GridColumn5, Me.GridColumn6})
+        Me.GridViewDovList.GridControl = Me.GridControl1
+        Me.GridViewDovList.IndicatorWidth = 40
+        Me.GridViewDovList.Name = "GridViewDovList"
+        Me.GridViewDovList.OptionsBehavior.Editable = False
+        Me.GridViewDovList.OptionsView.ColumnAutoWidth = False
+        Me.GridViewDovList.OptionsView.ColumnHeaderAutoHeight = DevExpress.Utils.DefaultBoolean.[True]
+        Me.GridViewDovList.OptionsView.ShowFooter = True
+        Me.GridViewDovList.OptionsView.ShowGroupPanel = False
+        '
+        'GridColumn1
+        '
+        Me.GridColumn1.Caption = "Sıra No"
+        Me.GridColumn1.FieldName = "DOVTANSNO"
+        Me.GridColumn1.Name = "GridColumn1"
+        Me.GridColumn1.ShowUnboundExpressionMenu = True
+        Me.GridColumn1.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "DOVTANSNO", "{0}")})
+        Me.GridColumn1.Width = 107
+        '
+        'GridColumn2
+        '
+        Me.GridColumn2.Caption = "Döviz Kod "
+        Me.GridColumn2.FieldName = "DOVTANKOD"
+        Me.GridColumn2.Name = "GridColumn2"
+        Me.GridColumn2.Visible = True
+        Me.GridColumn2.VisibleIndex = 0
+        Me.GridColumn2.Width = 99
+        '
+        'GridColumn3
+        '
+        Me.GridColumn3.Caption = "Döviz Kod Adı"
+        Me.GridColumn3.FieldName = "DOVTANADI"
+        Me.GridColumn3.Name = "GridColumn3"
+        Me.GridColumn3.Visible = True
+        Me.GridColumn3.VisibleIndex = 1
+        Me.GridColumn3.Width = 258
+        '
+        'GridColumn4
+        '
+        Me.GridColumn4.Caption = "Döviz Çarpan Katsayısı"
+        Me.GridColumn4.DisplayFormat.FormatString = "n2"
+        Me.GridColumn4.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GridColumn4.FieldName = "DOVTANCARPAN"
+        Me.GridColumn4.Name = "GridColumn4"
+        Me.GridColumn4.Width = 137
+        '
+        'GridColumn5
+        '
+        Me.GridColumn5.Caption = "Döviz Bölen Katsayısı"
+        Me.GridColumn5.DisplayFormat.FormatString = "n2"
+        Me.GridColumn5.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GridColumn5.FieldName = "DOVTANBOLEN"
+        Me.GridColumn5.Name = "GridColumn5"
+        Me.GridColumn5.Width = 128
+        '
+        'GridColumn6
+        '
+        Me.GridColumn6.Caption = "Döviz İnternet Kur Kodu"
+        Me.GridColumn6.FieldName = "DOVTANESLKOD"
+        Me.GridColumn6.Name = "GridColumn6"
+        Me.GridColumn6.Width = 144
+        '
+        'FrmListDovizKod
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(634, 688)
+        Me.Controls.Add(Me.GroupControl2)
+        Me.Controls.Add(Me.GroupControl1)
+        Me.IconOptions.Image = My.Resources.Resources.currency2_16x16
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FrmListDovizKod"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Döviz Kod Listesi"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.GroupControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupControl1.ResumeLayout(False)
+        CType(Me.txtAra.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GroupControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupControl2.ResumeLayout(False)
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridViewDovList, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents txtAra As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridViewDovList As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+End Class
