@@ -350,7 +350,7 @@ VALUES(" & 1 & ",@Kod,@Ad,@Aciklama,@ItemNo,@StkTip,
 #Region "Events"
     Private Sub GridView1_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridViewCarFiyat.CellValueChanged
         Try
-            Bekle = False
+            Bekle = True
             ' KodGetir sets YanBekle while it writes the code and description. Without this check,
             ' writing CARFIYSTKKOD would call YanTopla again and search and open the picker a
             ' second time for a value that was already resolved.
@@ -362,9 +362,9 @@ VALUES(" & 1 & ",@Kod,@Ad,@Aciklama,@ItemNo,@StkTip,
     Public Sub YanTopla(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
         Try
             Dim FieldName As String = e.Column.FieldName
-            ' The branch is chosen by CARFIYKODTIP, the "Kart Tipi" column. Validation and saving
-            ' use CARFIYSTKTIP.
-            Dim Kod As Integer = If(GridViewCarFiyat.GetFocusedRowCellValue("CARFIYKODTIP").ToString.Trim = "", 0, GridViewCarFiyat.GetFocusedRowCellValue("CARFIYKODTIP").ToString.Trim)
+            ' The branch is chosen by CARFIYSTKTIP, the "Kod Tipi" column, as in validation and
+            ' saving.
+            Dim Kod As Integer = If(GridViewCarFiyat.GetFocusedRowCellValue("CARFIYSTKTIP").ToString.Trim = "", 0, GridViewCarFiyat.GetFocusedRowCellValue("CARFIYSTKTIP").ToString.Trim)
             Dim Tutar As String = e.Value.ToString
             ' Only edits of CARFIYSTKKOD trigger a lookup; all other columns pass through.
             Select Case FieldName

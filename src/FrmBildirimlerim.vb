@@ -174,7 +174,7 @@ Public Class FrmBildirimlerim
             Dim Cmd As New SqlCommand
             Cmd.Connection = Baglan
             Cmd.CommandText = "SELECT DISTINCT
-                T1.ID, 
+                T1.ID AS BILDIRIMID, 
                 T1.MODUL, 
                 T1.KONU, 
                 T1.TIPI, 

@@ -491,7 +491,7 @@ Public Class FrmDepoKarti
         Try
             Dim sfrm As New FrmListStkFiyatTip
             If sfrm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                Me.txtdepofiyat.Text = sfrm.Result(0).FiyTip.ToString
+                Me.txtdepofiyat.Text = sfrm.Result(0).FiyNo.ToString
             End If
         Catch ex As Exception
 

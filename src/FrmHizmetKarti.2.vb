@@ -51,8 +51,8 @@ Partial Public Class FrmHizmetKarti
                 Me.txtgrup.Text = Sqlrd.Item("HIZGRUPKOD").ToString.Trim
                 Me.txtbirim.Text = Sqlrd.Item("HIZBIRIM").ToString.Trim
                 Me.txtmuhkod.Text = Sqlrd.Item("HIZMUHKOD").ToString.Trim
-                Me.txtyansitmamuhkod.Text = Sqlrd.Item("HIZMALMUHKOD").ToString.Trim
-                Me.txtmaliyetmuhkod.Text = Sqlrd.Item("HIZYANMUHKOD").ToString.Trim
+                Me.txtmaliyetmuhkod.Text = Sqlrd.Item("HIZMALMUHKOD").ToString.Trim
+                Me.txtyansitmamuhkod.Text = Sqlrd.Item("HIZYANMUHKOD").ToString.Trim
 
 
                 ' FiyatBekle is True only while the stored coefficient, unit price and total are

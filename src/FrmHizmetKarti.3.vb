@@ -158,7 +158,7 @@ Partial Public Class FrmHizmetKarti
                 Cmd.Parameters.AddWithValue("@HIZGENISK2", Convert.DecimalToSting(txtIskYuz2.EditValue))
                 Cmd.Parameters.AddWithValue("@HIZGENISK3", Convert.DecimalToSting(txtIskYuz3.EditValue))
                 Cmd.Parameters.AddWithValue("@HIZGENISK4", Convert.DecimalToSting(txtIskYuz4.EditValue))
-                Cmd.Parameters.AddWithValue("@HIZGENISK5", Convert.DecimalToSting(txtIskYuz4.EditValue))
+                Cmd.Parameters.AddWithValue("@HIZGENISK5", Convert.DecimalToSting(txtIskYuz5.EditValue))
 
                 If durum.Text = "Eski Kart" Then
                     ' An existing card is updated by deleting its row and inserting it again under

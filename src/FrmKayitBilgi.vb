@@ -10,7 +10,7 @@ Public Class FrmKayitBilgi
     Dim RefNo As Integer = 0
     Dim KytKodu As String = ""
 
-    Dim Msg As Messages
+    Dim Msg As New Messages
     Public Sub New(ByVal _Mdl As Moduller, _RefNo As Integer, _KytKodu As String)
 
         Mdl = _Mdl

@@ -306,12 +306,12 @@ Public Class FrmKodDegisiklik
                         End If
                     End If
                 ElseIf Modul = Moduller.Banka Then
-                    c.CommandText = "select COUNT(*) from " & Islemler.SirketName & "..BANHESAP WITH(NOLOCK) WHERE BANHESKOD + BANHESADI LIKE '%' + @Ara + '%'"
+                    c.CommandText = "select COUNT(*) from " & Islemler.SirketName & "..BANKHESAP WITH(NOLOCK) WHERE BANHESKOD + BANHESADI LIKE '%' + @Ara + '%'"
                     c.Parameters.AddWithValue("@Ara", Replace(txtEskiKod.Text.Trim, "*", "%"))
                     Dim Cnt As Integer = c.ExecuteScalar
                     If Cnt = 1 Then
 
-                        c.CommandText = "select top 1 BANHESKOD,BANHESADI from " & Islemler.SirketName & "..BANHESAP WITH(NOLOCK) WHERE BANHESKOD + BANHESADI LIKE '%' + @Ara + '%'"
+                        c.CommandText = "select top 1 BANHESKOD,BANHESADI from " & Islemler.SirketName & "..BANKHESAP WITH(NOLOCK) WHERE BANHESKOD + BANHESADI LIKE '%' + @Ara + '%'"
                         r = c.ExecuteReader
 
                         If r.Read = True Then

@@ -41,11 +41,11 @@ Public Class FrmListCarGrup
 
     Sub List()
         Try
-            ' The filter is a LIKE pattern matched against the code and name joined by one space,
-            ' with '*' turned into '%' and quotes doubled. With no '*', only an exact "code name"
-            ' match is listed; typing "12*" becomes '12%' and lists codes starting with 12.
+            ' The filter is a LIKE pattern matched anywhere in the code and name joined by one
+            ' space, with '*' turned into '%' and quotes doubled. Empty text lists every row;
+            ' typing "12*ab" becomes '%12%ab%'.
             Command.CommandText = "select * from " & SirketName & "..CARGRUP WITH(NOLOCK) " &
-                                  "where CARGRPKOD + ' ' + CARGRPADI LIKE '" & txtAra.Text.Trim.Replace("'", "''").Replace("*", "%") & "'"
+                                  "where CARGRPKOD + ' ' + CARGRPADI LIKE '%" & txtAra.Text.Trim.Replace("'", "''").Replace("*", "%") & "%'"
             ObredexCommon.Obredex.Data.DataFill.View(Command, GridControl1)
         Catch ex As Exception
         End Try

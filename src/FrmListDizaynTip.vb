@@ -52,18 +52,6 @@ Public Class FrmListDizaynTip
         secButton.Buttons(3).Visible = False
         TopluPdfButonunuHazirla()
     End Sub
-    Public Sub New(_DizaynModul As Design.Moduller, _Param1 As String, _Param2 As String, _Param3 As String, _dt As DataTable)
-        InitializeComponent()
-        DizaynModul = _DizaynModul
-        Param1 = _Param1
-        Param2 = _Param2
-        Param3 = _Param3
-        Dt = _dt
-        ' The printer panel and button 3 are shown only when a DataTable to print is passed in.
-        GroupYazici.Visible = True
-        secButton.Buttons(3).Visible = True
-        TopluPdfButonunuHazirla()
-    End Sub
     Public Sub New(_DizaynModul As Design.Moduller, _Param1 As String, _Param2 As String, _Param3 As String, _dt As DataTable, Optional _KeyField As String = "")
         InitializeComponent()
         DizaynModul = _DizaynModul

@@ -10,7 +10,7 @@ Imports DevExpress.XtraGrid
 
 Public Class FrmMateryalTanimlari
     Private FormDialog As Boolean
-    Private Baglan As New SqlConnection(Connection.ConnectionString)
+    Private Baglan As New SqlConnection(Command.Connection.ConnectionString)
     Private Msg As New Messages(ApplicationName)
     Public Sub New(_FormDialog As Boolean)
         InitializeComponent()

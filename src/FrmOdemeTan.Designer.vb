@@ -191,7 +191,7 @@ Partial Class FrmOdemeTan
         'GridColumn1
         '
         Me.GridColumn1.Caption = "id"
-        Me.GridColumn1.FieldName = "SERTIPID"
+        Me.GridColumn1.FieldName = "ODEMEID"
         Me.GridColumn1.Name = "GridColumn1"
         '
         'GridColumn2

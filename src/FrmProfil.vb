@@ -173,15 +173,6 @@ Partial Public Class FrmProfil
     Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
 
     ''' <summary>
-    ''' Declared Private, so only code in this class can read or assign it.
-    ''' </summary>
-    Private Property MenuKontrol As DevExpress.XtraBars.Navigation.AccordionControl
-    ''' <summary>
-    ''' Invoking this delegate while it is Nothing throws NullReferenceException, so every call must
-    ''' first check that it is set.
-    ''' </summary>
-    Private Property AcilistaAcilabilir As Func(Of String, Boolean)
-    ''' <summary>
     ''' RaiseEvent does nothing when no handler is attached, so raising this never fails for lack of
     ''' listeners.
     ''' </summary>
@@ -195,22 +186,6 @@ Partial Public Class FrmProfil
     Private menuDuzenlemeAktif As Boolean
     Private acilisDuzenlemeAktif As Boolean
 
-    ''' <summary>
-    ''' These are typed Object and start as Nothing, so code that reads them must convert the value
-    ''' and handle Nothing.
-    ''' </summary>
-    Public Property FIRMAEPOSTAUNVAN As Object
-    Public Property FIRMAEPOSTA As Object
-    Public Property FIRMAEPOSTASIFRE As Object
-    Public Property FIRMAEPOSTAPORT As Object
-    Public Property FIRMAEPOSTAHOST As Object
-    Public Property FIRMAEPOSTASSL As Object
-    Public Property GONDERILECEKEPOSTA As Object
-
     Private Nesne As DevExpress.XtraEditors.PictureEdit
-    ''' <summary>
-    ''' Starts as Nothing, not as an empty string, until it is assigned.
-    ''' </summary>
-    Private Pencere As String
 
 End Class

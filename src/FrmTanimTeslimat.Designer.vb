@@ -195,7 +195,7 @@ Partial Class FrmTanimTeslimat
         'GridColumn1
         '
         Me.GridColumn1.Caption = "id"
-        Me.GridColumn1.FieldName = "SERTIPID"
+        Me.GridColumn1.FieldName = "TESLIMID"
         Me.GridColumn1.Name = "GridColumn1"
         '
         'GridColumn2
