@@ -15,10 +15,10 @@ Namespace My
             End Get
         End Property
 
-        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1,14333")>
-        Public ReadOnly Property SunucuAdresi() As String
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,14333;User ID=sa;Password=sa;Encrypt=false")>
+        Public ReadOnly Property Baglanti() As String
             Get
-                Return CType(Me("SunucuAdresi"), String)
+                Return CType(Me("Baglanti"), String)
             End Get
         End Property
 
