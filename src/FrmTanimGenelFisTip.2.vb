@@ -432,6 +432,58 @@ Partial Public Class FrmTanimGenelFisTip
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Kaydet: replaces the module's master voucher-type table with the rows of its grid, in one
+    ''' transaction, after the user confirms. Rows with a blank number are left out.
+    ''' </summary>
+    Private Sub BarButtonItem1_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
+        Dim view As DevExpress.XtraGrid.Views.Grid.GridView = Nothing
+        Dim tablo As String = ""
+        Select Case Mdl
+            Case Obredex.Enums.Moduller.Stok : view = GridView1 : tablo = "STKGENFISTIP"
+            Case Obredex.Enums.Moduller.Cari : view = GridView2 : tablo = "CARGENFISTIP"
+            Case Obredex.Enums.Moduller.Fatura : view = GridView3 : tablo = "FATGENFISTIP"
+            Case Obredex.Enums.Moduller.Muhasebe : view = GridView4 : tablo = "MUHGENFISTIP"
+            Case Obredex.Enums.Moduller.CekSenet : view = GridView5 : tablo = "CSNGENFISTIP"
+            Case Obredex.Enums.Moduller.Irsaliye : view = GridView6 : tablo = "IRSGENFISTIP"
+            Case Obredex.Enums.Moduller.Uretim : view = GridView7 : tablo = "URTGENFISTIP"
+            Case Obredex.Enums.Moduller.Siparis : view = GridView9 : tablo = "SIPGENFISTIP"
+            Case Obredex.Enums.Moduller.Kasa : view = GridView10 : tablo = "KASGENFISTIP"
+            Case Obredex.Enums.Moduller.Banka : view = GridView11 : tablo = "BANGENFISTIP"
+            Case Obredex.Enums.Moduller.SatinAlma : view = GridView13 : tablo = "SATGENFISTIP"
+            Case Else : Exit Sub
+        End Select
+        Try
+            If Msg.Sor(Msg.AskSave, False) <> DialogResult.OK Then Exit Sub
+            view.FocusedRowHandle = -1
+            Dim kolonlar = CType(view.GridControl.DataSource, DataTable).Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToList
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Baglan.Open()
+            Dim transaction As SqlTransaction = Baglan.BeginTransaction
+            Dim cmd As New SqlCommand("delete from " & Islemler.MasterName & ".." & tablo, Baglan, transaction)
+            Try
+                cmd.ExecuteNonQuery()
+                cmd.CommandText = "INSERT INTO " & Islemler.MasterName & ".." & tablo & " (" & String.Join(",", kolonlar) & ") VALUES (@" & String.Join(",@", kolonlar) & ")"
+                For i As Integer = 0 To view.DataRowCount - 1
+                    If view.GetRowCellValue(i, kolonlar(0)).ToString.Trim = "" Then Continue For
+                    cmd.Parameters.Clear()
+                    For Each kolon In kolonlar
+                        Dim deger = view.GetRowCellValue(i, kolon)
+                        cmd.Parameters.AddWithValue("@" & kolon, If(TypeOf deger Is Boolean, If(deger, 1, 0), If(IsDBNull(deger), "", deger)))
+                    Next
+                    cmd.ExecuteNonQuery()
+                Next
+                transaction.Commit()
+                Msg.Mesaj(Msg.Saved, False)
+            Catch ex As Exception
+                transaction.Rollback()
+                Msg.Hata(ex)
+            End Try
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
     Private Sub Frmfistiptanim_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
 
