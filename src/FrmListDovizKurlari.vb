@@ -35,7 +35,7 @@ Public Class FrmListDovizKurlari
             ' connection.
             System.Net.ServicePointManager.SecurityProtocol = System.Net.SecurityProtocolType.Tls12
             Dim dt As DataTable = New DataTable()
-            Dim strurl As String = "https://www.tcmb.gov.tr/kurlar/today.xml"
+            Dim strurl As String = My.Settings.DovizKurlariAdres
             Dim xmldoc As XmlDocument = New XmlDocument()
             xmldoc.Load(strurl)
 
