@@ -62,8 +62,8 @@ Public Class FrmAgirlikHesaplama
                     ' Materials are matched by alloy name, the lookup's ValueMember, so with
                     ' duplicate names the first row's density wins. A NULL density makes CDec
                     ' fail; the Catch then skips GetSecim and the old density stays.
-                    If dtMateryal(a)("alloy").ToString = txtmateryal.EditValue.ToString Then
-                        txtOzkutle.EditValue = CDec(dtMateryal(a)("density").ToString)
+                    If dtMateryal.Rows(a)("alloy").ToString = txtmateryal.EditValue.ToString Then
+                        txtOzkutle.EditValue = CDec(dtMateryal.Rows(a)("density").ToString)
                         Exit For
                     End If
                 Next

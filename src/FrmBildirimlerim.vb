@@ -343,33 +343,33 @@ Public Class FrmBildirimlerim
             da.Fill(dt)
             If dt.Rows.Count > 0 Then
 
-                Select Case CInt(dt(0)("MODUL"))
+                Select Case CInt(dt.Rows(0)("MODUL"))
                     Case Enums.Moduller.Teklif
                         Dim frm As New ObredexMacTeklif.FrmTeklif
-                        frm.Eski(CInt(dt(0)("KYTREFNO")))
+                        frm.Eski(CInt(dt.Rows(0)("KYTREFNO")))
                         frm.Show()
                     Case Enums.Moduller.CariKart
                         Dim frm As New ObredexCariForms.FrmCariKart(Enums.Moduller.CariKart, ObredexCariForms.FrmCariKart.PotType.Eski)
-                        frm.Eski_carkart(CStr(dt(0)("KYTKOD")))
+                        frm.Eski_carkart(CStr(dt.Rows(0)("KYTKOD")))
                         frm.Show()
                     Case Enums.Moduller.CrmAktivite
-                        If dt(0)("KONU") = Enums.CrmLogKonu.Teklif Or dt(0)("KONU") = Enums.CrmLogKonu.Siparis Then
-                            Dim frm As New ObredexCrmForms.FrmAktivite(CInt(dt(0)("KYTREFNO")), CStr(If(dt(0)("KYTREFNO") = 0, dt(0)("KYTKOD"), "")), Enums.Moduller.CrmAktivite)
-                            frm.Eski_teklifduz_activite(Enums.Moduller.CariKart, CInt(dt(0)("KYTREFNO")), CInt(dt(0)("KYTSIRANO")), CStr(If(dt(0)("KYTREFNO") = 0, dt(0)("KYTKOD"), "")))
+                        If dt.Rows(0)("KONU") = Enums.CrmLogKonu.Teklif Or dt.Rows(0)("KONU") = Enums.CrmLogKonu.Siparis Then
+                            Dim frm As New ObredexCrmForms.FrmAktivite(CInt(dt.Rows(0)("KYTREFNO")), CStr(If(dt.Rows(0)("KYTREFNO") = 0, dt.Rows(0)("KYTKOD"), "")), Enums.Moduller.CrmAktivite)
+                            frm.Eski_teklifduz_activite(Enums.Moduller.CariKart, CInt(dt.Rows(0)("KYTREFNO")), CInt(dt.Rows(0)("KYTSIRANO")), CStr(If(dt.Rows(0)("KYTREFNO") = 0, dt.Rows(0)("KYTKOD"), "")))
                             frm.Show()
-                        ElseIf dt(0)("KONU") = Enums.CrmLogKonu.Fatura Or dt(0)("KONU") = Enums.CrmLogKonu.Sozlesme Then
-                            Dim frm As New ObredexCrmForms.FrmAktivite(CInt(dt(0)("KYTREFNO")), CStr(If(dt(0)("KYTREFNO") = 0, dt(0)("KYTKOD"), "")), Enums.Moduller.CrmAktivite)
-                            frm.Eski_teklifduz_activite(Enums.Moduller.SiparisSatinalma, CInt(dt(0)("KYTREFNO")), CInt(dt(0)("KYTSIRANO")), CStr(If(dt(0)("KYTREFNO") = 0, dt(0)("KYTKOD"), "")))
+                        ElseIf dt.Rows(0)("KONU") = Enums.CrmLogKonu.Fatura Or dt.Rows(0)("KONU") = Enums.CrmLogKonu.Sozlesme Then
+                            Dim frm As New ObredexCrmForms.FrmAktivite(CInt(dt.Rows(0)("KYTREFNO")), CStr(If(dt.Rows(0)("KYTREFNO") = 0, dt.Rows(0)("KYTKOD"), "")), Enums.Moduller.CrmAktivite)
+                            frm.Eski_teklifduz_activite(Enums.Moduller.SiparisSatinalma, CInt(dt.Rows(0)("KYTREFNO")), CInt(dt.Rows(0)("KYTSIRANO")), CStr(If(dt.Rows(0)("KYTREFNO") = 0, dt.Rows(0)("KYTKOD"), "")))
                             frm.Show()
                         End If
 
                     Case Enums.Moduller.StkKart
                         Dim frm As New ObredexStokForms.FrmStkKart
-                        frm.Eski_stok(CStr(dt(0)("KYTKOD")))
+                        frm.Eski_stok(CStr(dt.Rows(0)("KYTKOD")))
                         frm.Show()
                     Case Enums.Moduller.SiparisSatinalma
                         Dim frm As New ObredexSatinAlmaForms.FrmSatTalepGiris
-                        frm.EskiSatinAlmaTalep(CInt(dt(0)("KYTREFNO")))
+                        frm.EskiSatinAlmaTalep(CInt(dt.Rows(0)("KYTREFNO")))
                         frm.Show()
                 End Select
             Else

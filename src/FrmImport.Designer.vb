@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class FrmImport
+Partial Class FrmImports
     Inherits DevExpress.XtraEditors.XtraForm
 
     'Form overrides dispose to clean up the component list.
@@ -22,6 +22,7 @@ Partial Class FrmImport
         SpreadsheetControl1 = New DevExpress.XtraSpreadsheet.SpreadsheetControl()
         PanelControl1 = New DevExpress.XtraEditors.PanelControl()
         SimpleButton1 = New DevExpress.XtraEditors.SimpleButton()
+        SimpleButton2 = New DevExpress.XtraEditors.SimpleButton()
         XtraTabControl1 = New DevExpress.XtraTab.XtraTabControl()
         XtraTabPage1 = New DevExpress.XtraTab.XtraTabPage()
         XtraTabPage2 = New DevExpress.XtraTab.XtraTabPage()
@@ -48,6 +49,7 @@ Partial Class FrmImport
         ' 
         ' PanelControl1
         ' 
+        PanelControl1.Controls.Add(SimpleButton2)
         PanelControl1.Controls.Add(SimpleButton1)
         PanelControl1.Dock = DockStyle.Top
         PanelControl1.Location = New Point(0, 0)
@@ -61,7 +63,15 @@ Partial Class FrmImport
         SimpleButton1.Name = "SimpleButton1"
         SimpleButton1.Size = New Size(111, 33)
         SimpleButton1.TabIndex = 0
-        SimpleButton1.Text = "SimpleButton1"
+        SimpleButton1.Text = "Excel Dosyası Seç"
+        ' 
+        ' SimpleButton2
+        ' 
+        SimpleButton2.Location = New Point(129, 12)
+        SimpleButton2.Name = "SimpleButton2"
+        SimpleButton2.Size = New Size(111, 33)
+        SimpleButton2.TabIndex = 1
+        SimpleButton2.Text = "Aktar"
         ' 
         ' XtraTabControl1
         ' 
@@ -78,14 +88,14 @@ Partial Class FrmImport
         XtraTabPage1.Controls.Add(SpreadsheetControl1)
         XtraTabPage1.Name = "XtraTabPage1"
         XtraTabPage1.Size = New Size(1246, 675)
-        XtraTabPage1.Text = "XtraTabPage1"
+        XtraTabPage1.Text = "Excel"
         ' 
         ' XtraTabPage2
         ' 
         XtraTabPage2.Controls.Add(GridControl1)
         XtraTabPage2.Name = "XtraTabPage2"
         XtraTabPage2.Size = New Size(1246, 675)
-        XtraTabPage2.Text = "XtraTabPage2"
+        XtraTabPage2.Text = "Aktarılacak Satırlar"
         ' 
         ' GridControl1
         ' 
@@ -103,15 +113,16 @@ Partial Class FrmImport
         GridView1.Name = "GridView1"
         GridView1.OptionsView.ShowGroupPanel = False
         ' 
-        ' FrmImport
+        ' FrmImports
         ' 
         AutoScaleDimensions = New SizeF(6F, 13F)
         AutoScaleMode = AutoScaleMode.Font
         ClientSize = New Size(1248, 761)
         Controls.Add(XtraTabControl1)
         Controls.Add(PanelControl1)
-        Name = "FrmImport"
-        Text = "FrmImport"
+        Name = "FrmImports"
+        StartPosition = FormStartPosition.CenterParent
+        Text = "Dışarıdan Al"
         CType(PanelControl1, ComponentModel.ISupportInitialize).EndInit()
         PanelControl1.ResumeLayout(False)
         CType(XtraTabControl1, ComponentModel.ISupportInitialize).EndInit()
@@ -126,6 +137,7 @@ Partial Class FrmImport
     Friend WithEvents SpreadsheetControl1 As DevExpress.XtraSpreadsheet.SpreadsheetControl
     Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton2 As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents XtraTabControl1 As DevExpress.XtraTab.XtraTabControl
     Friend WithEvents XtraTabPage1 As DevExpress.XtraTab.XtraTabPage
     Friend WithEvents XtraTabPage2 As DevExpress.XtraTab.XtraTabPage

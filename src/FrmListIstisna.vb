@@ -106,7 +106,7 @@ Public Class FrmListIstisna
             save.EventObject(GridViewIstisna, Name)
             Dim liste As New Grid(GridViewIstisna, BarManager1)
             liste.ListeAyar(50, True)
-            Liste()
+            Me.Liste()
             If formdialog = True Then
                 Bar2.Visible = False
             Else

@@ -206,12 +206,12 @@ Public Class FrmTanDovKur
             For i As Integer = 0 To GridViewDovKur.DataRowCount - 1
                 Dim DovKod As String = GridViewDovKur.GetRowCellValue(i, "DOVTANESLKOD").ToString.ToUpper
                 For x As Integer = 0 To dt.Rows.Count - 1
-                    Dim Kisalmata As String = dt(x).Item("Kisaltma").ToString.ToUpper
+                    Dim Kisalmata As String = dt.Rows(x).Item("Kisaltma").ToString.ToUpper
                     If DovKod = Kisalmata Then
-                        GridViewDovKur.SetRowCellValue(i, "MBNKALS", dt(x).Item("Alis"))
-                        GridViewDovKur.SetRowCellValue(i, "MBNKSAT", dt(x).Item("Satis"))
-                        GridViewDovKur.SetRowCellValue(i, "MBNKEALS", dt(x).Item("Efektif Alis"))
-                        GridViewDovKur.SetRowCellValue(i, "MBNKESAT", dt(x).Item("Efektif Satis"))
+                        GridViewDovKur.SetRowCellValue(i, "MBNKALS", dt.Rows(x).Item("Alis"))
+                        GridViewDovKur.SetRowCellValue(i, "MBNKSAT", dt.Rows(x).Item("Satis"))
+                        GridViewDovKur.SetRowCellValue(i, "MBNKEALS", dt.Rows(x).Item("Efektif Alis"))
+                        GridViewDovKur.SetRowCellValue(i, "MBNKESAT", dt.Rows(x).Item("Efektif Satis"))
                     End If
                 Next
             Next

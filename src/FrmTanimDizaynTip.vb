@@ -491,7 +491,7 @@ WHERE DESMODUL=@DESMODUL"
                 da2.Fill(dt)
 
                 For ix As Integer = 0 To dt.Rows.Count - 1
-                    Dim KULKOD As String = dt(ix).Item("TDESYETKIKULKOD").ToString.Trim
+                    Dim KULKOD As String = dt.Rows(ix).Item("TDESYETKIKULKOD").ToString.Trim
                     For i As Integer = 0 To GridViewYetkiListesi.DataRowCount - 1
 
                         If GridViewYetkiListesi.GetRowCellValue(i, "KULKOD").ToString = KULKOD Then

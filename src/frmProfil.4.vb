@@ -454,7 +454,7 @@ Partial Public Class FrmProfil
                 Mail.Subject = "Test Mail"
                 Mail.Body = "Test Mail"
                 Smtp.EnableSsl = FIRMAEPOSTASSL
-                Smtp.Credentials = New System.Net.NetworkCredential(FIRMAEPOSTA, FIRMAEPOSTASIFRE)
+                Smtp.Credentials = New System.Net.NetworkCredential(CStr(FIRMAEPOSTA), CStr(FIRMAEPOSTASIFRE))
                 Smtp.Port = FIRMAEPOSTAPORT
                 Smtp.Host = FIRMAEPOSTAHOST
                 Smtp.Send(Mail)
