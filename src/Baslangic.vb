@@ -27,6 +27,8 @@ Public Module Baslangic
         Islemler.SirketName = ayar.SirketName
         Islemler.LayoutPath = IO.Path.GetFullPath(ayar.LayoutPath)
         Islemler.Path.DizaynPath = IO.Path.GetFullPath(ayar.DizaynPath)
+        IO.Directory.CreateDirectory(Islemler.LayoutPath)
+        IO.Directory.CreateDirectory(Islemler.Path.DizaynPath)
         Obredex.Views.DovizKurlari.Adres = ayar.DovizKurlariAdres
         Dim baglanti As New SqlConnection(New SqlConnectionStringBuilder(ayar.Baglanti) With {.InitialCatalog = ayar.SirketName}.ConnectionString)
         baglanti.Open()

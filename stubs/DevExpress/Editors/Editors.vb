@@ -467,7 +467,7 @@ Namespace DevExpress.XtraEditors
             Box.UseSystemPasswordChar = p.UseSystemPasswordChar
             If p.PasswordChar <> Nothing Then Box.PasswordChar = p.PasswordChar
             Box.CharacterCasing = p.CharacterCasing
-            Box.BackColor = EffectiveBackColor()
+            Dim back = EffectiveBackColor() : Box.BackColor = If(back.A < 255, If(Parent IsNot Nothing, Parent.BackColor, SystemColors.Window), back) ' a text box cannot be transparent: it takes its container's colour
             Box.ForeColor = EffectiveForeColor()
             Box.Font = EffectiveFont()
             Box.TextAlign = If(p.Appearance.Options.UseTextOptions OrElse p.Appearance.TextOptions.HAlignment <> HorzAlignment.Default, p.Appearance.TextOptions.HorizontalAlignment, If(p.IsNumericEditor, HorizontalAlignment.Right, HorizontalAlignment.Left))
