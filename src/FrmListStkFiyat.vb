@@ -75,7 +75,7 @@ WHERE STKFIYSTKKOD='" + StkKod.Replace("'", "''") + "' AND STKFIYDEPKOD + ' ' + 
                     .StkFiyIskYuz4 = Row("STKFIYISKYUZ4"),
                     .StkFiyIskYuz5 = Row("STKFIYISKYUZ5"),
                     .StkFiyKdvNo = Row("STKFIYKDVNO"),
-                    .StkFiyKdvFlag = Row("STKFIYKDVNO")
+                    .StkFiyKdvFlag = Row("STKFIYKDVFLAG")
                 })
 
                 ' This closes the form when it was opened with ShowDialog, so the caller gets OK
