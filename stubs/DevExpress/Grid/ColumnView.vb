@@ -36,15 +36,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
     End Class
     Public Delegate Sub FocusedRowChangedEventHandler(sender As Object, e As FocusedRowChangedEventArgs)
-    Public Class FocusedColumnChangedEventArgs
-        Inherits EventArgs
-        Public ReadOnly Property PrevFocusedColumn As GridColumn
-        Public ReadOnly Property FocusedColumn As GridColumn
-        Public Sub New(prev As GridColumn, focused As GridColumn)
-            PrevFocusedColumn = prev : FocusedColumn = focused
-        End Sub
-    End Class
-    Public Delegate Sub FocusedColumnChangedEventHandler(sender As Object, e As FocusedColumnChangedEventArgs)
     Public Class InitNewRowEventArgs
         Inherits EventArgs
         Public ReadOnly Property RowHandle As Integer
@@ -84,11 +75,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Property PaintStyleName As String = ""
         Public Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
         Public Event DoubleClick As EventHandler
-        Public Event Click As EventHandler
         Public Event KeyDown As KeyEventHandler
-        Public Event KeyPress As KeyPressEventHandler
-        Public Event MouseDown As MouseEventHandler
-        Public Event MouseUp As MouseEventHandler
         Public Property GridControl As GridControl
             Get
                 Return _grid
@@ -119,36 +106,16 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Sub Invalidate()
             If _grid IsNot Nothing Then _grid.Invalidate()
         End Sub
-        Public Overridable Sub LayoutChanged()
-            Invalidate()
-        End Sub
         Public Sub Focus()
             If _grid IsNot Nothing Then _grid.Focus()
         End Sub
-        Public ReadOnly Property IsFocusedView As Boolean
-            Get
-                Return _grid IsNot Nothing AndAlso _grid.ContainsFocus
-            End Get
-        End Property
         Friend Overridable Sub OnDataSourceChanged()
         End Sub
         Protected Friend Overridable Sub RaiseDoubleClick(e As EventArgs)
             RaiseEvent DoubleClick(Me, e)
         End Sub
-        Protected Friend Overridable Sub RaiseClick(e As EventArgs)
-            RaiseEvent Click(Me, e)
-        End Sub
         Protected Friend Overridable Sub RaiseKeyDown(e As KeyEventArgs)
             RaiseEvent KeyDown(Me, e)
-        End Sub
-        Protected Friend Overridable Sub RaiseKeyPress(e As KeyPressEventArgs)
-            RaiseEvent KeyPress(Me, e)
-        End Sub
-        Protected Friend Overridable Sub RaiseMouseDown(e As MouseEventArgs)
-            RaiseEvent MouseDown(Me, e)
-        End Sub
-        Protected Friend Overridable Sub RaiseMouseUp(e As MouseEventArgs)
-            RaiseEvent MouseUp(Me, e)
         End Sub
     End Class
 
@@ -161,24 +128,18 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private _newRow As Object
         Private ReadOnly _unbound As New Dictionary(Of Object, Dictionary(Of String, Object))
         Private ReadOnly _defaultEdits As New Dictionary(Of Type, RepositoryItem)
-        Private _sortColumn As GridColumn, _findText As String = "", _quiet As Integer
+        Private _sortColumn As GridColumn, _quiet As Integer
         Protected _focusedHandle As Integer = GridControl.InvalidRowHandle
         Protected _focusedColumn As GridColumn
         Public ReadOnly Property Columns As GridColumnCollection
         Public Property ActiveFilterEnabled As Boolean = True
-        Public Property ActiveFilterString As String = ""
 
         Public Event CellValueChanged As CellValueChangedEventHandler
         Public Event CellValueChanging As CellValueChangedEventHandler
         Public Event FocusedRowChanged As FocusedRowChangedEventHandler
-        Public Event FocusedColumnChanged As FocusedColumnChangedEventHandler
         Public Event InitNewRow As InitNewRowEventHandler
         Public Event ValidatingEditor As BaseContainerValidateEditorEventHandler
         Public Event ShownEditor As EventHandler
-        Public Event HiddenEditor As EventHandler
-        Public Event ColumnFilterChanged As EventHandler
-        Public Event RowCountChanged As EventHandler
-        Public Event DataSourceChanged As EventHandler
 
         Public Sub New()
             Columns = New GridColumnCollection(Me)
@@ -192,7 +153,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 RemoveHandler _table.TableCleared, AddressOf TableCleared
             End If
             HideEditor()
-            _table = Nothing : _list = Nothing : _newRow = Nothing : _unbound.Clear()
+            _table = Nothing : _list = Nothing : _newRow = Nothing : _unbound.Clear() : _selected.Clear()
             Dim ds = If(GridControl Is Nothing, Nothing, GridControl.DataSource)
             If TypeOf ds Is DataSet Then
                 Dim set1 = DirectCast(ds, DataSet), m = GridControl.DataMember
@@ -211,23 +172,27 @@ Namespace DevExpress.XtraGrid.Views.Base
                 _list = DirectCast(ds, IEnumerable).Cast(Of Object)().ToList()
             End If
             _source = ds
-            If Columns.Count = 0 Then PopulateColumns()
+            If Columns.Count = 0 AndAlso AutoPopulateColumns Then PopulateColumns()
             Dim prev = _focusedHandle
             Rebuild(False)
             _focusedHandle = If(_rows.Count > 0, 0, GridControl.InvalidRowHandle)
             If _focusedColumn Is Nothing OrElse Not _focusedColumn.Visible Then _focusedColumn = VisibleColumns.FirstOrDefault()
             OnLayoutReset()
-            RaiseEvent DataSourceChanged(Me, EventArgs.Empty)
             If prev <> _focusedHandle Then RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, _focusedHandle))
         End Sub
+        Protected Overridable ReadOnly Property AutoPopulateColumns As Boolean
+            Get
+                Return True
+            End Get
+        End Property
         Protected Overridable Sub OnLayoutReset()
             Invalidate()
         End Sub
         Private Sub TableRowChanged(sender As Object, e As DataRowChangeEventArgs)
             If _quiet > 0 Then Return
-            If e.Action = DataRowAction.Change Then
+            If e.Action = DataRowAction.Change OrElse e.Action = DataRowAction.Commit OrElse e.Action = DataRowAction.ChangeOriginal OrElse e.Action = DataRowAction.ChangeCurrentAndOriginal Then
                 Invalidate()
-            ElseIf e.Action = DataRowAction.Add AndAlso _sortColumn Is Nothing AndAlso _findText = "" AndAlso Not Columns.Any(Function(c) c.AutoFilterText <> "") AndAlso
+            ElseIf e.Action = DataRowAction.Add AndAlso _sortColumn Is Nothing AndAlso Not Columns.Any(Function(c) c.AutoFilterText <> "") AndAlso
                     _table.Rows.Count > 0 AndAlso _table.Rows(_table.Rows.Count - 1) Is e.Row Then
                 ' A row appended to the table (filling a bound table): appended here too, without a rebuild.
                 _all.Add(e.Row) : _rows.Add(e.Row)
@@ -288,7 +253,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         ' Rebuilds the shown rows from the source, applying filters and sort; keepRow keeps the focused row object focused.
         Friend Sub Rebuild(keepRow As Boolean)
             Dim focusedObj = If(keepRow, RowObject(_focusedHandle), Nothing)
-            Dim oldCount = _rows.Count
             _all = New List(Of Object)
             If _table IsNot Nothing Then
                 For Each r As DataRow In _table.Rows
@@ -301,7 +265,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
             Dim q As IEnumerable(Of Object) = _all
             Dim filters = Columns.Where(Function(c) c.AutoFilterText <> "").ToList()
-            If filters.Count > 0 OrElse _findText <> "" Then q = q.Where(Function(r) RowMatches(r, filters))
+            If filters.Count > 0 Then q = q.Where(Function(r) RowMatches(r, filters))
             If _sortColumn IsNot Nothing AndAlso _sortColumn.SortOrder <> DevExpress.Data.ColumnSortOrder.None Then
                 Dim col = _sortColumn, cmp As New ValueComparer
                 q = If(col.SortOrder = DevExpress.Data.ColumnSortOrder.Ascending,
@@ -316,7 +280,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             ElseIf _focusedHandle = GridControl.InvalidRowHandle AndAlso _rows.Count > 0 Then
                 _focusedHandle = 0
             End If
-            If oldCount <> _rows.Count Then RaiseEvent RowCountChanged(Me, EventArgs.Empty)
             OnRowsChanged()
         End Sub
         Protected Overridable Sub OnRowsChanged()
@@ -347,9 +310,6 @@ Namespace DevExpress.XtraGrid.Views.Base
                         If Not ci.IsPrefix(t, f, Globalization.CompareOptions.IgnoreCase) Then Return False
                 End Select
             Next
-            If _findText <> "" Then
-                Return VisibleColumns.Any(Function(c) ci.IndexOf(FormatCell(GetValue(r, c.FieldName), c), _findText, Globalization.CompareOptions.IgnoreCase) >= 0)
-            End If
             Return True
         End Function
 
@@ -442,19 +402,13 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Return _newRow IsNot Nothing
             End Get
         End Property
-        Public Function IsValidRowHandle(handle As Integer) As Boolean
-            Return (handle >= 0 AndAlso handle < _rows.Count) OrElse (handle = GridControl.NewItemRowHandle AndAlso HasNewItemRow)
-        End Function
-        Public Function IsNewItemRow(handle As Integer) As Boolean
-            Return handle = GridControl.NewItemRowHandle
-        End Function
-        Public Function IsDataRow(handle As Integer) As Boolean
+        Friend Function IsDataRow(handle As Integer) As Boolean
             Return handle >= 0 AndAlso handle < _rows.Count
         End Function
         Public Function IsGroupRow(handle As Integer) As Boolean
             Return False
         End Function
-        Public Function GetRow(handle As Integer) As Object
+        Private Function GetRow(handle As Integer) As Object
             Dim r = RowObject(handle)
             Dim dr = TryCast(r, DataRow)
             If dr Is Nothing OrElse dr.RowState = DataRowState.Detached Then Return r
@@ -468,9 +422,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Function
         Public Function GetDataRow(handle As Integer) As DataRow
             Return TryCast(RowObject(handle), DataRow)
-        End Function
-        Public Function GetFocusedDataRow() As DataRow
-            Return GetDataRow(_focusedHandle)
         End Function
         Public Function GetDataSourceRowIndex(handle As Integer) As Integer
             Dim r = RowObject(handle)
@@ -499,12 +450,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Function GetRowCellDisplayText(rowHandle As Integer, column As GridColumn) As String
             If column Is Nothing Then Return ""
             Return FormatCell(GetRowCellValue(rowHandle, column.FieldName), column)
-        End Function
-        Public Function GetFocusedRowCellDisplayText(fieldName As String) As String
-            Return GetRowCellDisplayText(_focusedHandle, fieldName)
-        End Function
-        Public Function GetFocusedDisplayText() As String
-            Return GetRowCellDisplayText(_focusedHandle, _focusedColumn)
         End Function
         ' The text a cell shows: the column's DisplayFormat, else its editor's text (lookups show DisplayMember).
         Friend Function FormatCell(value As Object, col As GridColumn) As String
@@ -568,9 +513,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Protected Sub RaiseShownEditor()
             RaiseEvent ShownEditor(Me, EventArgs.Empty)
         End Sub
-        Protected Sub RaiseHiddenEditor()
-            RaiseEvent HiddenEditor(Me, EventArgs.Empty)
-        End Sub
         Public Sub SetRowCellValue(rowHandle As Integer, fieldName As String, value As Object)
             SetRowCellValue(rowHandle, Columns.ColumnByFieldName(fieldName), value)
         End Sub
@@ -582,9 +524,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
         Public Sub SetFocusedRowCellValue(column As GridColumn, value As Object)
             SetRowCellValue(_focusedHandle, column, value)
-        End Sub
-        Public Sub SetFocusedValue(value As Object)
-            SetRowCellValue(_focusedHandle, _focusedColumn, value)
         End Sub
 
         '--- new rows and deletion -------------------------------------------------------------------------------------
@@ -616,10 +555,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             Rebuild(False)
             Return _rows.IndexOf(r)
         End Function
-        Public Sub CancelUpdateCurrentRow()
-            HideEditor()
-            If _focusedHandle = GridControl.NewItemRowHandle Then _newRow = Nothing : Rebuild(False) : SetFocusedRowCore(If(_rows.Count > 0, _rows.Count - 1, GridControl.InvalidRowHandle))
-        End Sub
         ' Appends a blank row and focuses it (it is added to the source when focus leaves it or on the next AddNewRow).
         Public Sub AddNewRow()
             If Not CloseEditor() Then Return
@@ -658,28 +593,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             Rebuild(False)
             If RowObject(_focusedHandle) IsNot prevObj Then RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(_focusedHandle, _focusedHandle))
         End Sub
-        Public Sub DeleteSelectedRows()
-            For Each h In GetSelectedRows().OrderByDescending(Function(x) x)
-                DeleteRow(h)
-            Next
-        End Sub
         Public Sub RefreshData()
             Rebuild(True)
-        End Sub
-        Public Sub RefreshRow(rowHandle As Integer)
-            Invalidate()
-        End Sub
-        Public Sub BeginDataUpdate()
-            _quiet += 1
-        End Sub
-        Public Sub EndDataUpdate()
-            If _quiet > 0 Then _quiet -= 1
-            If _quiet = 0 Then Rebuild(True)
-        End Sub
-        Public Sub BeginUpdate()
-        End Sub
-        Public Sub EndUpdate()
-            Invalidate()
         End Sub
 
         '--- focus --------------------------------------------------------------------------------------------------------
@@ -704,13 +619,13 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim prev = _focusedHandle
             _focusedHandle = value
             If prev <> value Then
-                OnFocusedRowChanging()
+                OnFocusedRowMoved()
                 RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, value))
             End If
             MakeRowVisible(_focusedHandle)
             Invalidate()
         End Sub
-        Protected Overridable Sub OnFocusedRowChanging()
+        Protected Overridable Sub OnFocusedRowMoved()
         End Sub
         Public Overridable Sub MakeRowVisible(rowHandle As Integer)
         End Sub
@@ -721,23 +636,15 @@ Namespace DevExpress.XtraGrid.Views.Base
             Set(value As GridColumn)
                 If value Is _focusedColumn Then Return
                 If Not CloseEditor() Then Return
-                Dim prev = _focusedColumn
                 _focusedColumn = value
-                RaiseEvent FocusedColumnChanged(Me, New FocusedColumnChangedEventArgs(prev, value))
                 MakeColumnVisible(value)
                 Invalidate()
             End Set
         End Property
         Public Overridable Sub MakeColumnVisible(column As GridColumn)
         End Sub
-        Public Sub MoveFirst()
-            FocusedRowHandle = 0
-        End Sub
         Public Sub MoveLast()
             If _rows.Count > 0 Then FocusedRowHandle = _rows.Count - 1
-        End Sub
-        Public Sub MoveLastVisible()
-            MoveLast()
         End Sub
         Public Sub MoveNext()
             If _focusedHandle = GridControl.NewItemRowHandle Then
@@ -745,6 +652,8 @@ Namespace DevExpress.XtraGrid.Views.Base
                 If Not CloseEditor() OrElse _newRow Is Nothing Then Return
                 FocusedRowHandle = _rows.Count
                 If HasNewItemRow Then SetFocusedRowCore(GridControl.NewItemRowHandle)
+            ElseIf _focusedHandle < 0 AndAlso _rows.Count > 0 Then
+                FocusedRowHandle = 0
             ElseIf _focusedHandle >= 0 AndAlso _focusedHandle < _rows.Count - 1 Then
                 FocusedRowHandle = _focusedHandle + 1
             ElseIf _focusedHandle = _rows.Count - 1 AndAlso HasNewItemRow Then
@@ -758,10 +667,9 @@ Namespace DevExpress.XtraGrid.Views.Base
                 FocusedRowHandle = _rows.Count - 1
             ElseIf _focusedHandle > 0 Then
                 FocusedRowHandle = _focusedHandle - 1
+            ElseIf _focusedHandle < 0 AndAlso _rows.Count > 0 Then
+                FocusedRowHandle = 0
             End If
-        End Sub
-        Public Sub MoveBy(delta As Integer)
-            FocusedRowHandle = Math.Max(0, _focusedHandle + delta)
         End Sub
 
         '--- editor (the UI view shows it) -------------------------------------------------------------------------------
@@ -836,9 +744,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
             If Not IsInitializing Then Rebuild(True)
         End Sub
-        Public Sub ClearSorting()
-            If _sortColumn IsNot Nothing Then _sortColumn.SortOrder = DevExpress.Data.ColumnSortOrder.None
-        End Sub
         Friend Overridable Sub BestFitColumn(col As GridColumn)
         End Sub
 
@@ -847,32 +752,15 @@ Namespace DevExpress.XtraGrid.Views.Base
             For Each c In Columns
                 c.AutoFilterText = ""
             Next
-            ActiveFilterString = ""
             Rebuild(True)
-            RaiseEvent ColumnFilterChanged(Me, EventArgs.Empty)
         End Sub
+        ' There is no find panel, so there is no find text to clear; the rows are read again.
         Public Sub ClearFindFilter()
-            If _findText = "" Then Return
-            _findText = ""
             Rebuild(True)
-            OnFindTextChanged()
-        End Sub
-        Public Sub ApplyFindFilter(text As String)
-            _findText = If(text, "")
-            Rebuild(True)
-            OnFindTextChanged()
-        End Sub
-        Public ReadOnly Property FindFilterText As String
-            Get
-                Return _findText
-            End Get
-        End Property
-        Protected Overridable Sub OnFindTextChanged()
         End Sub
         Friend Sub SetAutoFilter(col As GridColumn, text As String)
             col.AutoFilterText = If(text, "")
             Rebuild(True)
-            RaiseEvent ColumnFilterChanged(Me, EventArgs.Empty)
         End Sub
 
         '--- selection (rows, or a Boolean field with CheckBoxSelectorField) ---------------------------------------------
@@ -902,9 +790,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Sub SelectRow(rowHandle As Integer)
             SetSelected(rowHandle, True)
         End Sub
-        Public Sub UnselectRow(rowHandle As Integer)
-            SetSelected(rowHandle, False)
-        End Sub
         Protected Sub SetSelected(rowHandle As Integer, value As Boolean)
             Dim r = RowObject(rowHandle)
             If r Is Nothing OrElse Not IsMultiSelect Then Return
@@ -925,11 +810,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
             _selected.Clear()
             Invalidate()
-        End Sub
-        Public Sub SelectAll()
-            For i = 0 To _rows.Count - 1
-                SelectRow(i)
-            Next
         End Sub
         Public Function GetSelectedRows() As Integer()
             If Not IsMultiSelect Then Return If(_focusedHandle >= 0, New Integer() {_focusedHandle}, New Integer() {})

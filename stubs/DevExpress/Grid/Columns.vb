@@ -10,7 +10,6 @@ Namespace DevExpress.XtraGrid
         Friend Column As Columns.GridColumn
         Public Property SummaryType As DevExpress.Data.SummaryItemType = DevExpress.Data.SummaryItemType.None
         Public Property DisplayFormat As String = ""
-        Public Property Tag As Object
         Public Sub New()
         End Sub
         Public Sub New(summaryType As DevExpress.Data.SummaryItemType, fieldName As String, displayFormat As String)
@@ -62,9 +61,6 @@ Namespace DevExpress.XtraGrid
         Public Sub New(summaryType As DevExpress.Data.SummaryItemType, fieldName As String, displayFormat As String)
             MyBase.New(summaryType, fieldName, displayFormat)
         End Sub
-        Public Sub New(summaryType As DevExpress.Data.SummaryItemType)
-            MyBase.New(summaryType, "", "")
-        End Sub
     End Class
 End Namespace
 
@@ -76,11 +72,6 @@ Namespace DevExpress.XtraGrid.Columns
         Contains = 3
         BeginsWith = 4
         EndsWith = 5
-    End Enum
-    Public Enum FixedStyle
-        None = 0
-        Left = 1
-        Right = 2
     End Enum
 
     Public Class OptionsColumn
@@ -96,13 +87,11 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property AllowIncrementalSearch As Boolean = True
         Public Property ShowCaption As Boolean = True
         Public Property ShowInCustomizationForm As Boolean = True
-        Public Property FixedWidth As Boolean
     End Class
     Public Class OptionsColumnFilter
         Public Property AllowFilter As Boolean = True
         Public Property AllowAutoFilter As Boolean = True
         Public Property AutoFilterCondition As AutoFilterCondition = AutoFilterCondition.Default
-        Public Property ImmediateUpdateAutoFilter As Boolean = True
     End Class
     Public Class GridColumnImageOptions
         Inherits ImageOptionsBase
@@ -120,11 +109,6 @@ Namespace DevExpress.XtraGrid.Columns
                 Add(i)
             Next
         End Sub
-        Public Overloads Function Add(type As DevExpress.Data.SummaryItemType, fieldName As String, displayFormat As String) As GridColumnSummaryItem
-            Dim i As New GridColumnSummaryItem(type, fieldName, displayFormat)
-            Add(i)
-            Return i
-        End Function
         Protected Overrides Sub InsertItem(index As Integer, item As GridSummaryItem)
             item.Column = _col : MyBase.InsertItem(index, item) : _col.Invalidate()
         End Sub
@@ -141,12 +125,8 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property Name As String = ""
         Public Property Tag As Object
         Public Property MinWidth As Integer = 20
-        Public Property MaxWidth As Integer
         Public Property UnboundType As DevExpress.Data.UnboundColumnType = DevExpress.Data.UnboundColumnType.Bound
-        Public Property UnboundExpression As String = ""
         Public Property ShowUnboundExpressionMenu As Boolean
-        Public Property ToolTip As String = ""
-        Public Property Fixed As FixedStyle
         Public ReadOnly Property OptionsColumn As New OptionsColumn
         Public ReadOnly Property OptionsFilter As New OptionsColumnFilter
         Public ReadOnly Property DisplayFormat As New FormatInfo
@@ -188,8 +168,8 @@ Namespace DevExpress.XtraGrid.Columns
                 _visible = value
                 If View IsNot Nothing Then
                     View.SetColumnVisible(Me, value)
-                ElseIf Not value Then
-                    _visibleIndex = -1
+                Else
+                    _visibleIndex = If(value, 10000, -1)
                 End If
             End Set
         End Property
@@ -236,14 +216,6 @@ Namespace DevExpress.XtraGrid.Columns
                 If View IsNot Nothing Then View.SetSortColumn(Me)
             End Set
         End Property
-        Public Property SortIndex As Integer
-            Get
-                Return If(_sort = DevExpress.Data.ColumnSortOrder.None, -1, 0)
-            End Get
-            Set(value As Integer)
-                If value < 0 Then SortOrder = DevExpress.Data.ColumnSortOrder.None
-            End Set
-        End Property
         ' The first footer summary (created on first use, as DX keeps one per column).
         Public ReadOnly Property SummaryItem As GridColumnSummaryItem
             Get
@@ -255,27 +227,14 @@ Namespace DevExpress.XtraGrid.Columns
                 Return s
             End Get
         End Property
-        Public ReadOnly Property AbsoluteIndex As Integer
-            Get
-                Return If(View Is Nothing, -1, View.Columns.IndexOf(Me))
-            End Get
-        End Property
         ' The item that edits and draws this column's cells: ColumnEdit, or a default for the field's type.
-        Public ReadOnly Property RealColumnEdit As RepositoryItem
+        Friend ReadOnly Property RealColumnEdit As RepositoryItem
             Get
                 If _edit IsNot Nothing Then Return _edit
                 If View IsNot Nothing Then Return View.GetDefaultEdit(Me)
                 Return Nothing
             End Get
         End Property
-        Public ReadOnly Property ColumnType As Type
-            Get
-                Return If(View Is Nothing, GetType(Object), View.GetFieldType(_field))
-            End Get
-        End Property
-        Public Sub BestFit()
-            If View IsNot Nothing Then View.BestFitColumn(Me)
-        End Sub
         Friend Sub Invalidate()
             If View IsNot Nothing Then View.Invalidate()
         End Sub
@@ -295,22 +254,6 @@ Namespace DevExpress.XtraGrid.Columns
                 Add(c)
             Next
         End Sub
-        Public Overloads Function Add() As GridColumn
-            Dim c As New GridColumn
-            Add(c)
-            Return c
-        End Function
-        Public Function AddField(fieldName As String) As GridColumn
-            Dim c As New GridColumn With {.FieldName = fieldName, .Name = "col" & fieldName}
-            Add(c)
-            Return c
-        End Function
-        Public Function AddVisible(fieldName As String, Optional caption As String = Nothing) As GridColumn
-            Dim c = AddField(fieldName)
-            c.Caption = If(caption, "")
-            c.VisibleIndex = _view.VisibleColumns.Count
-            Return c
-        End Function
         ' A column by field name (then by Name); Nothing when there is none.
         Default Public Overloads ReadOnly Property Item(fieldName As String) As GridColumn
             Get

@@ -27,10 +27,8 @@ Namespace DevExpress.XtraGrid
         Public ReadOnly Property RepositoryItems As New RepositoryItemCollection
         Public ReadOnly Property EmbeddedNavigator As New GridEmbeddedNavigator
         Public Property MenuManager As Object
-        Public Property UseEmbeddedNavigator As Boolean
         Public Property UseDirectXPaint As DefaultBoolean = DefaultBoolean.Default
         Public Property UseDisabledStatePainter As Boolean = True
-        Public Property ShowOnlyPredefinedDetails As Boolean
         Public Event EditorKeyDown As KeyEventHandler
 
         Public Sub New()
@@ -63,16 +61,6 @@ Namespace DevExpress.XtraGrid
                 Invalidate()
             End Set
         End Property
-        Public ReadOnly Property FocusedView As BaseView
-            Get
-                Return _mainView
-            End Get
-        End Property
-        Public ReadOnly Property DefaultView As BaseView
-            Get
-                Return _mainView
-            End Get
-        End Property
         ' A DataTable, DataView, DataSet (with DataMember), list or sequence; anything else ("", Nothing) shows no rows.
         Public Property DataSource As Object
             Get
@@ -92,21 +80,12 @@ Namespace DevExpress.XtraGrid
                 If _mainView IsNot Nothing AndAlso _init = 0 Then _mainView.OnDataSourceChanged()
             End Set
         End Property
-        Public Sub RefreshDataSource()
-            Dim cv = TryCast(_mainView, ColumnView)
-            If cv IsNot Nothing Then cv.RefreshData()
-        End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             _init += 1
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             If _init > 0 Then _init -= 1
             If _init = 0 AndAlso _mainView IsNot Nothing AndAlso _dataSource IsNot Nothing Then _mainView.OnDataSourceChanged()
-        End Sub
-        Public Sub BeginUpdate()
-        End Sub
-        Public Sub EndUpdate()
-            Invalidate()
         End Sub
         Friend Sub RaiseEditorKeyDown(e As KeyEventArgs)
             RaiseEvent EditorKeyDown(Me, e)
@@ -129,10 +108,6 @@ Namespace DevExpress.XtraGrid
             End If
             MyBase.OnPaint(e)
         End Sub
-        Protected Overrides Sub OnHandleCreated(e As EventArgs)
-            MyBase.OnHandleCreated(e)
-            If View IsNot Nothing Then View.EnsureFindPanel()
-        End Sub
         Protected Overrides Sub OnResize(e As EventArgs)
             MyBase.OnResize(e)
             Invalidate()
@@ -154,10 +129,6 @@ Namespace DevExpress.XtraGrid
             MyBase.OnMouseWheel(e)
             If View IsNot Nothing Then View.OnMouseWheel(e)
         End Sub
-        Protected Overrides Sub OnClick(e As EventArgs)
-            MyBase.OnClick(e)
-            If _mainView IsNot Nothing Then _mainView.RaiseClick(e)
-        End Sub
         Protected Overrides Sub OnDoubleClick(e As EventArgs)
             MyBase.OnDoubleClick(e)
             If _mainView IsNot Nothing Then _mainView.RaiseDoubleClick(e)
@@ -171,7 +142,7 @@ Namespace DevExpress.XtraGrid
                 Case Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.PageUp, Keys.PageDown, Keys.Home, Keys.End, Keys.Enter, Keys.Escape
                     Return True
                 Case Keys.Tab
-                    Return View IsNot Nothing AndAlso View.OptionsBehavior.Editable AndAlso View.OptionsNavigation.UseTabKey AndAlso (keyData And Keys.Control) = Keys.None
+                    Return View IsNot Nothing AndAlso View.OptionsBehavior.Editable AndAlso (keyData And Keys.Control) = Keys.None
             End Select
             Return MyBase.IsInputKey(keyData)
         End Function

@@ -17,14 +17,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property FooterPanelHeight As Integer = -1
         Public Property FocusRectStyle As DrawFocusRectStyle = DrawFocusRectStyle.CellFocus
         Public Property CustomizationFormBounds As Rectangle
-        Public Property ViewCaption As String = ""
         Public ReadOnly Property OptionsView As New GridOptionsView
         Public ReadOnly Property OptionsBehavior As New GridOptionsBehavior
         Public ReadOnly Property OptionsCustomization As New GridOptionsCustomization
         Public ReadOnly Property OptionsNavigation As New GridOptionsNavigation
         Public ReadOnly Property OptionsSelection As New GridOptionsSelection
         Public ReadOnly Property OptionsMenu As New GridOptionsMenu
-        Public ReadOnly Property OptionsFind As New GridOptionsFind
         Public ReadOnly Property OptionsEditForm As New GridOptionsEditForm
         Public ReadOnly Property OptionsLayout As New OptionsLayoutGrid
         Public ReadOnly Property Appearance As New GridViewAppearances
@@ -33,9 +31,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private _topRow As Integer, _leftX As Integer
         Private _editor As BaseEdit, _editorOrig As Object, _settingEditor As Boolean, _posting As Boolean
-        Private _filterBox As TextBox, _filterColumn As GridColumn, _findBox As TextBox
+        Private _filterBox As TextBox, _filterColumn As GridColumn
         Private _resizeCol As GridColumn, _resizeX As Integer, _resizeW As Integer
-        Private _pressCol As GridColumn, _pressX As Integer, _anchorRow As Integer = -1
+        Private _pressCol As GridColumn, _pressX As Integer, _mouseSelect As Boolean
 
         Public Sub New()
         End Sub
@@ -46,7 +44,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Protected Friend Overrides ReadOnly Property HasNewItemRow As Boolean
             Get
                 Return IsNewRowPending OrElse (OptionsView.NewItemRowPosition <> NewItemRowPosition.None AndAlso OptionsBehavior.Editable AndAlso
-                    Not OptionsBehavior.ReadOnly AndAlso OptionsBehavior.AllowAddRows <> DefaultBoolean.False AndAlso DataSource IsNot Nothing)
+                    Not OptionsBehavior.ReadOnly AndAlso DataSource IsNot Nothing)
+            End Get
+        End Property
+        Protected Overrides ReadOnly Property AutoPopulateColumns As Boolean
+            Get
+                Return OptionsBehavior.AutoPopulateColumns
             End Get
         End Property
         Public Overrides ReadOnly Property IsMultiSelect As Boolean
@@ -69,14 +72,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Return _editor
             End Get
         End Property
-        Public Property EditingValue As Object
-            Get
-                Return If(_editor Is Nothing, Nothing, _editor.EditValue)
-            End Get
-            Set(value As Object)
-                If _editor IsNot Nothing Then _editor.EditValue = value
-            End Set
-        End Property
 
         '--- geometry -------------------------------------------------------------------------------------------------------
         Private ReadOnly Property Grid As GridControl
@@ -98,9 +93,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If Not OptionsView.ShowColumnHeaders Then Return 0
             Return If(ColumnPanelRowHeight > 0, ColumnPanelRowHeight, HeaderFont(Nothing).Height + 10)
         End Function
-        Private Function FindH() As Integer
-            Return If(_findBox IsNot Nothing, _findBox.Height + 8, 0)
-        End Function
         Private Function FilterH() As Integer
             Return If(OptionsView.ShowAutoFilterRow, RowH(), 0)
         End Function
@@ -111,13 +103,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return If(OptionsView.ShowIndicator, If(IndicatorWidth > 0, IndicatorWidth, 20), 0)
         End Function
         Private Function DataTop() As Integer
-            Return FindH() + HeaderH() + FilterH()
+            Return HeaderH() + FilterH()
         End Function
         Private Function DataBottom() As Integer
-            Return Grid.ClientSize.Height - FooterH() - If(Grid.HScroll.Visible, Grid.HScroll.Height, 0)
+            Return Grid.ClientSize.Height - FooterH() - If(_hsOn, Grid.HScroll.Height, 0)
         End Function
         Private Function ContentWidth() As Integer
-            Return Grid.ClientSize.Width - IndW() - If(Grid.VScroll.Visible, Grid.VScroll.Width, 0)
+            Return Grid.ClientSize.Width - IndW() - If(_vsOn, Grid.VScroll.Width, 0)
         End Function
         Friend Function RowSlots() As Integer
             Return Math.Max(1, (DataBottom() - DataTop()) \ RowH())
@@ -153,7 +145,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return Rectangle.Empty
         End Function
         ' The rectangle of a cell on screen (empty when it is scrolled out of view).
-        Public Function CellBounds(rowHandle As Integer, col As GridColumn) As Rectangle
+        Friend Function CellBounds(rowHandle As Integer, col As GridColumn) As Rectangle
             If Grid Is Nothing Then Return Rectangle.Empty
             Dim vi = VirtualIndex(rowHandle)
             If vi < _topRow OrElse vi >= _topRow + RowSlots() OrElse vi < 0 Then Return Rectangle.Empty
@@ -162,21 +154,23 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return New Rectangle(r.X, DataTop() + (vi - _topRow) * RowH(), r.Width, RowH())
         End Function
 
+        ' Which scroll bars are needed (kept here: Control.Visible reads False while the form is hidden).
+        Private _hsOn As Boolean, _vsOn As Boolean
         Friend Sub UpdateScrollBars()
             If Grid Is Nothing Then Return
             Dim vs = Grid.VScroll, hs = Grid.HScroll
             Dim total = VisibleColumns.Sum(Function(c) c.Width)
-            Dim needH = Not OptionsView.ColumnAutoWidth AndAlso total > Grid.ClientSize.Width - IndW()
-            If hs.Visible <> needH Then hs.Visible = needH
-            Dim needV = RowCount > RowSlots()
-            If vs.Visible <> needV Then vs.Visible = needV
-            needH = Not OptionsView.ColumnAutoWidth AndAlso total > ContentWidth()
-            If hs.Visible <> needH Then hs.Visible = needH
+            _hsOn = Not OptionsView.ColumnAutoWidth AndAlso total > Grid.ClientSize.Width - IndW()
+            _vsOn = RowCount > RowSlots()
+            _hsOn = Not OptionsView.ColumnAutoWidth AndAlso total > ContentWidth()
+            _vsOn = RowCount > RowSlots()
             Dim cw = Grid.ClientSize.Width, ch = Grid.ClientSize.Height
-            vs.SetBounds(cw - vs.Width, 0, vs.Width, ch - If(hs.Visible, hs.Height, 0))
-            hs.SetBounds(0, ch - hs.Height, cw - If(vs.Visible, vs.Width, 0), hs.Height)
+            vs.SetBounds(cw - vs.Width, 0, vs.Width, ch - If(_hsOn, hs.Height, 0))
+            hs.SetBounds(0, ch - hs.Height, cw - If(_vsOn, vs.Width, 0), hs.Height)
+            If vs.Visible <> _vsOn Then vs.Visible = _vsOn
+            If hs.Visible <> _hsOn Then hs.Visible = _hsOn
             _topRow = Math.Max(0, Math.Min(_topRow, RowCount - RowSlots()))
-            _leftX = If(hs.Visible, Math.Max(0, Math.Min(_leftX, total - ContentWidth())), 0)
+            _leftX = If(_hsOn, Math.Max(0, Math.Min(_leftX, total - ContentWidth())), 0)
             Grid.SetScroll(vs, 0, Math.Max(RowCount - 1, 0), RowSlots(), _topRow)
             Grid.SetScroll(hs, 0, Math.Max(total - 1, 0), Math.Max(ContentWidth(), 1), _leftX)
         End Sub
@@ -196,6 +190,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If Grid Is Nothing Then Return
             Dim vi = VirtualIndex(rowHandle)
             If vi < 0 Then Return
+            UpdateScrollBars()
             Dim slots = RowSlots()
             If vi < _topRow Then
                 _topRow = vi
@@ -215,24 +210,17 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 End If
             Next
         End Sub
-        Public Property TopRowIndex As Integer
-            Get
-                Return _topRow
-            End Get
-            Set(value As Integer)
-                _topRow = Math.Max(0, value) : Invalidate()
-            End Set
-        End Property
         Protected Overrides Sub OnLayoutReset()
             _topRow = 0 : _leftX = 0
+            OnFocusedRowMoved()
             HideFilterEditor()
             Invalidate()
         End Sub
 
-        Public Function CalcHitInfo(pt As Point) As GridHitInfo
+        Friend Function CalcHitInfo(pt As Point) As GridHitInfo
             Dim hi As New GridHitInfo With {.HitPoint = pt}
             If Grid Is Nothing Then Return hi
-            Dim cols = LayoutColumns(), y0 = FindH(), hh = HeaderH(), ind = IndW()
+            Dim cols = LayoutColumns(), y0 = 0, hh = HeaderH(), ind = IndW()
             Dim col As GridColumn = Nothing, nearEdge = False
             If pt.X >= ind Then
                 For Each c In cols
@@ -287,10 +275,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Friend Sub Paint(g As Graphics)
             UpdateScrollBars()
-            Dim cols = LayoutColumns(), ind = IndW(), rh = RowH(), cw = Grid.ClientSize.Width - If(Grid.VScroll.Visible, Grid.VScroll.Width, 0)
+            Dim cols = LayoutColumns(), ind = IndW(), rh = RowH(), cw = Grid.ClientSize.Width - If(_vsOn, Grid.VScroll.Width, 0)
             g.Clear(Pick(Appearance.Empty, Color.White, True))
             Using linePen As New Pen(LineColor), hb As New SolidBrush(Pick(Appearance.HeaderPanel, HeaderBack, True))
-                Dim y = FindH()
+                Dim y = 0
                 ' column headers
                 Dim hh = HeaderH()
                 If hh > 0 Then
@@ -350,6 +338,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     g.ResetClip()
                 End If
             End Using
+            If BorderStyle <> DevExpress.XtraEditors.Controls.BorderStyles.NoBorder Then
+                g.DrawRectangle(SystemPens.ControlDark, 0, 0, Grid.ClientSize.Width - 1, Grid.ClientSize.Height - 1)
+            End If
             If _editor IsNot Nothing Then
                 Dim r = CellBounds(_editorRowHandle, _editorColumn)
                 If r.IsEmpty Then
@@ -362,7 +353,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
             If _filterBox IsNot Nothing Then
                 Dim r = ColumnRect(cols, _filterColumn)
-                _filterBox.SetBounds(r.X + 1, FindH() + HeaderH() + 1, Math.Max(r.Width - 2, 10), RowH() - 2)
+                _filterBox.SetBounds(r.X + 1, HeaderH() + 1, Math.Max(r.Width - 2, 10), RowH() - 2)
             End If
         End Sub
 
@@ -404,14 +395,14 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Private Sub DrawRow(g As Graphics, handle As Integer, vi As Integer, y As Integer, cols As List(Of ColInfo), linePen As Pen, indBrush As Brush)
-            Dim ind = IndW(), rh = RowH(), cw = Grid.ClientSize.Width - If(Grid.VScroll.Visible, Grid.VScroll.Width, 0)
+            Dim ind = IndW(), rh = RowH(), cw = Grid.ClientSize.Width - If(_vsOn, Grid.VScroll.Width, 0)
             Dim focused = handle = _focusedHandle, isNew = handle = GridControl.NewItemRowHandle
             Dim back = Pick(Appearance.Row, Color.White, True)
             If OptionsView.EnableAppearanceEvenRow AndAlso vi Mod 2 = 1 Then back = Pick(Appearance.EvenRow, back, True)
             If OptionsView.EnableAppearanceOddRow AndAlso vi Mod 2 = 0 Then back = Pick(Appearance.OddRow, back, True)
             Dim fore = Pick(Appearance.Row, Color.Black, False)
             If IsMultiSelect AndAlso handle >= 0 AndAlso IsRowSelected(handle) Then back = Pick(Appearance.SelectedRow, SelectBack, True) : fore = Pick(Appearance.SelectedRow, fore, False)
-            If focused AndAlso OptionsSelection.EnableAppearanceFocusedRow Then back = Pick(Appearance.FocusedRow, FocusBack, True) : fore = Pick(Appearance.FocusedRow, fore, False)
+            If focused Then back = Pick(Appearance.FocusedRow, FocusBack, True) : fore = Pick(Appearance.FocusedRow, fore, False)
             Using bb As New SolidBrush(back)
                 g.FillRectangle(bb, ind, y, cw - ind, rh)
             End Using
@@ -421,7 +412,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     g.DrawString("Yeni satır eklemek için tıklayın", f, Brushes.Gray, New RectangleF(ind + 4 - _leftX, y, Math.Max(cw, 300), rh), MakeFormat(HorzAlignment.Near, False))
                 End Using
             End If
-            Dim vLines = OptionsView.ShowVerticalLines <> DefaultBoolean.False
+            Dim vLines = OptionsView.ShowVerticalLines <> DefaultBoolean.False AndAlso Not (isNew AndAlso Not IsNewRowPending)
             For Each c In cols
                 Dim r As New Rectangle(ind + c.X - _leftX, y, c.W, rh)
                 If r.Right < ind OrElse r.Left > cw Then Continue For
@@ -552,20 +543,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Case Else : Return "..."
             End Select
         End Function
-        ' Which visible button of a button column lies under x in a cell, or -1.
-        Private Function ButtonAt(ri As RepositoryItemButtonEdit, r As Rectangle, x As Integer) As Integer
-            If ri Is Nothing Then Return -1
-            Dim right = r.Right
-            For Each b In ri.Buttons.Cast(Of Controls.EditorButton).Where(Function(k) k.Visible).Reverse()
-                Dim w = ButtonWidth(b)
-                If x >= right - w AndAlso x < right Then Return ri.Buttons.IndexOf(b)
-                right -= w
-            Next
-            Return -1
-        End Function
-
         '--- editing --------------------------------------------------------------------------------------------------------
-        Public Function CanEditCell(rowHandle As Integer, col As GridColumn) As Boolean
+        Friend Function CanEditCell(rowHandle As Integer, col As GridColumn) As Boolean
             Return col IsNot Nothing AndAlso OptionsBehavior.Editable AndAlso col.OptionsColumn.AllowEdit AndAlso
                 (IsDataRow(rowHandle) OrElse (rowHandle = GridControl.NewItemRowHandle AndAlso HasNewItemRow))
         End Function
@@ -648,8 +627,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RemoveHandler ed.EditValueChanged, AddressOf EditorValueChanged
             If ed.ContainsFocus AndAlso Grid IsNot Nothing Then Grid.Focus()
             If Grid IsNot Nothing Then Grid.Controls.Remove(ed)
-            ed.Dispose()
-            RaiseHiddenEditor()
+            ' Disposed after the current message: the editor may be inside its own key or click handling.
+            If Grid IsNot Nothing AndAlso Grid.IsHandleCreated Then Grid.BeginInvoke(New MethodInvoker(AddressOf ed.Dispose)) Else ed.Dispose()
             Invalidate()
         End Sub
         Protected Overrides Sub OnCellValueSet(rowHandle As Integer, col As GridColumn, value As Object)
@@ -663,8 +642,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 _editorOrig = _editor.EditValue
             End If
         End Sub
-        Protected Overrides Sub OnFocusedRowChanging()
-            _anchorRow = If(_focusedHandle >= 0, _focusedHandle, _anchorRow)
+        ' With MultiSelect (rows kept by the view), moving the focus selects the focused row alone, as a plain click does.
+        Protected Overrides Sub OnFocusedRowMoved()
+            If IsMultiSelect AndAlso Not _mouseSelect AndAlso SelectorField = "" AndAlso _focusedHandle >= 0 Then
+                ClearSelection() : SetSelected(_focusedHandle, True)
+            End If
         End Sub
         Private Sub EditorValueChanged(sender As Object, e As EventArgs)
             If Not _settingEditor AndAlso _editor IsNot Nothing Then RaiseCellValueChanging(_editorRowHandle, _editorColumn, _editor.EditValue)
@@ -748,13 +730,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Next
             Return Nothing
         End Function
-        Private Sub PressEditorButton(index As Integer)
-            If _editor Is Nothing Then Return
-            Dim btn = DirectCast(_editorColumn.RealColumnEdit, RepositoryItemButtonEdit).Buttons(index)
-            Try
-                CObj(_editor).PerformClick(btn)
-            Catch ex As MissingMemberException
-            End Try
+        ' The click that opened a button editor presses the editor button under it, as if the editor had been there.
+        Private Sub PressEditorButtonAt(pt As Point)
+            Dim be = TryCast(_editor, ButtonEdit)
+            If be Is Nothing Then Return
+            Dim c = TryCast(be.GetChildAtPoint(New Point(pt.X - be.Left, pt.Y - be.Top)), EditorButtonControl)
+            If c IsNot Nothing AndAlso c.Visible AndAlso c.Button.Enabled Then be.PerformClick(c.Button)
         End Sub
 
         '--- auto filter row and find panel -----------------------------------------------------------------------------------
@@ -788,40 +769,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If Grid IsNot Nothing Then Grid.Controls.Remove(fb)
             fb.Dispose()
         End Sub
-        Public Sub ShowFindPanel()
-            If _findBox IsNot Nothing OrElse Grid Is Nothing Then Return
-            _findBox = New TextBox With {.Text = FindFilterText}
-            AddHandler _findBox.TextChanged, Sub(s, e) ApplyFindFilter(DirectCast(s, TextBox).Text)
-            AddHandler _findBox.KeyDown, Sub(s, e)
-                                             If e.KeyCode = Keys.Escape AndAlso Not OptionsFind.AlwaysVisible Then HideFindPanel() : Grid.Focus()
-                                             If e.KeyCode = Keys.Down Then Grid.Focus()
-                                         End Sub
-            Grid.Controls.Add(_findBox)
-            _findBox.SetBounds(IndW() + 4, 4, Math.Max(Grid.ClientSize.Width \ 2, 150), _findBox.Height)
-            _findBox.Focus()
-            Invalidate()
-        End Sub
-        Public Sub HideFindPanel()
-            If _findBox Is Nothing Then Return
-            Dim fb = _findBox
-            _findBox = Nothing
-            Grid.Controls.Remove(fb) : fb.Dispose()
-            ClearFindFilter()
-            Invalidate()
-        End Sub
-        Public ReadOnly Property IsFindPanelVisible As Boolean
-            Get
-                Return _findBox IsNot Nothing
-            End Get
-        End Property
-        Friend Sub EnsureFindPanel()
-            If OptionsFind.AlwaysVisible AndAlso _findBox Is Nothing AndAlso Grid IsNot Nothing AndAlso Grid.IsHandleCreated Then ShowFindPanel()
-        End Sub
-
         '--- mouse --------------------------------------------------------------------------------------------------------------
         Friend Sub OnMouseDown(e As MouseEventArgs)
             Dim hi = CalcHitInfo(e.Location)
-            RaiseMouseDown(e)
             Select Case hi.HitTest
                 Case GridHitTest.ColumnEdge
                     If OptionsCustomization.AllowColumnResizing AndAlso hi.Column.OptionsColumn.AllowSize Then
@@ -845,8 +795,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
                             ClearSelection() : SetSelected(h, True)
                         End If
                     End If
-                    Dim wasFocused = h = _focusedHandle AndAlso hi.Column Is _focusedColumn
-                    FocusedRowHandle = h
+                    _mouseSelect = IsMultiSelect
+                    Try
+                        FocusedRowHandle = h
+                    Finally
+                        _mouseSelect = False
+                    End Try
                     If _focusedHandle <> h Then Return
                     If hi.Column IsNot Nothing AndAlso hi.Column.OptionsColumn.AllowFocus Then FocusedColumn = hi.Column
                     If hi.HitTest <> GridHitTest.RowCell OrElse _focusedColumn IsNot hi.Column Then Return
@@ -857,9 +811,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     If TypeOf ri Is RepositoryItemCheckEdit Then
                         ToggleCheck(h, hi.Column)
                     Else
-                        Dim btn = If(wasFocused, ButtonAt(TryCast(ri, RepositoryItemButtonEdit), CellBounds(h, hi.Column), e.X), -1)
                         ShowEditor()
-                        If btn >= 0 Then PressEditorButton(btn)
+                        PressEditorButtonAt(e.Location)
                     End If
             End Select
         End Sub
@@ -877,7 +830,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Grid.Cursor = If(hi.HitTest = GridHitTest.ColumnEdge AndAlso OptionsCustomization.AllowColumnResizing, Cursors.VSplit, Cursors.Default)
         End Sub
         Friend Sub OnMouseUp(e As MouseEventArgs)
-            RaiseMouseUp(e)
             If _resizeCol IsNot Nothing Then _resizeCol = Nothing : Return
             Dim col = _pressCol
             _pressCol = Nothing
@@ -926,16 +878,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Case Keys.Space
                     If Not (CanEditCell(_focusedHandle, _focusedColumn) AndAlso TypeOf _focusedColumn.RealColumnEdit Is RepositoryItemCheckEdit) Then Return False
                     ToggleCheck(_focusedHandle, _focusedColumn)
-                Case Keys.F
-                    If Not e.Control OrElse Not OptionsFind.AllowFindPanel Then Return False
-                    ShowFindPanel()
                 Case Else
                     Return False
             End Select
             Return True
         End Function
         Friend Sub OnKeyPress(e As KeyPressEventArgs)
-            RaiseKeyPress(e)
             If e.Handled OrElse Char.IsControl(e.KeyChar) OrElse _editor IsNot Nothing Then Return
             If Not CanEditCell(_focusedHandle, _focusedColumn) OrElse TypeOf _focusedColumn.RealColumnEdit Is RepositoryItemCheckEdit Then Return
             ShowEditor()
@@ -952,7 +900,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Friend Overrides Sub BestFitColumn(col As GridColumn)
             If Grid Is Nothing Then Return
             Dim w = TextRenderer.MeasureText(col.GetCaption(), HeaderFont(col)).Width + 16
-            Dim n = Math.Min(DataRowCount, If(OptionsView.BestFitMaxRowCount > 0, OptionsView.BestFitMaxRowCount, 1000))
+            Dim n = Math.Min(DataRowCount, 1000)
             For h = 0 To n - 1
                 w = Math.Max(w, TextRenderer.MeasureText(GetRowCellDisplayText(h, col), RowFont()).Width + 10)
             Next
@@ -971,8 +919,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler list.ItemCheck, Sub(s, e) cols(e.Index).Visible = e.NewValue = CheckState.Checked
             f.Controls.Add(list)
             f.Show(Grid.FindForm())
-        End Sub
-        Public Sub HideCustomization()
         End Sub
 
         '--- export -----------------------------------------------------------------------------------------------------------
@@ -1010,7 +956,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Function
         Private Sub Export(path As String, format As String, values As Boolean)
             CloseEditor()
-            DevExpress.XtraPrinting.TableExport.Write(GetPrintTable(values), path, format, If(ViewCaption <> "", ViewCaption, Nothing))
+            DevExpress.XtraPrinting.TableExport.Write(GetPrintTable(values), path, format, Nothing)
         End Sub
         Public Sub ExportToXls(filePath As String, Optional options As Object = Nothing)
             Export(filePath, "xls", IsValueMode(options))

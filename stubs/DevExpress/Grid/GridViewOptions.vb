@@ -19,13 +19,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         RowFocus = 2
         RowFullFocus = 3
     End Enum
-    Public Enum EditorShowMode
-        [Default] = 0
-        MouseDown = 1
-        MouseUp = 2
-        Click = 3
-        MouseDownFocused = 4
-    End Enum
 
     ' Designer-set cosmetic options are plain properties; the ones the view acts on are read while drawing and on input.
     Public Class GridOptionsView
@@ -41,26 +34,17 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property EnableAppearanceEvenRow As Boolean
         Public Property EnableAppearanceOddRow As Boolean
         Public Property ColumnHeaderAutoHeight As DefaultBoolean = DefaultBoolean.Default
-        Public Property RowAutoHeight As Boolean
         Public Property ShowDetailButtons As Boolean = True
         Public Property ShowFilterPanelMode As Base.ShowFilterPanelMode
         Public Property ShowGroupExpandCollapseButtons As Boolean = True
         Public Property AllowCellMerge As Boolean
         Public Property AllowHtmlDrawGroups As Boolean = True
         Public Property AnimationType As Base.GridAnimationType
-        Public Property ShowViewCaption As Boolean
-        Public Property BestFitMaxRowCount As Integer = -1
     End Class
     Public Class GridOptionsBehavior
         Public Property Editable As Boolean = True
         Public Property [ReadOnly] As Boolean
-        Public Property AllowAddRows As DefaultBoolean = DefaultBoolean.Default
-        Public Property AllowDeleteRows As DefaultBoolean = DefaultBoolean.Default
         Public Property AutoPopulateColumns As Boolean = True
-        Public Property EditorShowMode As EditorShowMode
-        Public Property FocusLeaveOnTab As Boolean
-        Public Property AllowIncrementalSearch As Boolean
-        Public Property ImmediateUpdateRowPosition As Boolean = True
     End Class
     Public Class GridOptionsCustomization
         Public Property AllowColumnMoving As Boolean = True
@@ -70,58 +54,32 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property AllowSort As Boolean = True
         Public Property AllowQuickHideColumns As Boolean = True
         Public Property AllowMergedGrouping As DefaultBoolean = DefaultBoolean.Default
-        Public Property AllowRowSizing As Boolean
     End Class
     Public Class GridOptionsNavigation
         Public Property EnterMoveNextColumn As Boolean
         Public Property AutoFocusNewRow As Boolean
         Public Property AutoMoveRowFocus As Boolean = True
-        Public Property UseTabKey As Boolean = True
     End Class
     Public Class GridOptionsSelection
         Public Property MultiSelect As Boolean
         Public Property MultiSelectMode As GridMultiSelectMode
         Public Property CheckBoxSelectorField As String = ""
         Public Property EnableAppearanceFocusedCell As Boolean = True
-        Public Property EnableAppearanceFocusedRow As Boolean = True
-        Public Property EnableAppearanceHideSelection As Boolean = True
-        Public Property InvertSelection As Boolean
     End Class
     Public Class GridOptionsMenu
         Public Property EnableColumnMenu As Boolean = True
         Public Property EnableFooterMenu As Boolean = True
         Public Property EnableGroupPanelMenu As Boolean = True
         Public Property ShowGroupSortSummaryItems As Boolean = True
-        Public Property ShowAutoFilterRowItem As Boolean = True
-        Public Property ShowAddNewSummaryItem As DefaultBoolean = DefaultBoolean.Default
-    End Class
-    Public Class GridOptionsFind
-        Public Property AlwaysVisible As Boolean
-        Public Property AllowFindPanel As Boolean = True
-        Public Property FindNullPrompt As String = ""
-        Public Property ShowFindButton As Boolean = True
-        Public Property ShowClearButton As Boolean = True
-        Public Property ShowCloseButton As Boolean = True
-        Public Property HighlightFindResults As Boolean = True
-        Public Property FindDelay As Integer = 1000
-        Public Property FindFilterColumns As String = "*"
     End Class
     Public Class GridOptionsEditForm
         Public Property PopupEditFormWidth As Integer = 600
     End Class
     Public Class OptionsColumnLayout
         Public Property AddNewColumns As Boolean = True
-        Public Property RemoveOldColumns As Boolean = True
-        Public Property StoreAllOptions As Boolean
-        Public Property StoreAppearance As Boolean
-        Public Property StoreLayout As Boolean = True
     End Class
     Public Class OptionsLayoutGrid
         Public ReadOnly Property Columns As New OptionsColumnLayout
-        Public Property StoreAllOptions As Boolean
-        Public Property StoreAppearance As Boolean
-        Public Property StoreDataSettings As Boolean = True
-        Public Property StoreVisualOptions As Boolean = True
     End Class
     Public Class GridViewAppearances
         Public ReadOnly Property HeaderPanel As New AppearanceObject
@@ -129,16 +87,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property FocusedRow As New AppearanceObject
         Public ReadOnly Property FocusedCell As New AppearanceObject
         Public ReadOnly Property SelectedRow As New AppearanceObject
-        Public ReadOnly Property HideSelectionRow As New AppearanceObject
         Public ReadOnly Property EvenRow As New AppearanceObject
         Public ReadOnly Property OddRow As New AppearanceObject
         Public ReadOnly Property RowSeparator As New AppearanceObject
         Public ReadOnly Property FooterPanel As New AppearanceObject
         Public ReadOnly Property Empty As New AppearanceObject
-        Public ReadOnly Property GroupPanel As New AppearanceObject
-        Public ReadOnly Property ViewCaption As New AppearanceObject
-        Public ReadOnly Property HorzLine As New AppearanceObject
-        Public ReadOnly Property VertLine As New AppearanceObject
     End Class
 
     Public Class RowIndicatorCustomDrawEventArgs
@@ -169,7 +122,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
-    Public Enum GridHitTest
+    Friend Enum GridHitTest
         None = 0
         Column = 1
         ColumnEdge = 2
@@ -181,7 +134,7 @@ Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
         ColumnPanel = 8
     End Enum
     ' What is under a point of the grid.
-    Public Class GridHitInfo
+    Friend Class GridHitInfo
         Public Property HitTest As GridHitTest
         Public Property RowHandle As Integer = GridControl.InvalidRowHandle
         Public Property Column As GridColumn
@@ -218,12 +171,5 @@ Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
         Public Property DisplayText As String = ""
         Public Property ImageIndex As Integer = -1
         Public Property Bounds As Rectangle
-    End Class
-End Namespace
-
-Namespace DevExpress.XtraGrid.Views.Base.ViewInfo
-    ' Kept for the Imports of the screens; the base hit info is the grid's.
-    Public Class BaseHitInfo
-        Inherits Grid.ViewInfo.GridHitInfo
     End Class
 End Namespace
