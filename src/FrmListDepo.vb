@@ -1,5 +1,3 @@
-Imports ObredexCommon
-
 ''' <summary>
 ''' The warehouse list (DEPO) to pick a warehouse card from, searched by code and name. Both
 ''' constructors open it as a picker; the caller reads Result(0).DepKod.

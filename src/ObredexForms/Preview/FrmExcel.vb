@@ -18,6 +18,8 @@ Namespace ObredexPreview
 
         Public Sub Open(ByVal path As String)
             Try
+                ' Callers build Windows paths ("\"); on other systems the exporter wrote the file under "/".
+                If IO.Path.DirectorySeparatorChar = "/"c Then path = path.Replace("\"c, "/"c)
                 XtraTabControl1.TabPages.Clear()
                 Text = "Excel Önizleme - " & IO.Path.GetFileName(path)
                 If IO.Path.GetExtension(path).ToLowerInvariant = ".csv" Then

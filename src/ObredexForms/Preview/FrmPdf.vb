@@ -19,6 +19,8 @@ Namespace ObredexPreview
 
         Public Sub Open(ByVal path As String)
             Try
+                ' Callers build Windows paths ("\"); on other systems the exporter wrote the file under "/".
+                If IO.Path.DirectorySeparatorChar = "/"c Then path = path.Replace("\"c, "/"c)
                 Dosya = path
                 Text = "PDF Önizleme - " & IO.Path.GetFileName(path)
                 ' Latin-1 keeps one character per byte, so the PDF's object syntax reads as text.

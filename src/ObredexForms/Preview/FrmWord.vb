@@ -17,6 +17,8 @@ Namespace ObredexPreview
 
         Public Sub Open(ByVal path As String)
             Try
+                ' Callers build Windows paths ("\"); on other systems the exporter wrote the file under "/".
+                If IO.Path.DirectorySeparatorChar = "/"c Then path = path.Replace("\"c, "/"c)
                 Text = "Word Önizleme - " & IO.Path.GetFileName(path)
                 Dim bas(4) As Byte
                 Using fs As New FileStream(path, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
