@@ -1,3 +1,4 @@
+' Stand-in for a PDF viewer (a renderer): shows the file's name and pages and hands the file to the system's viewer.
 Imports System.IO
 Imports System.Text
 Imports System.Text.RegularExpressions
