@@ -84,7 +84,7 @@ Public Class FrmListHizmet
                 Dim HizKod As String = GridViewHizList.GetFocusedRowCellValue("HIZKOD").ToString.Trim
                 Dim HizAdi As String = GridViewHizList.GetFocusedRowCellValue("HIZADI").ToString.Trim
                 Dim HizBirim As String = GridViewHizList.GetFocusedRowCellValue("HIZBIRIM").ToString.Trim
-                Dim HizBarkod As String = ""
+                Dim HizBarkod As String = GridViewHizList.GetFocusedRowCellValue("HIZBARKOD").ToString.Trim
                 
                 If FormDialog = True Then
                     ' Result is only appended to here. DialogResult OK ends the modal dialog, and

@@ -1,0 +1,148 @@
+Imports AllaRex
+Imports Xunit
+
+''' <summary>FrmHizmetKarti (service card, HIZMET) with its list FrmListHizmet and FrmKayitBilgi.</summary>
+Public Class HizmetKartiTests
+    Inherits EkranTesti
+
+    Public Sub New()
+        Temizle()
+    End Sub
+
+    Protected Overrides Sub Temizle()
+        Vt.Yap("DELETE FROM HIZMET WHERE HIZKOD LIKE 'ZQW1%'")
+        Vt.Yap("DELETE FROM MUHHESAP WHERE MUHKOD LIKE 'ZQW1%'")
+        Vt.Yap("DELETE FROM SIRKETLOG WHERE SIRLOGKYTKODU LIKE 'ZQW1%'")
+    End Sub
+
+    Private Shared Sub Hizmet(kod As String, ad As String)
+        Vt.Yap("INSERT INTO HIZMET (HIZKOD, HIZADI, HIZBARKOD, HIZMALMUHKOD, HIZYANMUHKOD, HIZGENISK5) VALUES (@p0, @p1, 'B1', 'ZQW1MAL', 'ZQW1YAN', 7)", kod, ad)
+    End Sub
+
+    Private Shared Sub Yaz(f As Form, ParamArray alanDeger() As String)
+        For i = 0 To alanDeger.Length - 1 Step 2
+            Ekran.Yaz(Uye(Of Control)(f, alanDeger(i)), alanDeger(i + 1))
+        Next
+    End Sub
+
+    ' Moves the focus to another editor (Ekran.Ayril stays inside a ButtonEdit: its next control is its own box).
+    Private Shared Sub Odakla(f As Form, ad As String)
+        Ekran.Yap(Sub() Uye(Of Control)(f, ad).Focus())
+    End Sub
+
+    Private Shared Function Metin(f As Form, ad As String) As String
+        Return Ekran.Al(Function() Uye(Of Control)(f, ad).Text)
+    End Function
+
+    Private Shared Sub Kaydet(f As Form, Optional dugme As String = "btnKaydet")
+        Ekran.Tikla(Uye(Of Object)(f, dugme))
+    End Sub
+
+    <Fact>
+    Public Sub YeniKartKaydedilirVeKodlaYenidenAcilir()
+        Dim f = Oturum.Ac("FrmHizmetKarti")
+        Yaz(f, "txthizkod", "ZQW1A", "txthizadi", "Danışmanlık", "txtbarkod", "869", "txtmaliyetmuhkod", "ZQW1MAL",
+            "txtyansitmamuhkod", "ZQW1YAN", "txtIskYuz5", "5", "txtIskYuz4", "4")
+        Ekran.Yap(Sub() Uye(Of DevExpress.XtraEditors.CalcEdit)(f, "txtFiyat").EditValue = 12.5D)
+        Ekran.Yap(Sub() Uye(Of DevExpress.XtraEditors.CalcEdit)(f, "txtKatsayi").EditValue = 4D)
+        Assert.Equal(50D, CDec(Ekran.Al(Function() Uye(Of DevExpress.XtraEditors.BaseEdit)(f, "txtTutar").EditValue)))
+        Kaydet(f)
+        Ekran.Cevapla("Yes")
+        Ekran.Cevapla("OK")
+        Dim r = Vt.Tablo("SELECT * FROM HIZMET WHERE HIZKOD='ZQW1A'").Rows(0)
+        Assert.Equal("Danışmanlık", r("HIZADI"))
+        Assert.Equal("ZQW1MAL", r("HIZMALMUHKOD"))
+        Assert.Equal(5D, CDec(r("HIZGENISK5")))
+        Assert.Equal(50D, CDec(r("HIZFIYTUTAR")))
+        Assert.Equal(1, Vt.Say("SIRKETLOG", "SIRLOGKYTKODU='ZQW1A' AND SIRLOGMODUL=41"))
+        Ekran.Kapat(f)
+
+        ' A new screen: the typed code of an existing card offers to open it.
+        f = Oturum.Ac("FrmHizmetKarti")
+        Yaz(f, "txthizkod", "ZQW1A")
+        Odakla(f, "txthizadi")
+        Assert.Contains("Hizmet Kartı Bulundu", Ekran.Cevapla("Yes"))
+        Assert.Equal("Danışmanlık", Metin(f, "txthizadi"))
+        Assert.Equal("ZQW1MAL", Metin(f, "txtmaliyetmuhkod"))
+        Assert.Equal("ZQW1YAN", Metin(f, "txtyansitmamuhkod"))
+        Assert.Equal("Eski Kart", Metin(f, "durum"))
+    End Sub
+
+    <Fact>
+    Public Sub KaydetUyarilari()
+        Hizmet("ZQW1B", "Var")
+        Vt.Yap("INSERT INTO MUHHESAP (MUHKOD, MUHADI) VALUES ('ZQW1 600', 'Üst'), ('ZQW1 600 01', 'Alt')")
+        Dim f = Oturum.Ac("FrmHizmetKarti")
+        Kaydet(f)
+        Assert.Contains("Lütfen Hizmet Kodu Belirtiniz", Ekran.Cevapla("OK"))
+        Yaz(f, "txthizkod", "ZQW1C")
+        Kaydet(f)
+        Assert.Contains("Lütfen Hizmet Adı Giriniz", Ekran.Cevapla("OK"))
+        Yaz(f, "txthizadi", "Yeni", "txtmuhkod", "ZQW1 999")
+        Kaydet(f)
+        Ekran.Cevapla("Yes")
+        Assert.Contains("ZQW1 999 Nolu Muhasebe Hesabı Tabloda Bulunamadı", Ekran.Cevapla("OK"))
+        Yaz(f, "txtmuhkod", "ZQW1 600")
+        Kaydet(f)
+        Ekran.Cevapla("Yes")
+        Assert.Contains("ZQW1 600 Nolu Muhasebe Hesabının Alt Seviyesi Mevcut", Ekran.Cevapla("OK"))
+        Yaz(f, "txtmuhkod", "ZQW1 600 01")
+        Kaydet(f, "btnKaydetYeni")
+        Ekran.Cevapla("Yes")
+        Ekran.Cevapla("OK")
+        Assert.Equal("ZQW1 600 01", Vt.Deger("SELECT HIZMUHKOD FROM HIZMET WHERE HIZKOD='ZQW1C'"))
+        Assert.Equal("", Metin(f, "txthizkod"))
+        ' The code typed last and saved with F2 (leaving the box would offer to open the card).
+        Yaz(f, "txthizadi", "İkinci", "txthizkod", "ZQW1B")
+        Kaydet(f)
+        Ekran.Cevapla("Yes")
+        Assert.Contains("Daha Önce Tanımlanmış", Ekran.Cevapla("OK"))
+        Assert.Equal("Var", Vt.Deger("SELECT HIZADI FROM HIZMET WHERE HIZKOD='ZQW1B'"))
+    End Sub
+
+    <Fact>
+    Public Sub ListedenSecilenKartAcilirDegistirilirVeSilinir()
+        Hizmet("ZQW1D", "Bakım Hizmeti")
+        Hizmet("ZQW1E", "Kurulum")
+        Dim f = Oturum.Ac("FrmHizmetKarti")
+        Ekran.Tikla(Uye(Of Object)(f, "btnList"))
+        Dim l = Ekran.FormBekle(Of FrmListHizmet)()
+        Ekran.Yaz(Uye(Of Control)(l, "txtara"), "ZQW1*Bakım")
+        Dim grid = Uye(Of DevExpress.XtraGrid.GridControl)(l, "GridControl1")
+        Assert.Equal(1, Ekran.Al(Function() Uye(Of DevExpress.XtraGrid.Views.Grid.GridView)(l, "GridViewHizList").DataRowCount))
+        Ekran.CiftTikla(grid)
+        Assert.Equal("ZQW1D", Metin(f, "txthizkod"))
+        Assert.Equal("B1", Ekran.Al(Function() l.Result(0).HizBarkod))
+
+        Yaz(f, "txthizadi", "Bakım Onarım")
+        Kaydet(f)
+        Ekran.Cevapla("Yes")
+        Ekran.Cevapla("OK")
+        Assert.Equal("Bakım Onarım", Vt.Deger("SELECT HIZADI FROM HIZMET WHERE HIZKOD='ZQW1D'"))
+        Assert.Equal(7D, CDec(Vt.Deger("SELECT HIZGENISK5 FROM HIZMET WHERE HIZKOD='ZQW1D'")))
+
+        Ekran.Tikla(Uye(Of Object)(f, "btnSonraki"))
+        Assert.Equal("ZQW1E", Metin(f, "txthizkod"))
+        Ekran.Tikla(Uye(Of Object)(f, "btnSil"))
+        Ekran.Cevapla("Yes")
+        Ekran.Cevapla("OK")
+        Assert.Equal(0, Vt.Say("HIZMET", "HIZKOD='ZQW1E'"))
+        Assert.Equal("Yeni Kart", Metin(f, "durum"))
+    End Sub
+
+    <Fact>
+    Public Sub KayitBilgisiKaydedenKullaniciyiGosterir()
+        Hizmet("ZQW1F", "Log")
+        Vt.Yap("INSERT INTO SIRKETLOG (SIRLOGMODUL, SIRLOGKONU, SIRLOGKYTTIPI, SIRLOGKYTKODU, SIRLOGKYTREFNO, SIRLOGILKTAR, SIRLOGILKKULKOD, SIRLOGSONTAR, SIRLOGSONKULKOD) VALUES (41, 1, 1, 'ZQW1F', 0, @p0, 'ADMIN', @p1, 'ZQYOK')",
+               New Date(2024, 3, 5, 10, 0, 0), New Date(2025, 1, 2, 11, 0, 0))
+        Dim f = Oturum.Ac("FrmHizmetKarti")
+        Ekran.Yap(Sub() CType(f, FrmHizmetKarti).eski_hizmet("ZQW1F"))
+        Ekran.Tikla(Uye(Of Object)(f, "btnKayitBilgi"))
+        Dim k = Ekran.FormBekle(Of FrmKayitBilgi)()
+        Assert.NotNull(k)
+        Assert.Equal("ADMIN", Metin(k, "txtOlusKulKod"))
+        Assert.Equal("Yönetici", Metin(k, "txtOlusKulAdi"))
+        Assert.Equal("ZQYOK", Metin(k, "txtGünKulKod"))
+        Assert.Equal(New Date(2024, 3, 5), CDate(Ekran.Al(Function() Uye(Of DevExpress.XtraEditors.BaseEdit)(k, "txtOlusTar").EditValue)).Date)
+    End Sub
+End Class
