@@ -29,7 +29,12 @@ Public Class FrmAnaMenu
         Dim kart = Grup("Kartlar")
         Ekle(kart, "Depo Kartı", "FrmDepoKarti", Function() New FrmDepoKarti)
         Ekle(kart, "Hizmet Kartı", "FrmHizmetKarti", Function() New FrmHizmetKarti)
-        Ekle(kart, "İşyeri Kartı", "FrmTanIsyeri", Function() New FrmTanIsyeri)
+        Ekle(kart, "İşyeri Kartı", "FrmTanIsyeri", Function()
+                                                       ' a blank new card, as FrmListIsyeri's "Yeni" opens it (yenisube sets "Yeni Kart")
+                                                       Dim frm As New FrmTanIsyeri
+                                                       frm.yenisube()
+                                                       Return frm
+                                                   End Function)
         Ekle(kart, "Taşıyıcı Kartı", "FrmTanimTasiyici", Function() New FrmTanimTasiyici)
         Ekle(kart, "İşletme Bilgileri", "FrmIsletmeBilgileri", Function() New FrmIsletmeBilgileri)
 
