@@ -13,6 +13,10 @@ Public Class HizmetKartiTests
         Vt.Yap("DELETE FROM HIZMET WHERE HIZKOD LIKE 'ZQW1%'")
         Vt.Yap("DELETE FROM MUHHESAP WHERE MUHKOD LIKE 'ZQW1%'")
         Vt.Yap("DELETE FROM SIRKETLOG WHERE SIRLOGKYTKODU LIKE 'ZQW1%'")
+        Vt.Yap("DELETE FROM OZELKOD WHERE OZKODKODU LIKE 'ZQW1%'")
+        Vt.Yap("DELETE FROM STKBIRIM WHERE STKBIRIMKOD LIKE 'ZQW1%'")
+        Vt.Yap("DELETE FROM ERPMASTER..DOVTAN WHERE DOVTANKOD LIKE 'ZQW1%'")
+        Vt.Yap("DELETE FROM ERPMASTER..DOVTUR WHERE DOVTURKOD LIKE 'ZQW1%'")
     End Sub
 
     Private Shared Sub Hizmet(kod As String, ad As String)
@@ -128,6 +132,44 @@ Public Class HizmetKartiTests
         Ekran.Cevapla("OK")
         Assert.Equal(0, Vt.Say("HIZMET", "HIZKOD='ZQW1E'"))
         Assert.Equal("Yeni Kart", Metin(f, "durum"))
+    End Sub
+
+    ' Presses an editor's button; the pick-list it opens gets the search text and a double-click.
+    Private Shared Sub Sec(f As Form, alan As String, dugme As Integer, ara As String)
+        Dim be = Uye(Of DevExpress.XtraEditors.ButtonEdit)(f, alan)
+        Ekran.Yap(Sub() be.PerformClick(be.Properties.Buttons(dugme)))
+        Dim l = Ekran.ModalBekle()
+        Ekran.Yaz(Uye(Of Control)(l, "txtAra"), ara)
+        Ekran.CiftTikla(Uye(Of Control)(l, "GridControl1"))
+    End Sub
+
+    <Fact>
+    Public Sub SecimListeleriKartaYazar()
+        Vt.Yap("INSERT INTO MUHHESAP (MUHKOD, MUHADI) VALUES ('ZQW1 770', 'Gider')")
+        Vt.Yap("INSERT INTO OZELKOD (OZKODMODUL, OZKODKONU, OZKODKODU, OZKODACIKLAMA) VALUES (41, 2, 'ZQW1OZ2', 'İki'), (41, 3, 'ZQW1OZ3', 'Üç')")
+        Vt.Yap("INSERT INTO STKBIRIM (STKBIRIMKOD, STKBIRIMAD) VALUES ('ZQW1SA', 'Saat')")
+        Vt.Yap("INSERT INTO ERPMASTER..DOVTAN (DOVTANSNO, DOVTANKOD, DOVTANADI) VALUES (901, 'ZQW1D', 'Deneme Doları')")
+        Vt.Yap("INSERT INTO ERPMASTER..DOVTUR (DOVTURSNO, DOVTURKOD, DOVTURADI) VALUES (901, 'ZQW1T', 'Deneme Kuru')")
+        Dim f = Oturum.Ac("FrmHizmetKarti")
+        Sec(f, "txtyansitmamuhkod", 0, "ZQW1 7")
+        Sec(f, "txtozkod2", 0, "ZQW1")
+        Sec(f, "txtbirim", 0, "ZQW1")
+        Sec(f, "txtDovKod", 0, "ZQW1")
+        Sec(f, "txtDovTur", 0, "ZQW1")
+        Assert.Equal("ZQW1 770", Metin(f, "txtyansitmamuhkod"))
+        Assert.Equal("ZQW1OZ2", Metin(f, "txtozkod2"))
+        Assert.Equal("ZQW1SA", Metin(f, "txtbirim"))
+        Assert.Equal("ZQW1D", Metin(f, "txtDovKod"))
+        Assert.Equal("ZQW1T", Metin(f, "txtDovTur"))
+    End Sub
+
+    <Fact>
+    Public Sub KodunIkinciDugmesiSonGirilenKoduYazar()
+        Vt.Yap("INSERT INTO SIRKETLOG (SIRLOGMODUL, SIRLOGKONU, SIRLOGKYTTIPI, SIRLOGKYTKODU, SIRLOGKYTREFNO, SIRLOGILKTAR, SIRLOGSONTAR) VALUES (41, 1, 1, 'ZQW1SON', 0, @p0, @p0)", New Date(2099, 1, 1))
+        Dim f = Oturum.Ac("FrmHizmetKarti")
+        Dim be = Uye(Of DevExpress.XtraEditors.ButtonEdit)(f, "txthizkod")
+        Ekran.Yap(Sub() be.PerformClick(be.Properties.Buttons(1)))
+        Assert.Equal("ZQW1SON", Metin(f, "txthizkod"))
     End Sub
 
     <Fact>
