@@ -81,6 +81,19 @@ Public Class IsyeriTests
     End Sub
 
     <Fact>
+    Public Sub YeniKartDegisiklikVarkenSorar()
+        Dim f = Oturum.Ac("FrmTanIsyeri")
+        Yaz(f, "txtIsyeriKodu", "ZQW1F", "txtIsyeriUnvani", "Yarım")
+        Ekran.Tikla(Uye(Of Object)(f, "btnYeni"))
+        Assert.Contains("Kaydedilmemiş", Ekran.Cevapla("No"))
+        Assert.Equal("Yarım", Metin(f, "txtIsyeriUnvani"))
+        Ekran.Tikla(Uye(Of Object)(f, "btnYeni"))
+        Ekran.Cevapla("Yes")
+        Assert.Equal("", Metin(f, "txtIsyeriUnvani"))
+        Assert.Equal("", Metin(f, "txtIsyeriKodu"))
+    End Sub
+
+    <Fact>
     Public Sub ListedenAcilanIsyeriSilinir()
         Isyeri("ZQW1E", "Silinecek")
         Dim l = Oturum.Ac("FrmListIsyeri")
