@@ -1,0 +1,108 @@
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
+
+''' <summary>The exchange-rate screens: rate entry (FrmTanDovKur), today's feed, history and the rate-type list.</summary>
+Public Class DovizTests
+    Inherits EkranTesti
+
+    ' A day of the tests' own: FrmTanDovKur's save replaces every rate of the date shown.
+    Shared ReadOnly Gun As New Date(2001, 2, 3)
+
+    Public Sub New()
+        Temizle()
+        Vt.Yap("INSERT INTO ERPMASTER..DOVTAN(DOVTANSNO,DOVTANKOD,DOVTANADI,DOVTANCARPAN,DOVTANBOLEN,DOVTANESLKOD) VALUES(901,'ZQ1','ZQ Doları',1,1,'ZQA')")
+        Vt.Yap("INSERT INTO ERPMASTER..DOVTAN(DOVTANSNO,DOVTANKOD,DOVTANADI,DOVTANCARPAN,DOVTANBOLEN,DOVTANESLKOD) VALUES(902,'ZQ2','ZQ Avrosu',1,1,'ZQB')")
+    End Sub
+
+    Protected Overrides Sub Temizle()
+        Vt.Yap("DELETE FROM ERPMASTER..DOVTAN WHERE DOVTANKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM ERPMASTER..DOVHAR WHERE DOVHARKOD LIKE 'ZQ%' OR DOVHARTAR<'20020101'")
+        Vt.Yap("DELETE FROM ERPMASTER..DOVTUR WHERE DOVTURKOD LIKE 'ZQ%'")
+    End Sub
+
+    ''' <summary>A feed file in the central bank's layout: ZQA, ZQB, then filler currencies up to 20.</summary>
+    Friend Shared Function FeedDosyasi() As String
+        Dim sb As New Text.StringBuilder("<?xml version=""1.0"" encoding=""UTF-8""?><Tarih_Date Tarih=""03.02.2001"" Date=""02/03/2001"">")
+        For i = 0 To 19
+            Dim kod = If(i = 0, "ZQA", If(i = 1, "ZQB", "Z" & Chr(65 + i \ 10) & Chr(65 + i Mod 10)))
+            sb.AppendFormat("<Currency CrossOrder=""{0}"" Kod=""{1}"" CurrencyCode=""{1}""><Unit>1</Unit><Isim>{1} PARA</Isim><CurrencyName>{1}</CurrencyName>" &
+                            "<ForexBuying>{2}.1234</ForexBuying><ForexSelling>{2}.5678</ForexSelling><BanknoteBuying>{2}.1</BanknoteBuying><BanknoteSelling>{2}.9</BanknoteSelling></Currency>", i, kod, 30 + i)
+        Next
+        sb.Append("</Tarih_Date>")
+        Dim yol = IO.Path.Combine(IO.Path.GetTempPath(), "zq_today.xml")
+        IO.File.WriteAllText(yol, sb.ToString())
+        Return yol
+    End Function
+
+    ''' <summary>Types a value into a grid cell through the cell's editor, as a user does, and leaves the row.</summary>
+    Friend Shared Sub HucreYaz(view As GridView, satir As Integer, alan As String, deger As String)
+        Ekran.Calistir(Sub()
+                           view.FocusedRowHandle = satir
+                           view.FocusedColumn = view.Columns(alan)
+                           view.ShowEditor()
+                       End Sub)
+        Ekran.Yaz(Ekran.Al(Function() view.ActiveEditor), deger)
+        Ekran.Yap(Sub() view.FocusedRowHandle = If(satir = 0, 1, 0))
+    End Sub
+
+    Private Shared Function Satir(view As GridView, alan As String, deger As String) As Integer
+        Return Ekran.Al(Function()
+                            For i = 0 To view.DataRowCount - 1
+                                If view.GetRowCellValue(i, alan).ToString = deger Then Return i
+                            Next
+                            Return -1
+                        End Function)
+    End Function
+
+    Private Shared Function Kur(tur As String, Optional kod As String = "ZQA") As Object
+        Return Vt.Deger("SELECT DOVHARTUT FROM ERPMASTER..DOVHAR WHERE DOVHARKOD=@p0 AND DOVHARTUR=@p1 AND DOVHARTAR=@p2", kod, tur, Gun)
+    End Function
+
+    Private Function KurEkrani() As Form
+        Dim f = Oturum.Ac("FrmTanDovKur")
+        Ekran.Yap(Sub() Uye(Of DevExpress.XtraEditors.DateEdit)(f, "txtTarih").EditValue = Gun)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub KurGirisiKaydedilirVeYenidenAcilincaGorunur()
+        Dim f = KurEkrani()
+        Dim view = Uye(Of GridView)(f, "GridViewDovKur")
+        HucreYaz(view, Satir(view, "DOVTANESLKOD", "ZQA"), "MBNKALS", "12.5")
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
+        Assert.Equal(12.5D, CDec(Kur("MBNKALS")))
+        Assert.Equal(0D, CDec(Kur("MBNKSAT", "ZQB")))
+        Ekran.Kapat(f)
+        Dim f2 = KurEkrani()
+        Dim v2 = Uye(Of GridView)(f2, "GridViewDovKur")
+        Assert.Equal(12.5D, Ekran.Al(Function() CDec(v2.GetRowCellValue(Satir(v2, "DOVTANESLKOD", "ZQA"), "MBNKALS"))))
+    End Sub
+
+    <Fact>
+    Public Sub GuncelleKurlariKaynaktanDoldurur()
+        ObredexCommon.Obredex.Views.DovizKurlari.Adres = FeedDosyasi()
+        Dim f = KurEkrani()
+        Ekran.Tikla(Uye(Of Object)(f, "btnGuncelle"))
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
+        Ekran.Cevapla("OK")
+        Assert.Equal(30.1234D, CDec(Kur("MBNKALS")))
+        Assert.Equal(31.9D, CDec(Kur("MBNKESAT", "ZQB")))
+    End Sub
+
+    <Fact>
+    Public Sub OncekiVeSonrakiKayitliTariheGider()
+        For Each g In {New Date(2001, 1, 10), New Date(2001, 1, 20)}
+            Vt.Yap("INSERT INTO ERPMASTER..DOVHAR(DOVHARTAR,DOVHARKOD,DOVHARTUR,DOVHARTUT) VALUES(@p0,'ZQA','MBNKALS',@p1)", g, g.Day)
+        Next
+        Dim f = KurEkrani()
+        Dim tarih = Uye(Of DevExpress.XtraEditors.DateEdit)(f, "txtTarih")
+        Ekran.Tikla(Uye(Of Object)(f, "btnOnceki"))
+        Assert.Equal(New Date(2001, 1, 20), Ekran.Al(Function() CDate(tarih.EditValue)).Date)
+        Dim view = Uye(Of GridView)(f, "GridViewDovKur")
+        Assert.Equal(20D, Ekran.Al(Function() CDec(view.GetRowCellValue(Satir(view, "DOVTANESLKOD", "ZQA"), "MBNKALS"))))
+        Ekran.Tikla(Uye(Of Object)(f, "btnOnceki"))
+        Ekran.Tikla(Uye(Of Object)(f, "btnSonraki"))
+        Assert.Equal(New Date(2001, 1, 20), Ekran.Al(Function() CDate(tarih.EditValue)).Date)
+    End Sub
+End Class
