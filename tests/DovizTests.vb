@@ -105,4 +105,49 @@ Public Class DovizTests
         Ekran.Tikla(Uye(Of Object)(f, "btnSonraki"))
         Assert.Equal(New Date(2001, 1, 20), Ekran.Al(Function() CDate(tarih.EditValue)).Date)
     End Sub
+    ''' <summary>Points the setting DovizKurlariAdres (application-scoped, read-only in code) at a file, as the config file would.</summary>
+    Friend Shared Sub FeedAyari(yol As String)
+        Dim ayarlar = CType(GetType(AllaRex.FrmListDovizKurlari).Assembly.GetType("AllaRex.My.MySettings").GetProperty("Default",
+            Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), Configuration.ApplicationSettingsBase)
+        ayarlar("DovizKurlariAdres") = yol
+    End Sub
+
+    <Fact>
+    Public Sub GunlukKurlarAyardakiKaynaktanListelenir()
+        FeedAyari(FeedDosyasi())
+        Dim f = Oturum.Ac("FrmListDovizKurlari")
+        Dim view = Uye(Of GridView)(f, "GridViewDovKurList")
+        Assert.Equal(19, Ekran.Al(Function() view.DataRowCount))
+        Dim i = Satir(view, "Kisaltma", "ZQB")
+        Assert.Equal("31,5678", Ekran.Al(Function() view.GetRowCellValue(i, "Satis").ToString))
+        Assert.Equal("31,1", Ekran.Al(Function() view.GetRowCellValue(i, "Efektif Alis").ToString))
+    End Sub
+
+    <Fact>
+    Public Sub KurGecmisiSecilenGununKurunuSecer()
+        Vt.Yap("INSERT INTO ERPMASTER..DOVHAR(DOVHARTAR,DOVHARKOD,DOVHARTUR,DOVHARTUT) VALUES(@p0,'ZQA','MBNKSAT',33.25)", Gun)
+        Dim f = CType(Oturum.Ac("FrmListDovKurGecmis"), AllaRex.FrmListDovKurGecmis)
+        Ekran.Yap(Sub() Uye(Of Object)(f, "DateNavigator1").EditValue = Gun)
+        Dim view = Uye(Of GridView)(f, "GridViewDovGecmis")
+        Assert.Equal(1, Ekran.Al(Function() view.DataRowCount))
+        Ekran.CiftTikla(Uye(Of Control)(f, "GridControl1"))
+        Dim r = Ekran.Al(Function() f.Result(0))
+        Assert.Equal({"ZQA", "MBNKSAT"}, {r.DovKod, r.DovTur})
+        Assert.Equal(33.25D, r.DovKur)
+        Assert.Equal(Gun, r.DovTar)
+    End Sub
+
+    <Fact>
+    Public Sub DovizTurListesiAranirVeSecilenKartaGelir()
+        Vt.Yap("INSERT INTO ERPMASTER..DOVTUR(DOVTURSNO,DOVTURKOD,DOVTURADI) VALUES(901,'ZQT1','ZQ Alış'),(902,'ZQT2','ZQ Satış')")
+        Dim kart = Oturum.Ac("FrmHizmetKarti")
+        Dim dovTur = Uye(Of DevExpress.XtraEditors.ButtonEdit)(kart, "txtDovTur")
+        Ekran.Yap(Sub() dovTur.PerformClick(dovTur.Properties.Buttons(0)))
+        Dim liste = Ekran.FormBekle(Of AllaRex.FrmListDovizTur)()
+        Ekran.Yaz(Uye(Of Control)(liste, "txtAra"), "ZQ*Sat")
+        Dim view = Uye(Of GridView)(liste, "GridViewDovTur")
+        Assert.Equal(1, Ekran.Al(Function() view.DataRowCount))
+        Ekran.Tus(Uye(Of Control)(liste, "GridControl1"), Keys.Enter)
+        Assert.Equal("ZQT2", Ekran.Al(Function() dovTur.Text))
+    End Sub
 End Class
