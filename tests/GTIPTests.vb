@@ -1,0 +1,98 @@
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
+
+''' <summary>FrmTanGTIP: the customs tariff code grid (the screen rewrites the whole TGTIPKOD table).</summary>
+Public Class GTIPTests
+    Inherits EkranTesti
+
+    Public Sub New()
+        Temizle()
+    End Sub
+
+    Protected Overrides Sub Temizle()
+        Vt.Yap("DELETE FROM ERPMASTER..TGTIPKOD WHERE GTIPKODU LIKE 'ZQ%' OR GTIPKODU=''")
+    End Sub
+
+    Private Shared Sub Kaydet(f As Form)
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
+        Assert.Equal("Kayıt yapılacaktır. Onaylıyor musunuz?", Ekran.Cevapla("Yes"))
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
+    End Sub
+
+    <Fact>
+    Public Sub EklenenSatirKaydedilirVeYenidenAcilincaGorunur()
+        Dim f = Oturum.Ac("FrmTanGTIP")
+        Dim view = Uye(Of GridView)(f, "GridViewGTIPTanim")
+        Ekran.Tikla(Uye(Of Object)(f, "btnSatirEkle"))
+        Dim i = Ekran.Al(Function() view.FocusedRowHandle)
+        DovizTests.HucreYaz(view, i, "GTIPKODU", "ZQ8471")
+        DovizTests.HucreYaz(view, i, "GTIPMALGRUPTANIM", "ZQ Bilgisayarlar")
+        DovizTests.HucreYaz(view, i, "BIRIM", "ADET")
+        Kaydet(f)
+        Dim dt = Vt.Tablo("SELECT GTIPMALGRUPTANIM, BIRIM FROM ERPMASTER..TGTIPKOD WHERE GTIPKODU='ZQ8471'")
+        Assert.Equal({"ZQ Bilgisayarlar", "ADET"}, dt.Rows(0).ItemArray.Select(Function(x) x.ToString))
+        Ekran.Kapat(f)
+        Dim f2 = Oturum.Ac("FrmTanGTIP")
+        Dim v2 = Uye(Of GridView)(f2, "GridViewGTIPTanim")
+        Assert.Contains("ZQ8471", Ekran.Al(Function() Enumerable.Range(0, v2.DataRowCount).Select(Function(r) v2.GetRowCellValue(r, "GTIPKODU").ToString).ToList()))
+    End Sub
+
+    <Fact>
+    Public Sub SilinenSatirKaydedilinceTablodanKalkar()
+        Vt.Yap("INSERT INTO ERPMASTER..TGTIPKOD(GTIPKODU,GTIPMALGRUPTANIM,BIRIM) VALUES('ZQ0101','ZQ Atlar','ADET'),('ZQ0102','ZQ Eşekler','ADET')")
+        Dim f = Oturum.Ac("FrmTanGTIP")
+        Dim view = Uye(Of GridView)(f, "GridViewGTIPTanim")
+        Ekran.Yap(Sub()
+                      For r = 0 To view.DataRowCount - 1
+                          If view.GetRowCellValue(r, "GTIPKODU").ToString = "ZQ0101" Then view.FocusedRowHandle = r
+                      Next
+                  End Sub)
+        Ekran.Tikla(Uye(Of Object)(f, "btnSatirSil"))
+        Kaydet(f)
+        Assert.Equal(0, Vt.Say("ERPMASTER..TGTIPKOD", "GTIPKODU='ZQ0101'"))
+        Assert.Equal(1, Vt.Say("ERPMASTER..TGTIPKOD", "GTIPKODU='ZQ0102'"))
+    End Sub
+
+    ''' <summary>Answers an open-file dialog (Mono's FileDialog form) with a path: types the name and presses Open.</summary>
+    Friend Shared Sub DosyaSec(yol As String, haric As Form)
+        Dim d = Ekran.ModalBekle(10, {haric})
+        Assert.NotNull(d)
+        Ekran.Calistir(Sub()
+                           Dim kutu = Ekran.TumKontroller(d).OfType(Of ComboBox)().First(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                           kutu.Text = yol
+                       End Sub)
+        Ekran.DugmeyeBas(d, "Open")
+        Ekran.Bekle()
+    End Sub
+
+    ''' <summary>An .xlsx of the given rows (the first is the header).</summary>
+    Friend Shared Function Xlsx(ParamArray satirlar()() As String) As String
+        Dim yol = IO.Path.Combine(IO.Path.GetTempPath(), "zq_import_" & Guid.NewGuid.ToString("N") & ".xlsx")
+        Dim wb As New NPOI.XSSF.UserModel.XSSFWorkbook
+        Dim sh = wb.CreateSheet("Sayfa1")
+        For r = 0 To satirlar.Length - 1
+            Dim row = sh.CreateRow(r)
+            For c = 0 To satirlar(r).Length - 1
+                row.CreateCell(c).SetCellValue(satirlar(r)(c))
+            Next
+        Next
+        Using fs As New IO.FileStream(yol, IO.FileMode.Create)
+            wb.Write(fs)
+        End Using
+        Return yol
+    End Function
+
+    <Fact>
+    Public Sub DisardanAlExceldekiSatirlariGrideAktarir()
+        Dim dosya = Xlsx({"GTIPKODU", "GTIPMALGRUPTANIM", "BIRIM"}, {"ZQ9001", "ZQ Oyuncak", "ADET"}, {"ZQ9002", "ZQ Kalem", "KG"})
+        Dim f = Oturum.Ac("FrmTanGTIP")
+        Ekran.Tikla(Uye(Of Object)(f, "btnDisardanAl"))
+        Dim imp = Ekran.FormBekle(Of AllaRex.FrmImports)()
+        Ekran.Tikla(Uye(Of Object)(imp, "SimpleButton1"))
+        DosyaSec(dosya, imp)
+        Ekran.Tikla(Uye(Of Object)(imp, "SimpleButton2"))
+        Kaydet(f)
+        Assert.Equal("ZQ Kalem", Vt.Deger("SELECT GTIPMALGRUPTANIM FROM ERPMASTER..TGTIPKOD WHERE GTIPKODU='ZQ9002' AND BIRIM='KG'"))
+        Assert.Equal(1, Vt.Say("ERPMASTER..TGTIPKOD", "GTIPKODU='ZQ9001'"))
+    End Sub
+End Class
