@@ -243,7 +243,7 @@ Public Class FrmTopluKodDegisiklik
             Dim tran As SqlTransaction = Baglan.BeginTransaction()
             komut.Transaction = tran
             Try
-                For i = 0 To GridViewTopluKodDegisimi.RowCount - 1
+                For i = 0 To GridViewTopluKodDegisimi.DataRowCount - 1
                     Dim OQuery As New Querys
                     Dim EskiKod As String = GridViewTopluKodDegisimi.GetRowCellValue(i, "ESKIKOD").ToString.Trim
                     Dim EskiAd As String = GridViewTopluKodDegisimi.GetRowCellValue(i, "ESKIAD").ToString.Trim
@@ -356,6 +356,9 @@ Public Class FrmTopluKodDegisiklik
                 Catch ex2 As Exception
                 End Try
                 Msg.Hata(ex)
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Finally
+                ' A check that stops the save leaves the transaction open: closing rolls it back.
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
             End Try
         Catch ex As Exception

@@ -1,0 +1,62 @@
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
+
+''' <summary>FrmTopluKodDegisiklik: bulk code change through Querys' scripts, its checks, and its import.</summary>
+Public Class TopluKodTests
+    Inherits EkranTesti
+
+    Public Sub New()
+        Temizle()
+        Vt.Yap("INSERT INTO STKKART(STKKOD,STKCINSI) VALUES('ZQSTK1','ZQ Vida'),('ZQSTK2','ZQ Somun'),('ZQSTK3','ZQ Pul')")
+        Vt.Yap("INSERT INTO STKFIYAT(STKFIYSTKKOD,STKFIYNO,STKFIYTUTAR) VALUES('ZQSTK1','1',5)")
+    End Sub
+
+    Protected Overrides Sub Temizle()
+        Vt.Yap("DELETE FROM STKKART WHERE STKKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM STKFIYAT WHERE STKFIYSTKKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM ERPMASTER..TKODLOG WHERE ESKIKOD LIKE 'ZQ%'")
+    End Sub
+
+    Private Shared Function Kaydet(f As Form) As String
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
+        Assert.Equal("Kayıt yapılacaktır. Onaylıyor musunuz?", Ekran.Cevapla("Yes"))
+        Return Ekran.Cevapla("OK")
+    End Function
+
+    <Fact>
+    Public Sub StokKoduDegisirVeKayitlanir()
+        Dim f = Oturum.Ac("FrmTopluKodDegisiklik_Stok")
+        Dim view = Uye(Of GridView)(f, "GridViewTopluKodDegisimi")
+        DovizTests.HucreYaz(view, 0, "ESKIKOD", "ZQSTK1")
+        Assert.Equal("ZQ Vida", Ekran.Al(Function() view.GetRowCellValue(0, "ESKIAD").ToString))
+        DovizTests.HucreYaz(view, 0, "YENIKOD", "ZQSTK9")
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Kaydet(f))
+        Assert.Equal("ZQ Vida", Vt.Deger("SELECT STKCINSI FROM STKKART WHERE STKKOD='ZQSTK9'"))
+        Assert.Equal(0, Vt.Say("STKKART", "STKKOD='ZQSTK1'"))
+        Assert.Equal(1, Vt.Say("STKFIYAT", "STKFIYSTKKOD='ZQSTK9'"))
+        Assert.Equal("ZQSTK9|ADMIN|SIRKET01", String.Join("|", Vt.Tablo("SELECT YENIKOD,DUZENLEYEN,SIRKETNAME FROM ERPMASTER..TKODLOG WHERE ESKIKOD='ZQSTK1'").Rows(0).ItemArray))
+    End Sub
+
+    ''' <summary>Each check of the save stops it with its message and leaves the codes as they were.</summary>
+    <Theory>
+    <InlineData("ZQSTK1", "ZQSTK7", "ZQSTK1", "ZQSTK8", "Girmiş Olduğunuz Eski Kod Tekrar Ediyor ...")>
+    <InlineData("ZQSTK1", "ZQSTK7", "ZQSTK2", "ZQSTK7", "Girmiş Olduğunuz Yeni Kod Tekrar Ediyor ...")>
+    <InlineData("ZQSTK1", "", "", "", "Lütfen Yeni Stok Kodu Alanını Doldurunuz ...")>
+    <InlineData("", "ZQSTK7", "", "", "Lütfen Eski Stok Kodu Alanını Doldurunuz ...")>
+    <InlineData("ZQSTK1", "ZQSTK2", "", "", "Yeni Stok Kodu Stok Listesinde Bulunmaktadır. Lütfen Başka Stok Kodu Deneyiniz ...")>
+    <InlineData("ZQSTK2", "ZQSTK7", "ZQYOK", "ZQSTK8", "Eski Stok Kodu Stok Listesinde Bulunmamaktadır. Lütfen Başka Stok Kodu Deneyiniz ...")>
+    Public Sub HataliSatirKaydiDurdurur(eski1 As String, yeni1 As String, eski2 As String, yeni2 As String, mesaj As String)
+        Dim f = Oturum.Ac("FrmTopluKodDegisiklik_Stok")
+        Dim view = Uye(Of GridView)(f, "GridViewTopluKodDegisimi")
+        ' set as the clipboard paste does: the typed code's lookup is not what is checked here
+        Ekran.Yap(Sub()
+                      f.GetType().GetField("YanBekle").SetValue(f, True)
+                      view.SetRowCellValue(0, "ESKIKOD", eski1) : view.SetRowCellValue(0, "YENIKOD", yeni1)
+                      view.SetRowCellValue(1, "ESKIKOD", eski2) : view.SetRowCellValue(1, "YENIKOD", yeni2)
+                      f.GetType().GetField("YanBekle").SetValue(f, False)
+                  End Sub)
+        Assert.Equal(mesaj, Kaydet(f))
+        Assert.Equal(3, Vt.Say("STKKART", "STKKOD IN ('ZQSTK1','ZQSTK2','ZQSTK3')"))
+        Assert.Equal(0, Vt.Say("ERPMASTER..TKODLOG", "ESKIKOD LIKE 'ZQ%'"))
+    End Sub
+End Class
