@@ -12,9 +12,9 @@ Public Class TopluKodTests
     End Sub
 
     Protected Overrides Sub Temizle()
-        Vt.Yap("DELETE FROM STKKART WHERE STKKOD LIKE 'ZQ%'")
-        Vt.Yap("DELETE FROM STKFIYAT WHERE STKFIYSTKKOD LIKE 'ZQ%'")
-        Vt.Yap("DELETE FROM ERPMASTER..TKODLOG WHERE ESKIKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM STKKART WHERE STKKOD LIKE 'ZQW4%'")
+        Vt.Yap("DELETE FROM STKFIYAT WHERE STKFIYSTKKOD LIKE 'ZQW4%'")
+        Vt.Yap("DELETE FROM ERPMASTER..TKODLOG WHERE ESKIKOD LIKE 'ZQW4%'")
     End Sub
 
     Private Shared Function Kaydet(f As Form) As String
@@ -35,6 +35,46 @@ Public Class TopluKodTests
         Assert.Equal(0, Vt.Say("STKKART", "STKKOD='ZQSTK1'"))
         Assert.Equal(1, Vt.Say("STKFIYAT", "STKFIYSTKKOD='ZQSTK9'"))
         Assert.Equal("ZQSTK9|ADMIN|SIRKET01", String.Join("|", Vt.Tablo("SELECT YENIKOD,DUZENLEYEN,SIRKETNAME FROM ERPMASTER..TKODLOG WHERE ESKIKOD='ZQSTK1'").Rows(0).ItemArray))
+    End Sub
+
+    ''' <summary>The other modules' scripts (Querys), each through its own screen.</summary>
+    <Theory>
+    <InlineData("Cari", "CARKART", "CARKOD", "CARUNVAN")>
+    <InlineData("Hizmet", "HIZMET", "HIZKOD", "HIZADI")>
+    <InlineData("Banka", "BANKHESAP", "BANHESKOD", "BANHESADI")>
+    <InlineData("Kasa", "KASAKART", "KASKOD", "KASADI")>
+    Public Sub ModulKoduDegisir(modul As String, tablo As String, kod As String, ad As String)
+        Vt.Yap("DELETE FROM " & tablo & " WHERE " & kod & " LIKE 'ZQW4%'")
+        Vt.Yap("INSERT INTO " & tablo & "(" & kod & "," & ad & ") VALUES('ZQW4M1','ZQ Modül Kartı')")
+        Try
+            Dim f = Oturum.Ac("FrmTopluKodDegisiklik_" & modul)
+            Dim view = Uye(Of GridView)(f, "GridViewTopluKodDegisimi")
+            DovizTests.HucreYaz(view, 0, "ESKIKOD", "ZQW4M1")
+            DovizTests.HucreYaz(view, 0, "YENIKOD", "ZQW4M9")
+            Assert.Equal("Kayıt başarıyla kaydedildi.", Kaydet(f))
+            Assert.Equal("ZQ Modül Kartı", Vt.Deger("SELECT " & ad & " FROM " & tablo & " WHERE " & kod & "='ZQW4M9'"))
+            Assert.Equal("ZQ Modül Kartı", Vt.Deger("SELECT ESKIAD FROM ERPMASTER..TKODLOG WHERE ESKIKOD='ZQW4M1' AND YENIKOD='ZQW4M9'"))
+        Finally
+            Vt.Yap("DELETE FROM " & tablo & " WHERE " & kod & " LIKE 'ZQW4%'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BirdenCokEslesenKodListedenSecilir()
+        Dim f = Oturum.Ac("FrmTopluKodDegisiklik_Stok")
+        Dim view = Uye(Of GridView)(f, "GridViewTopluKodDegisimi")
+        Ekran.Calistir(Sub()
+                           view.FocusedRowHandle = 0
+                           view.FocusedColumn = view.Columns("ESKIKOD")
+                           view.ShowEditor()
+                       End Sub)
+        Ekran.Yaz(Ekran.Al(Function() view.ActiveEditor), "ZQSTK")
+        Ekran.Yap(Sub() view.PostEditor())
+        Dim liste = Ekran.FormBekle(Of ObredexStokForms.FrmListStk)()
+        Assert.Equal(3, Ekran.Al(Function() Uye(Of GridView)(liste, "GridView1").DataRowCount))
+        Ekran.Yap(Sub() Uye(Of GridView)(liste, "GridView1").FocusedRowHandle = 1)
+        Ekran.CiftTikla(Uye(Of Control)(liste, "GridControl1"))
+        Assert.Equal("ZQSTK2|ZQ Somun", Ekran.Al(Function() view.GetRowCellValue(0, "ESKIKOD").ToString & "|" & view.GetRowCellValue(0, "ESKIAD").ToString))
     End Sub
 
     ''' <summary>Each check of the save stops it with its message and leaves the codes as they were.</summary>
