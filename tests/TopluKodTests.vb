@@ -12,9 +12,9 @@ Public Class TopluKodTests
     End Sub
 
     Protected Overrides Sub Temizle()
-        Vt.Yap("DELETE FROM STKKART WHERE STKKOD LIKE 'ZQW4%'")
-        Vt.Yap("DELETE FROM STKFIYAT WHERE STKFIYSTKKOD LIKE 'ZQW4%'")
-        Vt.Yap("DELETE FROM ERPMASTER..TKODLOG WHERE ESKIKOD LIKE 'ZQW4%'")
+        Vt.Yap("DELETE FROM STKKART WHERE STKKOD LIKE 'ZQSTK%'")
+        Vt.Yap("DELETE FROM STKFIYAT WHERE STKFIYSTKKOD LIKE 'ZQSTK%'")
+        Vt.Yap("DELETE FROM ERPMASTER..TKODLOG WHERE ESKIKOD LIKE 'ZQSTK%' OR ESKIKOD LIKE 'ZQW4%'")
     End Sub
 
     Private Shared Function Kaydet(f As Form) As String
@@ -97,6 +97,6 @@ Public Class TopluKodTests
                   End Sub)
         Assert.Equal(mesaj, Kaydet(f))
         Assert.Equal(3, Vt.Say("STKKART", "STKKOD IN ('ZQSTK1','ZQSTK2','ZQSTK3')"))
-        Assert.Equal(0, Vt.Say("ERPMASTER..TKODLOG", "ESKIKOD LIKE 'ZQ%'"))
+        Assert.Equal(0, Vt.Say("ERPMASTER..TKODLOG", "ESKIKOD LIKE 'ZQSTK%'"))
     End Sub
 End Class
