@@ -91,6 +91,7 @@ Public Class GTIPTests
         Ekran.Tikla(Uye(Of Object)(imp, "SimpleButton1"))
         DosyaSec(dosya, imp)
         Ekran.Tikla(Uye(Of Object)(imp, "SimpleButton2"))
+        IO.File.Delete(dosya)
         Kaydet(f)
         Assert.Equal("ZQ Kalem", Vt.Deger("SELECT GTIPMALGRUPTANIM FROM ERPMASTER..TGTIPKOD WHERE GTIPKODU='ZQ9002' AND BIRIM='KG'"))
         Assert.Equal(1, Vt.Say("ERPMASTER..TGTIPKOD", "GTIPKODU='ZQ9001'"))

@@ -60,6 +60,32 @@ Public Class TopluKodTests
     End Sub
 
     <Fact>
+    Public Sub DisardanAlinanKodlarDegisir()
+        Dim dosya = GTIPTests.Xlsx({"ESKIKOD", "YENIKOD"}, {"ZQSTK2", "ZQSTK8"}, {"ZQSTK3", "ZQSTK9"})
+        Dim f = Oturum.Ac("FrmTopluKodDegisiklik_Stok")
+        Ekran.Tikla(Uye(Of Object)(f, "btnDisardanAl"))
+        Dim imp = Ekran.FormBekle(Of AllaRex.FrmImports)()
+        Ekran.Tikla(Uye(Of Object)(imp, "SimpleButton1"))
+        GTIPTests.DosyaSec(dosya, imp)
+        Ekran.Tikla(Uye(Of Object)(imp, "SimpleButton2"))
+        IO.File.Delete(dosya)
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Kaydet(f))
+        Assert.Equal(2, Vt.Say("STKKART", "STKKOD IN ('ZQSTK8','ZQSTK9')"))
+        Assert.Equal(1, Vt.Say("STKKART", "STKKOD='ZQSTK1'"))
+    End Sub
+
+    <Fact>
+    Public Sub PanodanYapistirilanKodlarDegisir()
+        Dim f = Oturum.Ac("FrmTopluKodDegisiklik_Stok")
+        Ekran.Calistir(Sub() Clipboard.SetText("ZQSTK1" & vbTab & "ZQSTK7" & vbCrLf & "ZQSTK3" & vbTab & "ZQSTK9" & vbCrLf))
+        Ekran.Tikla(Uye(Of Object)(f, "btnYapistir"))
+        Dim view = Uye(Of GridView)(f, "GridViewTopluKodDegisimi")
+        Assert.Equal("ZQ Pul", Ekran.Al(Function() view.GetRowCellValue(1, "ESKIAD").ToString))
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Kaydet(f))
+        Assert.Equal(2, Vt.Say("STKKART", "STKKOD IN ('ZQSTK7','ZQSTK9')"))
+    End Sub
+
+    <Fact>
     Public Sub BirdenCokEslesenKodListedenSecilir()
         Dim f = Oturum.Ac("FrmTopluKodDegisiklik_Stok")
         Dim view = Uye(Of GridView)(f, "GridViewTopluKodDegisimi")
