@@ -150,4 +150,18 @@ Public Class DovizTests
         Ekran.Tus(Uye(Of Control)(liste, "GridControl1"), Keys.Enter)
         Assert.Equal("ZQT2", Ekran.Al(Function() dovTur.Text))
     End Sub
+    <Fact>
+    Public Sub KaydedilmemisKurKapanirkenSorulur()
+        Dim f = KurEkrani()
+        Dim view = Uye(Of GridView)(f, "GridViewDovKur")
+        HucreYaz(view, Satir(view, "DOVTANESLKOD", "ZQA"), "MBNKSAT", "9")
+        Ekran.Kapat(f)
+        Assert.Equal("Kaydedilmemiş değişiklikler kaybolacak. Yine de kapatılsın mı?", Ekran.Cevapla("No"))
+        Assert.True(Ekran.Al(Function() f.Visible))
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
+        Ekran.Cevapla("OK")
+        Ekran.Kapat(f)
+        Assert.Null(Ekran.MesajBekle(0))
+        Assert.True(Ekran.Al(Function() f.IsDisposed))
+    End Sub
 End Class

@@ -86,6 +86,51 @@ Public Class TopluKodTests
     End Sub
 
     <Fact>
+    Public Sub YeniDegisiklikleriSorupTemizler()
+        Dim f = Oturum.Ac("FrmTopluKodDegisiklik_Stok")
+        Dim view = Uye(Of GridView)(f, "GridViewTopluKodDegisimi")
+        DovizTests.HucreYaz(view, 0, "ESKIKOD", "ZQSTK1")
+        Ekran.Tikla(Uye(Of Object)(f, "btnYeni"))
+        Assert.Equal("Kaydedilmemiş değişiklikler kaybolacak. Yeni kayda geçilsin mi?", Ekran.Cevapla("Yes"))
+        Assert.Equal("", Ekran.Al(Function() view.GetRowCellValue(0, "ESKIKOD").ToString))
+        Assert.Equal(21, Ekran.Al(Function() view.DataRowCount))
+    End Sub
+
+    ''' <summary>The old-code cell's button opens each module's list; the pick fills the code and the name.</summary>
+    <Theory>
+    <InlineData("Stok", "STKKART", "STKKOD", "STKCINSI")>
+    <InlineData("Cari", "CARKART", "CARKOD", "CARUNVAN")>
+    <InlineData("Banka", "BANKHESAP", "BANHESKOD", "BANHESADI")>
+    <InlineData("Kasa", "KASAKART", "KASKOD", "KASADI")>
+    Public Sub EskiKodListedenSecilir(modul As String, tablo As String, kod As String, ad As String)
+        Vt.Yap("DELETE FROM " & tablo & " WHERE " & kod & " LIKE 'ZQW4%'")
+        Vt.Yap("INSERT INTO " & tablo & "(" & kod & "," & ad & ") VALUES('ZQW4P1','ZQ Seçilen')")
+        Try
+            Dim f = Oturum.Ac("FrmTopluKodDegisiklik_" & modul)
+            Dim view = Uye(Of GridView)(f, "GridViewTopluKodDegisimi")
+            Ekran.Calistir(Sub()
+                               view.FocusedRowHandle = 0
+                               view.FocusedColumn = view.Columns("ESKIKOD")
+                               view.ShowEditor()
+                           End Sub)
+            Ekran.Yap(Sub()
+                          Dim ed = CType(view.ActiveEditor, DevExpress.XtraEditors.ButtonEdit)
+                          ed.PerformClick(ed.Properties.Buttons(0))
+                      End Sub)
+            Dim liste = Ekran.ModalBekle(10, {f})
+            Dim grid = Ekran.TumKontroller(liste).OfType(Of DevExpress.XtraGrid.GridControl)().First()
+            Ekran.Yap(Sub()
+                          Dim v = CType(grid.MainView, GridView)
+                          v.FocusedRowHandle = Enumerable.Range(0, v.DataRowCount).First(Function(r) v.GetRowCellValue(r, kod).ToString = "ZQW4P1")
+                      End Sub)
+            Ekran.CiftTikla(grid)
+            Assert.Equal("ZQW4P1|ZQ Seçilen", Ekran.Al(Function() view.GetRowCellValue(0, "ESKIKOD").ToString & "|" & view.GetRowCellValue(0, "ESKIAD").ToString))
+        Finally
+            Vt.Yap("DELETE FROM " & tablo & " WHERE " & kod & " LIKE 'ZQW4%'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub BirdenCokEslesenKodListedenSecilir()
         Dim f = Oturum.Ac("FrmTopluKodDegisiklik_Stok")
         Dim view = Uye(Of GridView)(f, "GridViewTopluKodDegisimi")
