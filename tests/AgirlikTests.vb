@@ -40,6 +40,22 @@ Public Class AgirlikTests
     End Sub
 
     <Fact>
+    Public Sub CtrlDeleteIleSilinenMateryalKaydedilinceKalkar()
+        Vt.Yap("INSERT INTO ERPMASTER..alloys(alloy,density,sira) VALUES('ZQ Silinecek',3,99)")
+        Dim f = Oturum.Ac("FrmAgirlikHesaplama")
+        Ekran.Tikla(Uye(Of Object)(f, "SimpleButton1"))
+        Dim m = Ekran.FormBekle(Of AllaRex.FrmMateryalTanimlari)()
+        Dim view = Uye(Of GridView)(m, "GridView1")
+        Ekran.Yap(Sub() view.FocusedRowHandle = Enumerable.Range(0, view.DataRowCount).First(Function(r) view.GetRowCellValue(r, "alloy").ToString = "ZQ Silinecek"))
+        Ekran.Tus(Uye(Of Control)(m, "GridControl1"), Keys.Control Or Keys.Delete)
+        Ekran.Tikla(Uye(Of Object)(m, "SimpleButton1"))
+        Ekran.Cevapla("Yes")
+        Ekran.Cevapla("OK")
+        Assert.Equal(0, Vt.Say("ERPMASTER..alloys", "alloy='ZQ Silinecek'"))
+        Assert.Equal(1, Vt.Say("ERPMASTER..alloys", "alloy='Bakır'"))
+    End Sub
+
+    <Fact>
     Public Sub YeniMateryalKaydedilirVeHesaplamadaSecilir()
         Dim f = Oturum.Ac("FrmAgirlikHesaplama")
         Ekran.Tikla(Uye(Of Object)(f, "SimpleButton1"))
