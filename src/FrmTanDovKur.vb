@@ -189,7 +189,7 @@ Public Class FrmTanDovKur
 
     Private Sub txtTarih_EditValueChanged(sender As Object, e As EventArgs) Handles txtTarih.EditValueChanged
         Try
-            If TarihBekle Then liste(CDate(txtTarih.EditValue))
+            If TarihBekle AndAlso txtTarih.EditValue IsNot Nothing Then liste(CDate(txtTarih.EditValue))
         Catch ex As Exception
         End Try
     End Sub

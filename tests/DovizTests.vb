@@ -164,4 +164,13 @@ Public Class DovizTests
         Assert.Null(Ekran.MesajBekle(0))
         Assert.True(Ekran.Al(Function() f.IsDisposed))
     End Sub
+    <Fact>
+    Public Sub TarihsizKayitUyarir()
+        Dim f = KurEkrani()
+        Dim tarih = Uye(Of DevExpress.XtraEditors.DateEdit)(f, "txtTarih")
+        Ekran.Yaz(tarih, "")
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
+        Assert.Equal("Lütfen Tarih Giriniz ...", Ekran.Cevapla("OK"))
+        Assert.Equal(0, Vt.Say("ERPMASTER..DOVHAR", "DOVHARKOD LIKE 'ZQ%'"))
+    End Sub
 End Class
