@@ -130,6 +130,29 @@ Public Class TopluKodTests
         End Try
     End Sub
 
+    ''' <summary>The grid tools: insert a row, move a row down, copy it to the clipboard, delete it.</summary>
+    <Fact>
+    Public Sub SatirAraclariSatirlariDuzenler()
+        Dim f = Oturum.Ac("FrmTopluKodDegisiklik_Stok")
+        Dim view = Uye(Of GridView)(f, "GridViewTopluKodDegisimi")
+        Dim Kodlar = Function() Ekran.Al(Function() String.Join(",", Enumerable.Range(0, 3).Select(Function(r) view.GetRowCellValue(r, "YENIKOD").ToString)))
+        Ekran.Yap(Sub()
+                      f.GetType().GetField("YanBekle").SetValue(f, True)
+                      view.SetRowCellValue(0, "YENIKOD", "A") : view.SetRowCellValue(1, "YENIKOD", "B")
+                      view.FocusedRowHandle = 0
+                  End Sub)
+        Ekran.Tikla(Uye(Of Object)(f, "btnSatirEkle"))
+        Assert.Equal(",A,B", Kodlar())
+        Ekran.Yap(Sub() view.FocusedRowHandle = 1)
+        Ekran.Tikla(Uye(Of Object)(f, "btnSatirAsagi"))
+        Assert.Equal(",B,A", Kodlar())
+        Ekran.Yap(Sub() view.FocusedRowHandle = 2)
+        Ekran.Tikla(Uye(Of Object)(f, "btnKopyala"))
+        Assert.Contains("A", Ekran.Al(Function() Clipboard.GetText()))
+        Ekran.Tikla(Uye(Of Object)(f, "btnSatirSil"))
+        Assert.Equal(",B,", Kodlar())
+    End Sub
+
     <Fact>
     Public Sub BirdenCokEslesenKodListedenSecilir()
         Dim f = Oturum.Ac("FrmTopluKodDegisiklik_Stok")
