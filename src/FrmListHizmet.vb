@@ -66,7 +66,7 @@ Public Class FrmListHizmet
                                   "ORDER BY HIZKOD,HIZADI,HIZBIRIM"
             ' A typed "*" becomes a LIKE wildcard, so "ab*12" matches '%ab%12%'. Empty text gives
             ' '%%', which lists every row.
-            Command.Parameters.AddWithValue("@Ara", Replace(txtara.Text.Trim, "*", "%"))
+            Command.Parameters.AddWithValue("@Ara", Replace(txtara.Text.Trim, "*", "%") & "")
             Dim Adaptor As New SqlDataAdapter(Command)
             Dim Tablo As New DataTable
             Adaptor.Fill(Tablo)
