@@ -1,0 +1,75 @@
+Imports AllaRex
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
+
+''' <summary>FrmListOdeme and FrmListTevkifat: a pick-list (Liste, from the menu) or a definition grid (Tanim).</summary>
+Public Class OdemeTevkifatListTests
+    Inherits EkranTesti
+
+    Public Sub New()
+        Temizle()
+    End Sub
+
+    Protected Overrides Sub Temizle()
+        Vt.Yap("DELETE FROM ERPMASTER..ODEMELIS WHERE ODELISACK LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM ERPMASTER..TEVKIFAT WHERE TEVACIKLAMA LIKE 'ZQ%'")
+    End Sub
+
+    ''' <summary>Types a row into the grid's new-item row, cell after cell.</summary>
+    Private Shared Sub YeniSatir(gv As GridView, ParamArray alanDeger() As String)
+        Dim satir = GridControl.NewItemRowHandle
+        For k = 0 To alanDeger.Length - 1 Step 2
+            HucreYaz(gv, satir, alanDeger(k), alanDeger(k + 1))
+            If k = 0 Then satir = Ekran.Al(Function() gv.FocusedRowHandle)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub OdemeListesiAraVeSec()
+        Vt.Yap("INSERT INTO ERPMASTER..ODEMELIS (ODELISKOD, ODELISACK, ODELISSIRANO) VALUES (9901, 'ZQ Akreditif', 1)")
+        Dim l = Oturum.Ac("FrmListOdeme")
+        Ekran.Yaz(Uye(Of Control)(l, "txtAra"), "ZQ*kredi")
+        Assert.Equal(1, Ekran.Al(Function() Uye(Of GridView)(l, "GridView1").DataRowCount))
+        Ekran.Tus(Uye(Of Control)(l, "GridControl1"), Keys.Enter)
+        Dim r = CType(l, FrmListOdeme).Result
+        Assert.Equal(9901, r(0).OdemeKodu)
+        Assert.Equal("ZQ Akreditif", r(0).Aciklama)
+    End Sub
+
+    <Fact>
+    Public Sub OdemeTanimKaydet()
+        Dim f = Ekran.Goster(Function() New FrmListOdeme(FrmListOdeme.Tip.Tanim))
+        Dim gv = Uye(Of GridView)(f, "GridView1")
+        YeniSatir(gv, "ODELISKOD", "9902", "ODELISACK", "ZQ Mahsup")
+        Assert.Equal("Kayıt başarıyla kaydedildi.", KaydetEvet(Uye(Of Object)(f, "BarButtonItem1")))
+        Assert.Equal(9902, CInt(Vt.Deger("SELECT ODELISKOD FROM ERPMASTER..ODEMELIS WHERE ODELISACK='ZQ Mahsup'")))
+    End Sub
+
+    <Fact>
+    Public Sub TevkifatListesiAraVeSec()
+        Vt.Yap("INSERT INTO ERPMASTER..TEVKIFAT (TEVNO, TEVACIKLAMA, TEVKOD, TEVDETAYACK, TEVCARPAN, TEVBOLEN) VALUES (991, 'ZQ Yapım', '6Z1', 'ZQ detay', 4, 10)")
+        Dim l = Oturum.Ac("FrmListTevkifat")
+        Ekran.Yaz(Uye(Of Control)(l, "txtAra"), "6Z1")
+        Ekran.CiftTikla(Uye(Of Control)(l, "GridControl1"))
+        Dim r = CType(l, FrmListTevkifat).Result
+        Assert.Equal(991, r(0).No)
+        Assert.Equal("6Z1", r(0).TevKod)
+        Assert.Equal(4.0, r(0).Carpan)
+        Assert.Equal(10.0, r(0).Bolen)
+    End Sub
+
+    <Fact>
+    Public Sub TevkifatTanimKaydet()
+        Dim f = Ekran.Goster(Function() New FrmListTevkifat(FrmListTevkifat.Tip.Tanim))
+        Dim gv = Uye(Of GridView)(f, "GridView1")
+        YeniSatir(gv, "TEVNO", "992", "TEVACIKLAMA", "ZQ Temizlik", "TEVCARPAN", "7", "TEVBOLEN", "10", "TEVKOD", "6Z2", "TEVDETAYACK", "ZQ d")
+        Assert.Equal("Kayıt başarıyla kaydedildi.", KaydetEvet(Uye(Of Object)(f, "BarButtonItem1")))
+        Dim dt = Vt.Tablo("SELECT TEVNO, TEVCARPAN, TEVBOLEN, TEVKOD FROM ERPMASTER..TEVKIFAT WHERE TEVACIKLAMA='ZQ Temizlik'")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(992, CInt(dt.Rows(0)(0)))
+        Assert.Equal(7D, CDec(dt.Rows(0)(1)))
+        Assert.Equal(10D, CDec(dt.Rows(0)(2)))
+        Assert.Equal("6Z2", dt.Rows(0)(3))
+    End Sub
+End Class
