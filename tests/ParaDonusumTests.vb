@@ -1,0 +1,31 @@
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
+
+Public Class ParaDonusumTests
+    Inherits EkranTesti
+
+    Public Sub New()
+        Temizle()
+    End Sub
+
+    Protected Overrides Sub Temizle()
+        Vt.Yap("DELETE FROM ERPMASTER..TDOVBIRIMDON WHERE DOVBRMDONKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM ERPMASTER..DOVTAN WHERE DOVTANKOD LIKE 'ZQ%'")
+    End Sub
+
+    <Fact>
+    Public Sub BirimSecilipKaydedilir()
+        Vt.Yap("INSERT INTO ERPMASTER..DOVTAN (DOVTANSNO, DOVTANKOD, DOVTANADI) VALUES (991, 'ZQD', 'ZQ Dolar')")
+        Vt.Yap("INSERT INTO ERPMASTER..TDOVBIRIMDON (DOVBRMKOD, DOVBRMDONKOD, DOVBRMDONACK, DOVBRMSIRANO) VALUES ('', 'ZQCENT', 'ZQ Cent', 7)")
+        Dim f = Oturum.Ac("FrmParaDonusumBirimleri")
+        Dim gv = Uye(Of GridView)(f, "GridViewParaDonusum")
+        HucreYaz(gv, SatirBul(gv, "DOVBRMDONKOD", "ZQCENT"), "DOVBRMKOD", "ZQD")
+        Assert.Equal("Kayıt başarıyla kaydedildi.", KaydetEvet(Uye(Of Object)(f, "BtnKaydet")))
+        Dim dt = Vt.Tablo("SELECT DOVBRMKOD, DOVBRMDONACK, DOVBRMSIRANO, DOVBRMDONVER FROM ERPMASTER..TDOVBIRIMDON WHERE DOVBRMDONKOD='ZQCENT'")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal("ZQD", dt.Rows(0)(0))
+        Assert.Equal("ZQ Cent", dt.Rows(0)(1))
+        Assert.Equal(7, CInt(dt.Rows(0)(2)))
+        Assert.Equal(1, CInt(dt.Rows(0)(3)))
+    End Sub
+End Class
