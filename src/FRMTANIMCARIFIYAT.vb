@@ -23,8 +23,8 @@ Public Class FrmTanimCariFiyat
     Dim GrupKodu As String = ""
     Dim komut As New SqlCommand
     ''' <summary>
-    ''' YanBekle blocks re-entry from KodGetir's own cell writes. Bekle gates the save prompts on
-    ''' close and on new.
+    ''' YanBekle blocks re-entry from the form's own cell writes (KodGetir, clearing a code typed without a
+    ''' card type). Bekle gates the save prompts on close and on new.
     ''' </summary>
     Dim YanBekle As Boolean = False
     Dim Bekle As Boolean = False
@@ -372,7 +372,9 @@ VALUES(" & 1 & ",@Kod,@Ad,@Aciklama,@ItemNo,@StkTip,
                     Select Case Kod
                         Case 0
                             Msg.Mesaj("Lütfen Kart Tipi Seçiniz ...", True)
+                            YanBekle = True
                             GridViewCarFiyat.SetFocusedRowCellValue(e.Column, "")
+                            YanBekle = False
                             Exit Sub
                         Case 1
                             If Baglan.State = ConnectionState.Open Then Baglan.Close()
@@ -518,7 +520,7 @@ VALUES(" & 1 & ",@Kod,@Ad,@Aciklama,@ItemNo,@StkTip,
 
     Private Sub secFiyatNo_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles secFiyatNo.ButtonClick
         Try
-            Dim StkFiy As New FrmListStkFiyat("")
+            Dim StkFiy As New FrmListStkFiyat(GridViewCarFiyat.GetFocusedRowCellValue("CARFIYSTKKOD").ToString.Trim)
             If StkFiy.ShowDialog = DialogResult.OK Then
                 GridViewCarFiyat.SetFocusedRowCellValue("CARFIYNO", StkFiy.Result(0).StkFiyNo)
             End If

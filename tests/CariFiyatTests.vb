@@ -1,0 +1,151 @@
+Imports AllaRex
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
+
+''' <summary>FrmTanimCariFiyat with the lists it opens (FrmListStkFiyat) and FrmListCarFiyat.</summary>
+Public Class CariFiyatTests
+    Inherits EkranTesti
+
+    Public Sub New()
+        Temizle()
+        Vt.Yap("INSERT INTO STKKART (STKKOD, STKCINSI) VALUES ('ZQW2S1', 'ZQ Vida')")
+    End Sub
+
+    Protected Overrides Sub Temizle()
+        Vt.Yap("DELETE FROM CARFIYAT WHERE CARFIYKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM STKKART WHERE STKKOD LIKE 'ZQW2%'")
+        Vt.Yap("DELETE FROM STKFIYAT WHERE STKFIYSTKKOD LIKE 'ZQW2%'")
+        Vt.Yap("DELETE FROM CARKART WHERE CARKOD LIKE 'ZQW2%'")
+    End Sub
+
+    ''' <summary>Opens the screen from the menu, types the list's code and name.</summary>
+    Private Shared Function Ac(kod As String, ByRef gv As GridView) As Form
+        Dim f = Oturum.Ac("FrmTanimCariFiyat")
+        Ekran.Yaz(Uye(Of Control)(f, "txtGrupKodu"), kod)
+        Ekran.Yaz(Uye(Of Control)(f, "txtGrupAdi"), "ZQ Bayi")
+        gv = Uye(Of GridView)(f, "GridViewCarFiyat")
+        Return f
+    End Function
+
+    Private Shared Sub Kaydet(f As Form)
+        Ekran.Tikla(Uye(Of Object)(f, "BarButtonItem1"))
+    End Sub
+
+    <Fact>
+    Public Sub KodYazilincaKartBulunurKaydedilirYenidenAcilir()
+        Dim gv As GridView = Nothing
+        Dim f = Ac("ZQF1", gv)
+        Dim i = BosSatir(gv, "CARFIYSTKKOD")
+        HucreYaz(gv, i, "CARFIYSTKTIP", "1")
+        HucreYaz(gv, i, "CARFIYSTKKOD", "ZQW2S")
+        Assert.Equal("ZQW2S1", Ekran.Al(Function() gv.GetRowCellValue(i, "CARFIYSTKKOD")))
+        Assert.Equal("ZQ Vida", Ekran.Al(Function() gv.GetRowCellValue(i, "CARFIYSTKCINS")))
+        HucreYaz(gv, i, "CARFIYTUTAR", "12")
+        HucreYaz(gv, i, "CARFIYISKYUZ2", "5")
+        Kaydet(f)
+        Ekran.Cevapla("Yes")
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
+        Dim dt = Vt.Tablo("SELECT CARFIYADI, CARFIYITEMNO, CARFIYSTKTIP, CARFIYSTKKOD, CARFIYTUTAR, CARFIYISKYUZ2 FROM CARFIYAT WHERE CARFIYKOD='ZQF1'")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal("ZQ Bayi", dt.Rows(0)(0))
+        Assert.Equal({1, 1}, {CInt(dt.Rows(0)(1)), CInt(dt.Rows(0)(2))})
+        Assert.Equal("ZQW2S1", dt.Rows(0)(3))
+        Assert.Equal({12D, 5D}, {CDec(dt.Rows(0)(4)), CDec(dt.Rows(0)(5))})
+
+        Dim g = Oturum.Ac("FrmTanimCariFiyat")
+        Dim gv2 = Uye(Of GridView)(g, "GridViewCarFiyat")
+        Dim j = SatirBul(gv2, "CARFIYSTKKOD", "ZQW2S1")
+        Assert.Equal("ZQ Vida", Ekran.Al(Function() gv2.GetRowCellValue(j, "CARFIYSTKCINS").ToString))
+
+        ' the list of customer prices finds the row and hands it back
+        Dim l = Oturum.Ac("FrmListCarFiyat")
+        Ekran.Yaz(Uye(Of Control)(l, "txtAra"), "ZQF1")
+        Ekran.Tus(Uye(Of Control)(l, "GridControl1"), Keys.Enter)
+        Dim r = CType(l, FrmListCarFiyat).Result
+        Assert.Equal("ZQW2S1", r(0).FiyStkKod)
+        Assert.Equal(12D, r(0).FiyTutar)
+    End Sub
+
+    <Fact>
+    Public Sub FiyatNoStokFiyatlarindanSecilir()
+        Vt.Yap("INSERT INTO STKFIYAT (STKFIYSTKKOD, STKFIYDEPKOD, STKFIYNO, STKFIYTUTAR) VALUES ('ZQW2S1', '', '3', 9)")
+        Dim gv As GridView = Nothing
+        Dim f = Ac("ZQF2", gv)
+        Dim i = BosSatir(gv, "CARFIYSTKKOD")
+        HucreYaz(gv, i, "CARFIYSTKTIP", "1")
+        HucreYaz(gv, i, "CARFIYSTKKOD", "ZQW2S1")
+        Ekran.Calistir(Sub()
+                           gv.FocusedColumn = gv.Columns("CARFIYNO")
+                           gv.ShowEditor()
+                       End Sub)
+        Dim ed = Ekran.Al(Function() CType(gv.ActiveEditor, ButtonEdit))
+        Ekran.Yap(Sub() ed.PerformClick(ed.Properties.Buttons(0)))
+        Dim l = Ekran.FormBekle(Of FrmListStkFiyat)()
+        Assert.NotNull(l)
+        Ekran.CiftTikla(Uye(Of Control)(l, "GridControl1"))
+        Ekran.Yap(Sub() gv.CloseEditor())
+        Assert.Equal("3", Ekran.Al(Function() gv.GetRowCellValue(i, "CARFIYNO").ToString))
+    End Sub
+
+    <Fact>
+    Public Sub KodYazilinFiyatListesininCarileriGorunur()
+        Vt.Yap("INSERT INTO CARKART (CARKOD, CARUNVAN, CARLISFIYNO) VALUES ('ZQW2C1', 'ZQ Ticaret', 'ZQF3')")
+        Dim gv As GridView = Nothing
+        Dim f = Ac("ZQF3", gv)
+        Ekran.Ayril(Uye(Of Control)(f, "txtGrupKodu"))
+        Dim cv = Uye(Of GridView)(f, "GridViewCariBilgi")
+        Assert.Equal(1, Ekran.Al(Function() cv.DataRowCount))
+        Assert.Equal("ZQ Ticaret", Ekran.Al(Function() cv.GetRowCellValue(0, "CARUNVAN").ToString))
+    End Sub
+
+    <Fact>
+    Public Sub FiyatKoduIstenir()
+        Dim gv As GridView = Nothing
+        Dim f = Ac("", gv)
+        Kaydet(f)
+        Assert.Equal("Lütfen Fiyat Kodu Belirtiniz ...", Ekran.Cevapla("OK"))
+    End Sub
+
+    <Fact>
+    Public Sub KartTipiOlmadanKodYazilamaz()
+        Dim gv As GridView = Nothing
+        Dim f = Ac("ZQF4", gv)
+        Dim i = BosSatir(gv, "CARFIYSTKKOD")
+        Ekran.Calistir(Sub()
+                           gv.FocusedRowHandle = i
+                           gv.FocusedColumn = gv.Columns("CARFIYSTKKOD")
+                           gv.ShowEditor()
+                       End Sub)
+        Dim ed = Ekran.Al(Function() gv.ActiveEditor)
+        Ekran.Yaz(ed, "ZQW2S1")
+        Ekran.Tus(ed, Keys.Enter)
+        Assert.Equal("Lütfen Kart Tipi Seçiniz ...", Ekran.Cevapla("OK"))
+        Assert.Null(Ekran.MesajBekle(1))
+        Assert.Equal("", Ekran.Al(Function() gv.GetRowCellValue(i, "CARFIYSTKKOD").ToString))
+    End Sub
+
+    ''' <summary>A row the save refuses: the message shows and nothing is written.</summary>
+    <Theory>
+    <InlineData("1", "ZQYOK", "", "Belirtmiş Olduğunuz Ürün Kartı Tabloda Bulunamadı ...")>
+    <InlineData("2", "ZQYOK", "", "Belirtmiş Olduğunuz Ürün Grubu Tabloda Bulunamadı ...")>
+    <InlineData("5", "ZQYOK", "", "Belirtmiş Olduğunuz Hizmet Kartı Tabloda Bulunamadı ...")>
+    <InlineData("1", "", "", "Lütfen Kart Seçimi Yapınız ...")>
+    <InlineData("", "ZQW2S1", "", "Lütfen Kart Tipi Seçimi Yapınız ...")>
+    <InlineData("1", "ZQW2S1", "ZQDEPYOK", "Belirtmiş Olduğunuz Depo Kodu Tabloda Bulunamadı ...")>
+    Public Sub HataliSatirKaydedilmez(tip As String, kod As String, depo As String, ileti As String)
+        Dim gv As GridView = Nothing
+        Dim f = Ac("ZQF5", gv)
+        Dim i = BosSatir(gv, "CARFIYSTKKOD")
+        ' the row's values as a user leaves them: a type, a code (the card search runs; its picker is cancelled)
+        Ekran.Yap(Sub() gv.SetRowCellValue(i, "CARFIYSTKTIP", If(tip = "", "1", tip)))
+        If kod <> "" Then Ekran.Yap(Sub() gv.SetRowCellValue(i, "CARFIYSTKKOD", kod))
+        Dim m = Ekran.ModalBekle(0.5)
+        If m IsNot Nothing Then Ekran.Calistir(Sub() m.DialogResult = DialogResult.Cancel) : Ekran.Bekle()
+        If tip = "" Then Ekran.Yap(Sub() gv.SetRowCellValue(i, "CARFIYSTKTIP", DBNull.Value))
+        Ekran.Yap(Sub() gv.SetRowCellValue(i, "CARFIYDEPKOD", depo))
+        Kaydet(f)
+        Assert.Equal(ileti, Ekran.Cevapla("OK"))
+        Assert.Equal(0, Vt.Say("CARFIYAT", "CARFIYKOD='ZQF5'"))
+    End Sub
+End Class
