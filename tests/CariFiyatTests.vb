@@ -17,6 +17,8 @@ Public Class CariFiyatTests
         Vt.Yap("DELETE FROM STKKART WHERE STKKOD LIKE 'ZQW2%'")
         Vt.Yap("DELETE FROM STKFIYAT WHERE STKFIYSTKKOD LIKE 'ZQW2%'")
         Vt.Yap("DELETE FROM CARKART WHERE CARKOD LIKE 'ZQW2%'")
+        Vt.Yap("DELETE FROM DEPO WHERE DEPKOD LIKE 'ZQW2%'")
+        Vt.Yap("DELETE FROM ERPMASTER..DOVTAN WHERE DOVTANKOD LIKE 'ZQW2%'")
     End Sub
 
     ''' <summary>Opens the screen from the menu, types the list's code and name.</summary>
@@ -86,6 +88,32 @@ Public Class CariFiyatTests
         Ekran.CiftTikla(Uye(Of Control)(l, "GridControl1"))
         Ekran.Yap(Sub() gv.CloseEditor())
         Assert.Equal("3", Ekran.Al(Function() gv.GetRowCellValue(i, "CARFIYNO").ToString))
+    End Sub
+
+    ''' <summary>A cell's button opens its pick-list; the picked code lands in the cell (a stock also brings its name).</summary>
+    <Theory>
+    <InlineData("CARFIYSTKKOD", "ZQW2S1")>
+    <InlineData("CARFIYDEPKOD", "ZQW2DEP")>
+    <InlineData("CARFIYDOVKOD", "ZQW2D")>
+    Public Sub HucreDugmesiListedenSecer(alan As String, kod As String)
+        Vt.Yap("INSERT INTO DEPO (DEPKOD, DEPADI) VALUES ('ZQW2DEP', 'ZQ Depo')")
+        Vt.Yap("INSERT INTO ERPMASTER..DOVTAN (DOVTANSNO, DOVTANKOD, DOVTANADI) VALUES (992, 'ZQW2D', 'ZQ Dolar')")
+        Dim gv As GridView = Nothing
+        Dim f = Ac("ZQF6", gv)
+        Dim i = BosSatir(gv, "CARFIYSTKKOD")
+        HucreYaz(gv, i, "CARFIYSTKTIP", "1")
+        Ekran.Calistir(Sub()
+                           gv.FocusedColumn = gv.Columns(alan)
+                           gv.ShowEditor()
+                       End Sub)
+        Dim ed = Ekran.Al(Function() CType(gv.ActiveEditor, ButtonEdit))
+        Ekran.Yap(Sub() ed.PerformClick(ed.Properties.Buttons(0)))
+        Dim l = Ekran.ModalBekle()
+        Ekran.Yaz(Uye(Of Control)(l, "txtAra"), kod)
+        Ekran.CiftTikla(Uye(Of Control)(l, "GridControl1"))
+        Ekran.Yap(Sub() gv.CloseEditor())
+        Assert.Equal(kod, Ekran.Al(Function() gv.GetRowCellValue(i, alan).ToString))
+        If alan = "CARFIYSTKKOD" Then Assert.Equal("ZQ Vida", Ekran.Al(Function() gv.GetRowCellValue(i, "CARFIYSTKCINS").ToString))
     End Sub
 
     <Fact>
