@@ -70,6 +70,22 @@ Public Class CariFiyatTests
     End Sub
 
     <Fact>
+    Public Sub KayitliSatirlarYenidenKaydedilinceDegerleriniKorur()
+        Vt.Yap("INSERT INTO CARFIYAT (CARFIYKOD, CARFIYADI, CARFIYITEMNO, CARFIYSTKTIP, CARFIYSTKKOD, CARFIYTUTAR, CARFIYKDVNO, CARFIYKDVFLAG, CARFIYBASTAR) " &
+               "VALUES ('ZQF7', 'ZQ Eski', 1, 1, 'ZQW2S1', 15, 2, 1, '2026-01-31')")
+        Dim gv As GridView = Nothing
+        Dim f = Ac("ZQF7", gv)
+        Kaydet(f)
+        Ekran.Cevapla("Yes")
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
+        Dim dt = Vt.Tablo("SELECT CARFIYSTKKOD, CARFIYTUTAR, CARFIYKDVNO, CARFIYKDVFLAG, CARFIYBASTAR FROM CARFIYAT WHERE CARFIYKOD='ZQF7'")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal("ZQW2S1", dt.Rows(0)(0))
+        Assert.Equal({15D, 2D, 1D}, {CDec(dt.Rows(0)(1)), CDec(dt.Rows(0)(2)), CDec(dt.Rows(0)(3))})
+        Assert.Equal(New Date(2026, 1, 31), CDate(dt.Rows(0)(4)).Date)
+    End Sub
+
+    <Fact>
     Public Sub FiyatNoStokFiyatlarindanSecilir()
         Vt.Yap("INSERT INTO STKFIYAT (STKFIYSTKKOD, STKFIYDEPKOD, STKFIYNO, STKFIYTUTAR) VALUES ('ZQW2S1', '', '3', 9)")
         Dim gv As GridView = Nothing

@@ -26,9 +26,9 @@ Namespace ObredexCommon.Obredex
             Return ""
         End Function
 
-        ''' <summary>"True" gives 1, anything else 0.</summary>
+        ''' <summary>"True" (or a flag already stored as "1") gives 1, anything else 0.</summary>
         Public Function BooleanToInteger(value As String) As Integer
-            Return If(String.Equals(Trim(value), "True", StringComparison.OrdinalIgnoreCase), 1, 0)
+            Return If(String.Equals(Trim(value), "True", StringComparison.OrdinalIgnoreCase) OrElse Trim(value) = "1", 1, 0)
         End Function
 
         ''' <summary>Cleans a code typed by the user: separators (. , - / _ ;) become one space,
