@@ -46,6 +46,8 @@ Public Class FrmAnaMenu
         Ekle(tanim, "Teslimat Tanımları", "FrmTanimTeslimat", Function() New FrmTanimTeslimat)
         Ekle(tanim, "Teslimat Tipleri", "FrmTanimTeslimatTip", Function() New FrmTanimTeslimatTip)
         Ekle(tanim, "Ödeme Tanımları", "FrmOdemeTan", Function() New FrmOdemeTan)
+        Ekle(tanim, "Ödeme Listesi Tanımları", "FrmListOdeme_Tanim", Function() New FrmListOdeme(FrmListOdeme.Tip.Tanim))
+        Ekle(tanim, "Tevkifat Tanımları", "FrmListTevkifat_Tanim", Function() New FrmListTevkifat(FrmListTevkifat.Tip.Tanim))
         Ekle(tanim, "Kur Girişi", "FrmTanDovKur", Function() New FrmTanDovKur)
         Ekle(tanim, "Para Dönüşüm Birimleri", "FrmParaDonusumBirimleri", Function() New FrmParaDonusumBirimleri)
         Ekle(tanim, "GTİP Tanımları", "FrmTanGTIP", Function() New FrmTanGTIP)
