@@ -77,7 +77,7 @@ Partial Public Class FrmTanimFisTip
     End Sub
 
     ''' <summary>
-    ''' Acts only when the form is opened for the offer module. The columns checked below belong to
+    ''' Acts only when the form is opened for the purchasing module. The columns checked below belong to
     ''' GridView13.
     ''' </summary>
     Private Sub satbttn_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles satbttn.ButtonClick
@@ -86,7 +86,7 @@ Partial Public Class FrmTanimFisTip
 
         Select Case Mdl
 
-            Case Enums.Moduller.Teklif
+            Case Enums.Moduller.SatinAlma
                 If FildName = GridColumn151.FieldName Then
 
                     ' Lists numbering series for the offer module and writes the chosen series

@@ -2562,7 +2562,7 @@ Partial Class FrmTanimFisTip
         ' 
         GridColumn84.Caption = "Muhasebe Fişi Tipi"
         GridColumn84.ColumnEdit = bnkbttn
-        GridColumn84.FieldName = "BANGENFTMUH"
+        GridColumn84.FieldName = "BANFTMUHFTNO"
         GridColumn84.Name = "GridColumn84"
         GridColumn84.Visible = True
         GridColumn84.VisibleIndex = 7
@@ -2571,7 +2571,7 @@ Partial Class FrmTanimFisTip
         ' 
         GridColumn85.Caption = "Kasa Fişi Tipi"
         GridColumn85.ColumnEdit = bnkbttn
-        GridColumn85.FieldName = "BANGENFTKAS"
+        GridColumn85.FieldName = "BANFTKASFTNO"
         GridColumn85.Name = "GridColumn85"
         GridColumn85.Visible = True
         GridColumn85.VisibleIndex = 8

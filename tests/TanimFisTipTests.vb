@@ -1,0 +1,137 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
+
+''' <summary>
+''' FrmTanimFisTip, the company's settings per voucher type of one module, opened from the main menu per module; its cell
+''' pickers (FrmListEvrakNo and the voucher-type lists) write into the focused cell; the save rewrites the module's table.
+''' </summary>
+Public Class TanimFisTipTests
+    Inherits EkranTesti
+
+    ' The company tables the save rewrites, as they were before the test; the master rows the test adds.
+    Private ReadOnly Yedekler As New Dictionary(Of String, DataTable)
+    Private ReadOnly Sil As New List(Of String)
+
+    Private Sub Yedekle(tablo As String)
+        Yedekler(tablo) = Vt.Tablo("SELECT * FROM " & tablo)
+    End Sub
+
+    Protected Overrides Sub Temizle()
+        For Each s In Sil
+            Vt.Yap(s)
+        Next
+        For Each y In Yedekler
+            Vt.Yap("DELETE FROM " & y.Key)
+            Dim kolonlar = y.Value.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToArray()
+            For Each r As DataRow In y.Value.Rows
+                Vt.Yap("INSERT INTO " & y.Key & " (" & String.Join(",", kolonlar) & ") VALUES (" &
+                       String.Join(",", kolonlar.Select(Function(c, i) "@p" & i)) & ")", kolonlar.Select(Function(c) r(c)).ToArray())
+            Next
+        Next
+    End Sub
+
+    ' A master voucher type (deleted after the test) and the module's company table saved for restoring.
+    Private Sub GenelTip(onEk As String, sirketTablo As String, no As Integer, kod As String, Optional tip As Integer = 1)
+        Dim tablo = If(onEk = "URT", "TURTGENFISTIP", onEk & "GENFISTIP")
+        Dim tipAlani = If(onEk = "CAR" OrElse onEk = "CSN", "", ", " & onEk & "GENFTTIP")
+        Vt.Yap("DELETE FROM ERPMASTER.." & tablo & " WHERE " & onEk & "GENFTNO=@p0", no)
+        Vt.Yap("INSERT INTO ERPMASTER.." & tablo & " (" & onEk & "GENFTNO, " & onEk & "GENFTKOD, " & onEk & "GENFTACIKLAMA" & tipAlani &
+               ") VALUES (@p0, @p1, @p2" & If(tipAlani = "", "", ", @p3") & ")", no, kod, kod & " açıklama", tip)
+        Sil.Add("DELETE FROM ERPMASTER.." & tablo & " WHERE " & onEk & "GENFTNO=" & no)
+        If sirketTablo IsNot Nothing AndAlso Not Yedekler.ContainsKey(sirketTablo) Then Yedekle(sirketTablo)
+    End Sub
+
+    Private Shared Function Satir(v As GridView, alan As String, deger As Object) As Integer
+        Return Ekran.Al(Function() Enumerable.Range(0, v.DataRowCount).First(Function(i) Convert.ToString(v.GetRowCellValue(i, alan)) = Convert.ToString(deger)))
+    End Function
+
+    ' Presses the button of a cell's editor as the user does: focuses the cell, opens its editor, clicks the button.
+    Private Shared Sub HucreDugmesi(v As GridView, satir As Integer, alan As String)
+        Ekran.Yap(Sub()
+                      v.FocusedRowHandle = satir
+                      v.FocusedColumn = v.Columns.ColumnByFieldName(alan)
+                      v.ShowEditor()
+                      Dim ed = CType(v.ActiveEditor, ButtonEdit)
+                      ed.PerformClick(ed.Properties.Buttons(0))
+                  End Sub)
+    End Sub
+
+    Private Shared Sub Kaydet(f As Form)
+        Ekran.Tikla(Ekran.Bul(f, "BarButtonItem1"))
+        Assert.Equal("Kayıt yapılacaktır. Onaylıyor musunuz?", Ekran.Cevapla("Yes"))
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
+    End Sub
+
+    ' Job (Stok): the master types are listed with the company's settings; the Evrak No button lists the module's number
+    ' series (searchable) and writes the picked one into the cell; the save writes the row, a blank design file as the
+    ' default one; a reopen shows the saved series.
+    <Fact>
+    Public Sub StokEvrakNoSecilirVeKaydedilir()
+        GenelTip("STK", "STKFISTIP", 9901, "ZQS1")
+        Vt.Yap("DELETE FROM EVRAKNO WHERE EVRONTAKI LIKE 'ZQ%'")
+        Vt.Yap("INSERT INTO EVRAKNO (EVRNOMODUL, EVRACIKLAMA, EVRONTAKI, EVRNO, EVRHANEBOY, EVRSIRANO) VALUES " &
+               "(1, 'Deneme Seri', 'ZQA', 5, 6, 7701), (1, 'Deneme Ikinci', 'ZQB', 9, 6, 7702), (2, 'Cari Seri', 'ZQC', 1, 6, 7703)")
+        Sil.Add("DELETE FROM EVRAKNO WHERE EVRONTAKI LIKE 'ZQ%'")
+        Dim f = Oturum.Ac("FrmTanimFisTip_Stok")
+        Dim v = Uye(Of GridView)(f, "GridView1")
+        Dim i = Satir(v, "STKGENFTNO", 9901)
+        Assert.Equal("ZQS1", Ekran.Al(Function() CStr(v.GetRowCellValue(i, "STKGENFTKOD"))))
+        HucreDugmesi(v, i, "STKFTEVRAKNO")
+        Dim lst = Ekran.FormBekle(Of AllaRex.FrmListEvrakNo)()
+        Dim lv = Uye(Of GridView)(lst, "GridView1")
+        Dim onTakilar = Function() Ekran.Al(Function() Enumerable.Range(0, lv.DataRowCount).Select(Function(k) CStr(lv.GetRowCellValue(k, "EVRONTAKI"))).Where(Function(x) x.StartsWith("ZQ")).ToList())
+        Assert.Equal({"ZQA", "ZQB"}, onTakilar())
+        Ekran.Yaz(Uye(Of Control)(lst, "txtAra"), "Ikinci*zqb")
+        Assert.Equal({"ZQB"}, onTakilar())
+        Ekran.Tus(Uye(Of Control)(lst, "GridControl1"), Keys.Enter)
+        Assert.Equal(7702, CInt(Ekran.Al(Function() v.GetRowCellValue(i, "STKFTEVRAKNO"))))
+        Ekran.Yap(Sub()
+                      v.SetRowCellValue(i, "STKFTONAY", True)
+                      v.SetRowCellValue(i, "STKFTMAXSATIR", 25)
+                  End Sub)
+        Kaydet(f)
+        Dim t = Vt.Tablo("SELECT STKFTMODUL, STKFTKOD, STKFTEVRAKNO, STKFTONAY, STKFTDIZDOS, STKFTMAXSATIR FROM STKFISTIP WHERE STKFTNO=9901")
+        Assert.Equal("1|ZQS1|7702|1|stk_stokfis.edf|25", String.Join("|", t.Rows(0).ItemArray.Select(Function(x) Convert.ToString(If(TypeOf x Is Boolean, If(x, 1, 0), x)))))
+        Ekran.HepsiniKapat()
+        f = Oturum.Ac("FrmTanimFisTip_Stok")
+        v = Uye(Of GridView)(f, "GridView1")
+        Assert.Equal(7702, CInt(Ekran.Al(Function() v.GetRowCellValue(Satir(v, "STKGENFTNO", 9901), "STKFTEVRAKNO"))))
+    End Sub
+
+    ' Job (Banka): the accounting and cash voucher-type columns take the picked types and the save writes them.
+    <Fact>
+    Public Sub BankaMuhasebeVeKasaFisTipiSecilir()
+        GenelTip("BAN", "BANFISTIP", 9902, "ZQB1")
+        GenelTip("MUH", Nothing, 9903, "ZQM1")
+        GenelTip("KAS", Nothing, 9904, "ZQK1")
+        Dim f = Oturum.Ac("FrmTanimFisTip_Banka")
+        Dim v = Uye(Of GridView)(f, "GridView11")
+        Dim i = Satir(v, "BANGENFTNO", 9902)
+        For Each p In {({"BANFTMUHFTNO", "ZQM1"}), ({"BANFTKASFTNO", "ZQK1"})}
+            HucreDugmesi(v, i, p(0))
+            Dim lst = Ekran.ModalBekle()
+            Ekran.Yaz(Uye(Of Control)(lst, "txtAra"), p(1))
+            Ekran.Tus(Uye(Of Control)(lst, "GridControl1"), Keys.Enter)
+        Next
+        Kaydet(f)
+        Assert.Equal("9903|9904", String.Join("|", Vt.Tablo("SELECT BANFTMUHFTNO, BANFTKASFTNO FROM BANFISTIP WHERE BANFTNO=9902").Rows(0).ItemArray))
+    End Sub
+
+    ' Job (Satınalma): the linked voucher-type columns of the purchasing grid take the picked type and the save writes it.
+    <Fact>
+    Public Sub SatinalmaIrsaliyeFisTipiSecilir()
+        GenelTip("SAT", "SATFISTIP", 9905, "ZQT1")
+        GenelTip("IRS", Nothing, 9906, "ZQI1")
+        Dim f = Oturum.Ac("FrmTanimFisTip_SatinAlma")
+        Dim v = Uye(Of GridView)(f, "GridView13")
+        Dim i = Satir(v, "SATGENFTNO", 9905)
+        HucreDugmesi(v, i, "SATFTIRSFTNO")
+        Dim lst = Ekran.ModalBekle()
+        Assert.NotNull(lst)
+        Ekran.Yaz(Uye(Of Control)(lst, "txtAra"), "ZQI1")
+        Ekran.Tus(Uye(Of Control)(lst, "GridControl1"), Keys.Enter)
+        Kaydet(f)
+        Assert.Equal(9906, CInt(Vt.Deger("SELECT SATFTIRSFTNO FROM SATFISTIP WHERE SATFTNO=9905")))
+    End Sub
+End Class
