@@ -446,7 +446,7 @@ Partial Public Class FrmTanimGenelFisTip
             Case Obredex.Enums.Moduller.Muhasebe : view = GridView4 : tablo = "MUHGENFISTIP"
             Case Obredex.Enums.Moduller.CekSenet : view = GridView5 : tablo = "CSNGENFISTIP"
             Case Obredex.Enums.Moduller.Irsaliye : view = GridView6 : tablo = "IRSGENFISTIP"
-            Case Obredex.Enums.Moduller.Uretim : view = GridView7 : tablo = "URTGENFISTIP"
+            Case Obredex.Enums.Moduller.Uretim : view = GridView7 : tablo = "TURTGENFISTIP"
             Case Obredex.Enums.Moduller.Siparis : view = GridView9 : tablo = "SIPGENFISTIP"
             Case Obredex.Enums.Moduller.Kasa : view = GridView10 : tablo = "KASGENFISTIP"
             Case Obredex.Enums.Moduller.Banka : view = GridView11 : tablo = "BANGENFISTIP"

@@ -135,3 +135,49 @@ Public Class TanimFisTipTests
         Assert.Equal(9906, CInt(Vt.Deger("SELECT SATFTIRSFTNO FROM SATFISTIP WHERE SATFTNO=9905")))
     End Sub
 End Class
+
+''' <summary>The other modules' grids of FrmTanimFisTip (each its own query and save): the master types load and the save writes them.</summary>
+Public Class TanimFisTipModulTests
+    Inherits EkranTesti
+
+    Private Yedek As DataTable, Tablo As String
+
+    Protected Overrides Sub Temizle()
+        If Yedek Is Nothing Then Return
+        Vt.Yap("DELETE FROM " & Tablo)
+        Dim kolonlar = Yedek.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToArray()
+        For Each r As DataRow In Yedek.Rows
+            Vt.Yap("INSERT INTO " & Tablo & " (" & String.Join(",", kolonlar) & ") VALUES (" &
+                   String.Join(",", kolonlar.Select(Function(c, i) "@p" & i)) & ")", kolonlar.Select(Function(c) r(c)).ToArray())
+        Next
+    End Sub
+
+    <Theory>
+    <InlineData("Cari", "CAR", "CARFISTIP", "GridView2", 2)>
+    <InlineData("Fatura", "FAT", "FATFISTIP", "GridView3", 3)>
+    <InlineData("Muhasebe", "MUH", "MUHFISTIP", "GridView4", 4)>
+    <InlineData("CekSenet", "CSN", "CSNFISTIP", "GridView5", 5)>
+    <InlineData("Irsaliye", "IRS", "IRSFISTIP", "GridView6", 6)>
+    <InlineData("Uretim", "URT", "TURTFISTIP", "GridView7", 7)>
+    <InlineData("Siparis", "SIP", "SIPFISTIP", "GridView9", 17)>
+    <InlineData("Kasa", "KAS", "KASFISTIP", "GridView10", 38)>
+    Public Sub ModulunTipleriYuklenirVeKaydedilir(modul As String, onEk As String, tablo As String, gorunum As String, no As Integer)
+        Me.Tablo = tablo
+        Yedek = Vt.Tablo("SELECT * FROM " & tablo)
+        Dim genel = If(onEk = "URT", "TURTGENFISTIP", onEk & "GENFISTIP")
+        Vt.Yap("DELETE FROM ERPMASTER.." & genel & " WHERE " & onEk & "GENFTNO=9911")
+        Vt.Yap("INSERT INTO ERPMASTER.." & genel & " (" & onEk & "GENFTNO, " & onEk & "GENFTKOD, " & onEk & "GENFTACIKLAMA) VALUES (9911, 'ZQG', 'Deneme')")
+        Try
+            Dim f = Oturum.Ac("FrmTanimFisTip_" & modul)
+            Dim v = Uye(Of GridView)(f, gorunum)
+            Dim i = Ekran.Al(Function() Enumerable.Range(0, v.DataRowCount).First(Function(k) Convert.ToString(v.GetRowCellValue(k, onEk & "GENFTNO")) = "9911"))
+            Ekran.Yap(Sub() v.SetRowCellValue(i, onEk & "FTEVRAKNO", 77))
+            Ekran.Tikla(Ekran.Bul(f, "BarButtonItem1"))
+            Assert.Equal("Kayıt yapılacaktır. Onaylıyor musunuz?", Ekran.Cevapla("Yes"))
+            Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
+            Assert.Equal("" & no & "|ZQG|77", String.Join("|", Vt.Tablo("SELECT " & onEk & "FTMODUL, " & onEk & "FTKOD, " & onEk & "FTEVRAKNO FROM " & tablo & " WHERE " & onEk & "FTNO=9911").Rows(0).ItemArray))
+        Finally
+            Vt.Yap("DELETE FROM ERPMASTER.." & genel & " WHERE " & onEk & "GENFTNO=9911")
+        End Try
+    End Sub
+End Class
