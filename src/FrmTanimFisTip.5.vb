@@ -133,27 +133,27 @@ Partial Public Class FrmTanimFisTip
         Try
             Select Case Mdl
 
-                Case Enums.Moduller.CariHesap
+                Case Enums.Moduller.Stok
                     GridView1.Focus()
-                Case Enums.Moduller.KasaMod
+                Case Enums.Moduller.Cari
                     GridView2.Focus()
-                Case Enums.Moduller.AlisSat
+                Case Enums.Moduller.Fatura
                     GridView3.Focus()
-                Case Enums.Moduller.SatinAlma
+                Case Enums.Moduller.Muhasebe
                     GridView4.Focus()
-                Case Enums.Moduller.Siparis
+                Case Enums.Moduller.CekSenet
                     GridView5.Focus()
-                Case Enums.Moduller.Perakende
+                Case Enums.Moduller.Irsaliye
                     GridView6.Focus()
-                Case Enums.Moduller.Egitim
+                Case Enums.Moduller.Uretim
                     GridView7.Focus()
-                Case Enums.Moduller.Crm
+                Case Enums.Moduller.Siparis
                     GridView9.Focus()
-                Case Enums.Moduller.Eksoz
+                Case Enums.Moduller.Kasa
                     GridView10.Focus()
                 Case Enums.Moduller.Banka
                     GridView11.Focus()
-                Case Enums.Moduller.Teklif
+                Case Enums.Moduller.SatinAlma
                     GridView13.Focus()
 
             End Select

@@ -21,27 +21,27 @@ Partial Public Class FrmTanimGenelFisTip
     Private Sub frmgenelfistiptanim_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Try
             Select Case Mdl
-                Case ObredexCommon.Obredex.Enums.Moduller.Cari
-                    GridView1.Focus()
                 Case ObredexCommon.Obredex.Enums.Moduller.Stok
+                    GridView1.Focus()
+                Case ObredexCommon.Obredex.Enums.Moduller.Cari
                     GridView2.Focus()
-                Case ObredexCommon.Obredex.Enums.Moduller.Order
-                    GridView3.Focus()
-                Case ObredexCommon.Obredex.Enums.Moduller.Irsaliye
-                    GridView4.Focus()
                 Case ObredexCommon.Obredex.Enums.Moduller.Fatura
-                    GridView5.Focus()
+                    GridView3.Focus()
                 Case ObredexCommon.Obredex.Enums.Moduller.Muhasebe
+                    GridView4.Focus()
+                Case ObredexCommon.Obredex.Enums.Moduller.CekSenet
+                    GridView5.Focus()
+                Case ObredexCommon.Obredex.Enums.Moduller.Irsaliye
                     GridView6.Focus()
-                Case ObredexCommon.Obredex.Enums.Moduller.Banka
+                Case ObredexCommon.Obredex.Enums.Moduller.Uretim
                     GridView7.Focus()
-                Case ObredexCommon.Obredex.Enums.Moduller.Serbest
+                Case ObredexCommon.Obredex.Enums.Moduller.Siparis
                     GridView9.Focus()
-                Case ObredexCommon.Obredex.Enums.Moduller.İhracat
+                Case ObredexCommon.Obredex.Enums.Moduller.Kasa
                     GridView10.Focus()
-                Case ObredexCommon.Obredex.Enums.Moduller.İthalat
+                Case ObredexCommon.Obredex.Enums.Moduller.Banka
                     GridView11.Focus()
-                Case ObredexCommon.Obredex.Enums.Moduller.UzakDoguMantolama
+                Case ObredexCommon.Obredex.Enums.Moduller.SatinAlma
                     GridView13.Focus()
             End Select
         Catch ex As Exception

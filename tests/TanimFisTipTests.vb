@@ -180,4 +180,14 @@ Public Class TanimFisTipModulTests
             Vt.Yap("DELETE FROM ERPMASTER.." & genel & " WHERE " & onEk & "GENFTNO=9911")
         End Try
     End Sub
+
+    ' Opening a module's screen puts the focus on that module's grid.
+    <Theory>
+    <InlineData("Siparis", "GridControl9")>
+    <InlineData("Stok", "GridControl1")>
+    Public Sub ModulunGridiOdaklanir(modul As String, grid As String)
+        Dim f = Oturum.Ac("FrmTanimFisTip_" & modul)
+        Dim g = Uye(Of Control)(f, grid)
+        Assert.True(Ekran.Al(Function() g.ContainsFocus))
+    End Sub
 End Class

@@ -82,4 +82,14 @@ Public Class TanimGenelFisTipTests
         Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
         Assert.Equal("Yeni", Vt.Deger("SELECT " & onEk & "GENFTACIKLAMA FROM " & Tablo & " WHERE " & onEk & "GENFTNO=9931"))
     End Sub
+
+    ' Opening a module's screen puts the focus on that module's grid.
+    <Theory>
+    <InlineData("Stok", "GridControl1")>
+    <InlineData("Kasa", "GridControl10")>
+    Public Sub ModulunGridiOdaklanir(modul As String, grid As String)
+        Dim f = Oturum.Ac("FrmTanimGenelFisTip_" & modul)
+        Dim g = Uye(Of Control)(f, grid)
+        Assert.True(Ekran.Al(Function() g.ContainsFocus))
+    End Sub
 End Class
