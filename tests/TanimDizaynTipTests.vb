@@ -1,0 +1,105 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
+
+''' <summary>FrmTanimDizaynTip, the print designs of the modules (OBREDEX_DESIGN) and who may use them (TDESIGNYETKI).</summary>
+Public Class TanimDizaynTipTests
+    Inherits EkranTesti
+
+    Private Const Dosya As String = "zq_etiket.repx"
+
+    Public Sub New()
+        IO.File.WriteAllText(IO.Path.Combine(ObredexCommon.Islemler.Path.DizaynPath, Dosya), "<ReportLayout Name=""zq_etiket""><Column Field=""DEPKOD"" /></ReportLayout>")
+    End Sub
+
+    Protected Overrides Sub Temizle()
+        Vt.Yap("DELETE FROM TDESIGNYETKI WHERE TDESYETKIDESID IN (SELECT DESID FROM OBREDEX_DESIGN WHERE DESCAPTION LIKE 'ZQ%')")
+        Vt.Yap("DELETE FROM OBREDEX_DESIGN WHERE DESCAPTION LIKE 'ZQ%'")
+    End Sub
+
+    Private Shared Function Ac() As Form
+        Dim f = Oturum.Ac("FrmTanimDizaynTip")
+        Ekran.CiftTikla(Uye(Of Control)(f, "GridControl1")) ' the first module, Depo Kartı
+        Return f
+    End Function
+
+    Private Shared Sub Doldur(f As Form, baslik As String, sorgu As String, p1 As String, dosya As String)
+        Ekran.Yaz(Uye(Of Control)(f, "txtDizaynCaption"), baslik)
+        Ekran.Yaz(Uye(Of Control)(f, "txtSrg"), sorgu)
+        Ekran.Yaz(Uye(Of Control)(f, "txtParam1"), p1)
+        Dim ad = Uye(Of ComboBoxEdit)(f, "txtDizaynName")
+        If dosya IsNot Nothing Then Ekran.Yap(Sub() ad.SelectedItem = dosya)
+    End Sub
+
+    ' Job: a module's design is saved with its query, layout file, caption and the ticked users; picking it from the
+    ' module's list fills the editor and ticks its users; the delete removes it with its permissions.
+    <Fact>
+    Public Sub DizaynKaydedilirAcilirVeSilinir()
+        Dim f = Ac()
+        Assert.Contains(Dosya, Ekran.Al(Function() Uye(Of ComboBoxEdit)(f, "txtDizaynName").Properties.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToList()))
+        Doldur(f, "ZQ Depo Etiketi", "SELECT DEPKOD FROM DEPO WHERE DEPKOD=@PARAM1", "ZQ1", Dosya)
+        Dim yetki = Uye(Of GridView)(f, "GridViewYetkiListesi")
+        Ekran.Yap(Sub() yetki.SelectRow(Enumerable.Range(0, yetki.DataRowCount).First(Function(i) CStr(yetki.GetRowCellValue(i, "KULKOD")) = "ADMIN")))
+        Ekran.Tikla(Ekran.Bul(f, "btnKaydet"))
+        Assert.Equal("Kayıt yapılacaktır. Onaylıyor musunuz?", Ekran.Cevapla("Yes"))
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
+        Dim t = Vt.Tablo("SELECT DESID, DESMODUL, DESNAME, DESQUERY FROM OBREDEX_DESIGN WHERE DESCAPTION='ZQ Depo Etiketi'")
+        Assert.Equal("15|" & Dosya & "|SELECT DEPKOD FROM DEPO WHERE DEPKOD=@PARAM1", String.Join("|", t.Rows(0).ItemArray.Skip(1)))
+        Dim id = CInt(t.Rows(0)("DESID"))
+        Assert.Equal("ADMIN", Vt.Deger("SELECT TDESYETKIKULKOD FROM TDESIGNYETKI WHERE TDESYETKIDESID=@p0", id))
+
+        Ekran.HepsiniKapat()
+        f = Ac()
+        Dim liste = Uye(Of GridView)(f, "GridView3")
+        Ekran.Yap(Sub() liste.FocusedRowHandle = Enumerable.Range(0, liste.DataRowCount).First(Function(i) CStr(liste.GetRowCellValue(i, "DESCAPTION")) = "ZQ Depo Etiketi"))
+        Ekran.CiftTikla(Uye(Of Control)(f, "GridControl3"))
+        Assert.Equal("SELECT DEPKOD FROM DEPO WHERE DEPKOD=@PARAM1", Ekran.Al(Function() Uye(Of Control)(f, "txtSrg").Text))
+        Assert.Equal(Dosya, Ekran.Al(Function() CStr(Uye(Of ComboBoxEdit)(f, "txtDizaynName").SelectedItem)))
+        yetki = Uye(Of GridView)(f, "GridViewYetkiListesi")
+        Assert.Equal({"ADMIN"}, Ekran.Al(Function() yetki.GetSelectedRows().Select(Function(i) CStr(yetki.GetRowCellValue(i, "KULKOD"))).ToArray()))
+
+        Ekran.Tikla(Ekran.Bul(f, "btnSil"))
+        Assert.Equal("Seçili dizayn kaydı ve kullanıcı yetkileri silinecektir. Devam etmek istiyor musunuz?", Ekran.Cevapla("Yes"))
+        Assert.Equal("Dizayn kaydı ve bağlı kullanıcı yetkileri silindi.", Ekran.Cevapla("OK"))
+        Assert.Equal(0, Vt.Say("OBREDEX_DESIGN", "DESID=@p0", {id}))
+        Assert.Equal(0, Vt.Say("TDESIGNYETKI", "TDESYETKIDESID=@p0", {id}))
+    End Sub
+
+    ' "Verileri Getir" refuses an empty query, a parameter the query does not use or lacks, and a query that writes.
+    <Theory>
+    <InlineData("", "", "Lütfen Sorgu Giriniz ...")>
+    <InlineData("SELECT 1", "x", "Lütfen Sorguya Parametre Bilgisi Ekleyiniz ...")>
+    <InlineData("SELECT @PARAM1", "", "Lütfen Parametre Belirtiniz ...")>
+    <InlineData("SELECT @PARAM1, @PARAM3", "x", "Lütfen Parametre 3 Belirtiniz ...")>
+    <InlineData("DELETE FROM DEPO", "", "Sorgu İçerisinde Silme İşlemi Gerçekleştirilemez ...")>
+    <InlineData("update DEPO SET DEPADI=''", "", "Sorgu İçerisinde Update İşlemi Gerçekleştirilemez ...")>
+    Public Sub SorguKurallari(sorgu As String, p1 As String, mesaj As String)
+        Dim f = Ac()
+        Doldur(f, "", sorgu, p1, Nothing)
+        Ekran.Tikla(Ekran.Bul(f, "BarButtonItem1"))
+        Assert.Equal(mesaj, Ekran.Cevapla("OK"))
+    End Sub
+
+    ' "Verileri Getir" lists the query's rows with the parameter bound.
+    <Fact>
+    Public Sub SorguVerileriGetirilir()
+        Dim f = Ac()
+        Doldur(f, "", "SELECT @PARAM1 AS DEGER", "ZQ5", Nothing)
+        Ekran.Tikla(Ekran.Bul(f, "BarButtonItem1"))
+        Dim v = Uye(Of GridView)(f, "GridView2")
+        Assert.Equal("ZQ5", Ekran.Al(Function() CStr(v.GetRowCellValue(0, "DEGER"))))
+    End Sub
+
+    ' The save refuses a design without a layout file or without a caption.
+    <Theory>
+    <InlineData("ZQ Başlık", Nothing, "Lütfen Dizayn Dosyası Seçiniz ...")>
+    <InlineData("", Dosya, "Lütfen Dizayn Tanımı Belirtiniz ...")>
+    Public Sub KayitKurallari(baslik As String, dosya As String, mesaj As String)
+        Dim f = Ac()
+        Doldur(f, baslik, "SELECT 1 AS X", "", dosya)
+        Ekran.Tikla(Ekran.Bul(f, "btnKaydet"))
+        Assert.Equal(mesaj, Ekran.Cevapla("OK"))
+        Assert.Null(Ekran.MesajBekle(0.5))
+        Assert.Equal(0, Vt.Say("OBREDEX_DESIGN", "DESCAPTION LIKE 'ZQ%'"))
+    End Sub
+End Class
