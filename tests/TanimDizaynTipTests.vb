@@ -102,4 +102,21 @@ Public Class TanimDizaynTipTests
         Assert.Null(Ekran.MesajBekle(0.5))
         Assert.Equal(0, Vt.Say("OBREDEX_DESIGN", "DESCAPTION LIKE 'ZQ%'"))
     End Sub
+
+    ' Job: "Tasarım" runs the query and opens the designer on the chosen layout file with the rows; with no file it asks
+    ' for a caption first.
+    <Fact>
+    Public Sub TasarimciAcilir()
+        Dim f = Ac()
+        Doldur(f, "", "SELECT @PARAM1 AS DEPKOD", "ZQ5", Nothing)
+        Ekran.Tikla(Ekran.Bul(f, "btnTasarim"))
+        Assert.Equal("Yeni tasarım açmadan önce Dizayn Tanımı belirtiniz ...", Ekran.Cevapla("OK"))
+        Doldur(f, "", "SELECT @PARAM1 AS DEPKOD", "ZQ5", Dosya)
+        Ekran.Tikla(Ekran.Bul(f, "btnTasarim"))
+        Dim tasarim = Ekran.AcikFormlar().Single(Function(x) x.GetType().Name = "ReportDesignerForm")
+        Ekran.Kaydet(tasarim)
+        Dim rapor = CType(Ekran.Bul(tasarim, "report"), DevExpress.XtraReports.UI.XtraReport)
+        Assert.Equal("zq_etiket", rapor.Name)
+        Assert.Equal("ZQ5", CType(rapor.DataSource, DataTable).Rows(0)("DEPKOD"))
+    End Sub
 End Class
