@@ -1,0 +1,107 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraGrid.Views.Grid
+Imports DevExpress.XtraReports.UI
+Imports ObredexCommon
+Imports ObredexCommon.Obredex.Enums
+Imports Xunit
+
+''' <summary>FrmListDizaynTip, the print-design chooser the depot and service cards open with their parameters.</summary>
+Public Class ListDizaynTipTests
+    Inherits EkranTesti
+
+    Private Const Dosya As String = "zq_liste.repx"
+
+    Public Sub New()
+        IO.File.WriteAllText(IO.Path.Combine(Islemler.Path.DizaynPath, Dosya), "<ReportLayout Name=""zq_liste"" Caption=""ZQ Etiket""><Column Field=""KOD"" /><Column Field=""ADI"" /></ReportLayout>")
+        Temizle()
+        Vt.Yap("INSERT INTO OBREDEX_DESIGN (DESMODUL, DESQUERY, DESNAME, DESCAPTION) VALUES " &
+               "(15, 'SELECT @PARAM1 AS KOD, ''Deneme'' AS ADI', @p0, 'ZQ Etiket'), (15, 'SELECT 1 AS KOD', @p0, 'ZQ Yetkili'), (41, 'SELECT 1', @p0, 'ZQ Hizmet')", Dosya)
+    End Sub
+
+    Protected Overrides Sub Temizle()
+        Vt.Yap("DELETE FROM TDESIGNYETKI WHERE TDESYETKIDESID IN (SELECT DESID FROM OBREDEX_DESIGN WHERE DESCAPTION LIKE 'ZQ%')")
+        Vt.Yap("DELETE FROM OBREDEX_DESIGN WHERE DESCAPTION LIKE 'ZQ%'")
+    End Sub
+
+    Private Shared Function Basliklar(f As Form) As List(Of String)
+        Dim v = Uye(Of GridView)(f, "GridView3")
+        Return Ekran.Al(Function() Enumerable.Range(0, v.DataRowCount).Select(Function(i) CStr(v.GetRowCellValue(i, "DESCAPTION"))).Where(Function(x) x.StartsWith("ZQ")).ToList())
+    End Function
+
+    ' Presses one of the buttons of a design's row, as the user does.
+    Private Shared Sub Dugme(f As Form, baslik As String, indeks As Integer)
+        Dim v = Uye(Of GridView)(f, "GridView3")
+        Dim kolon = Uye(Of GridColumn)(f, "GridColumn1")
+        Ekran.Yap(Sub()
+                      v.FocusedRowHandle = Enumerable.Range(0, v.DataRowCount).First(Function(i) CStr(v.GetRowCellValue(i, "DESCAPTION")) = baslik)
+                      v.FocusedColumn = kolon
+                      v.ShowEditor()
+                      Dim ed = CType(v.ActiveEditor, ButtonEdit)
+                      ed.PerformClick(ed.Properties.Buttons(indeks))
+                  End Sub)
+    End Sub
+
+    ' Job: the module's designs are listed (an administrator sees all); the preview runs the design's query with the
+    ' caller's parameter and shows its layout; the form then closes with OK.
+    <Fact>
+    Public Sub DizaynOnizlenir()
+        Dim d = Oturum.DiyalogAc(Function() New AllaRex.FrmListDizaynTip(Design.Moduller.Depolar, "ZQ7", "", ""))
+        Assert.Equal({"ZQ Etiket", "ZQ Yetkili"}, Basliklar(d.Form))
+        Dugme(d.Form, "ZQ Etiket", 0)
+        Dim onizleme = Ekran.AcikFormlar().Single(Function(x) x.GetType().Name = "ReportPreviewForm")
+        Ekran.Kaydet(onizleme)
+        Dim rapor = CType(Ekran.Bul(onizleme, "report"), XtraReport)
+        Assert.Equal("zq_liste", rapor.Name)
+        Assert.Equal("ZQ7|Deneme", String.Join("|", CType(rapor.DataSource, DataTable).Rows(0).ItemArray))
+        Ekran.Kapat(d.Form)
+        Assert.Equal(DialogResult.OK, d.Sonuc)
+    End Sub
+
+    ' A user who is not an administrator sees only the designs granted to him.
+    <Fact>
+    Public Sub YetkiliDizaynlarListelenir()
+        Dim desId = Vt.Deger("SELECT DESID FROM OBREDEX_DESIGN WHERE DESCAPTION='ZQ Yetkili'")
+        Vt.Yap("INSERT INTO TDESIGNYETKI (TDESYETKIKULKOD, TDESYETKIDESID, TDESYETKIIZIN) VALUES (@p0, @p1, 1)", Islemler.KulKod, desId)
+        Dim yonetici = Islemler.KulInfo.KULYONETICI, admin = Islemler.KulInfo.KULADMIN
+        Try
+            Islemler.KulInfo.KULYONETICI = 0 : Islemler.KulInfo.KULADMIN = 0
+            Dim d = Oturum.DiyalogAc(Function() New AllaRex.FrmListDizaynTip(Design.Moduller.Depolar, "ZQ7", "", ""))
+            Assert.Equal({"ZQ Yetkili"}, Basliklar(d.Form))
+            Ekran.Kapat(d.Form)
+        Finally
+            Islemler.KulInfo.KULYONETICI = yonetici : Islemler.KulInfo.KULADMIN = admin
+        End Try
+    End Sub
+
+    ' Job: the export button opens the export screen on the design's report.
+    <Fact>
+    Public Sub DizaynDisariAktarilir()
+        Dim d = Oturum.DiyalogAc(Function() New AllaRex.FrmListDizaynTip(Design.Moduller.Depolar, "ZQ7", "", ""))
+        Dugme(d.Form, "ZQ Etiket", 2)
+        Dim ex = Ekran.ModalBekle(10, {d.Form})
+        Ekran.Kaydet(ex)
+        Assert.Equal("FrmExport", ex.GetType().Name)
+        Ekran.Kapat(ex)
+        Ekran.Kapat(d.Form)
+    End Sub
+
+    ' Printing straight to a printer asks for a printer, then for a number of copies; the bulk PDF refuses an empty list.
+    <Theory>
+    <InlineData(Nothing, 1, 3, "Lütfen Yazıcı Seçiniz ...")>
+    <InlineData("ZQ Yazıcı", 0, 3, "Lütfen Miktar Giriniz ...")>
+    <InlineData("ZQ Yazıcı", 1, 4, "PDF çıkarmak için seçili kayıt bulunamadı.")>
+    Public Sub YaziciVePdfKurallari(yazici As String, miktar As Integer, indeks As Integer, mesaj As String)
+        Dim d = Oturum.DiyalogAc(Function() New AllaRex.FrmListDizaynTip(Design.Moduller.Depolar, "ZQ7", "", "", New DataTable, "KOD"))
+        Dim combo = Uye(Of ComboBoxEdit)(d.Form, "comboYazici")
+        Ekran.Yap(Sub()
+                      combo.Properties.Items.Clear()
+                      combo.EditValue = Nothing
+                      If yazici IsNot Nothing Then combo.Properties.Items.Add(yazici) : combo.SelectedItem = yazici
+                      Uye(Of SpinEdit)(d.Form, "txtMiktar").EditValue = miktar
+                  End Sub)
+        Dugme(d.Form, "ZQ Etiket", indeks)
+        Assert.Equal(mesaj, Ekran.Cevapla("OK"))
+        Ekran.Kapat(d.Form)
+    End Sub
+End Class
