@@ -99,6 +99,34 @@ Public Class TanimFisTipTests
         Assert.Equal(7702, CInt(Ekran.Al(Function() v.GetRowCellValue(Satir(v, "STKGENFTNO", 9901), "STKFTEVRAKNO"))))
     End Sub
 
+    ' Job (Stok): the price-type button lists the price types of the row's direction (purchase or sale), the group button
+    ' lists the accounting groups; the picks are saved.
+    <Fact>
+    Public Sub StokFiyatTipiVeMuhasebeGrubuSecilir()
+        GenelTip("STK", "STKFISTIP", 9907, "ZQS2", 2)
+        Vt.Yap("DELETE FROM STKFIYTIP WHERE STKFTFIYADI LIKE 'ZQ%'")
+        Vt.Yap("INSERT INTO STKFIYTIP (STKFTFIYNO, STKFTFIYADI, STKFTFIYACK, STKFTFIYTIPI) VALUES (9801, 'ZQ Alış', '', 1), (9802, 'ZQ Satış', '', 2)")
+        Sil.Add("DELETE FROM STKFIYTIP WHERE STKFTFIYADI LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM MUHSINIFGRUP WHERE MUHSGKOD LIKE 'ZQ%'")
+        Vt.Yap("INSERT INTO MUHSINIFGRUP (MUHSGKOD, MUHSGADI1, MUHSGADI2) VALUES ('ZQG9', 'Deneme Grup', '')")
+        Sil.Add("DELETE FROM MUHSINIFGRUP WHERE MUHSGKOD LIKE 'ZQ%'")
+        Dim f = Oturum.Ac("FrmTanimFisTip_Stok")
+        Dim v = Uye(Of GridView)(f, "GridView1")
+        Dim i = Satir(v, "STKGENFTNO", 9907)
+        HucreDugmesi(v, i, "STKFTFIYTIP")
+        Dim lst = Ekran.FormBekle(Of AllaRex.FrmListStkFiyatTip)()
+        Dim lv = Uye(Of GridView)(lst, "GridView1")
+        Assert.Equal({"ZQ Satış"}, Ekran.Al(Function() Enumerable.Range(0, lv.DataRowCount).Select(Function(k) CStr(lv.GetRowCellValue(k, "STKFTFIYADI"))).Where(Function(x) x.StartsWith("ZQ")).ToArray()))
+        Ekran.Yap(Sub() lv.FocusedRowHandle = Enumerable.Range(0, lv.DataRowCount).First(Function(k) CStr(lv.GetRowCellValue(k, "STKFTFIYADI")) = "ZQ Satış"))
+        Ekran.CiftTikla(Uye(Of Control)(lst, "GridControl1"))
+        HucreDugmesi(v, i, "STKFTMUHGRUP")
+        Dim grp = Ekran.ModalBekle()
+        Ekran.Yaz(Uye(Of Control)(grp, "txtAra"), "ZQG9")
+        Ekran.CiftTikla(Uye(Of Control)(grp, "GridControl1"))
+        Kaydet(f)
+        Assert.Equal("9802|ZQG9", String.Join("|", Vt.Tablo("SELECT STKFTFIYTIP, STKFTMUHGRUP FROM STKFISTIP WHERE STKFTNO=9907").Rows(0).ItemArray))
+    End Sub
+
     ' Job (Banka): the accounting and cash voucher-type columns take the picked types and the save writes them.
     <Fact>
     Public Sub BankaMuhasebeVeKasaFisTipiSecilir()
