@@ -77,7 +77,7 @@ Partial Public Class FrmTanimFisTip
     End Sub
 
     ''' <summary>
-    ''' Acts only when the form is opened for the offer module. The columns checked below belong to
+    ''' Acts only when the form is opened for the purchasing module. The columns checked below belong to
     ''' GridView13.
     ''' </summary>
     Private Sub satbttn_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles satbttn.ButtonClick
@@ -86,7 +86,7 @@ Partial Public Class FrmTanimFisTip
 
         Select Case Mdl
 
-            Case Enums.Moduller.Teklif
+            Case Enums.Moduller.SatinAlma
                 If FildName = GridColumn151.FieldName Then
 
                     ' Lists numbering series for the offer module and writes the chosen series
@@ -133,27 +133,27 @@ Partial Public Class FrmTanimFisTip
         Try
             Select Case Mdl
 
-                Case Enums.Moduller.CariHesap
+                Case Enums.Moduller.Stok
                     GridView1.Focus()
-                Case Enums.Moduller.KasaMod
+                Case Enums.Moduller.Cari
                     GridView2.Focus()
-                Case Enums.Moduller.AlisSat
+                Case Enums.Moduller.Fatura
                     GridView3.Focus()
-                Case Enums.Moduller.SatinAlma
+                Case Enums.Moduller.Muhasebe
                     GridView4.Focus()
-                Case Enums.Moduller.Siparis
+                Case Enums.Moduller.CekSenet
                     GridView5.Focus()
-                Case Enums.Moduller.Perakende
+                Case Enums.Moduller.Irsaliye
                     GridView6.Focus()
-                Case Enums.Moduller.Egitim
+                Case Enums.Moduller.Uretim
                     GridView7.Focus()
-                Case Enums.Moduller.Crm
+                Case Enums.Moduller.Siparis
                     GridView9.Focus()
-                Case Enums.Moduller.Eksoz
+                Case Enums.Moduller.Kasa
                     GridView10.Focus()
                 Case Enums.Moduller.Banka
                     GridView11.Focus()
-                Case Enums.Moduller.Teklif
+                Case Enums.Moduller.SatinAlma
                     GridView13.Focus()
 
             End Select
