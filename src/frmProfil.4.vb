@@ -448,15 +448,15 @@ Partial Public Class FrmProfil
             Try
                 Dim Mail As New System.Net.Mail.MailMessage
                 Dim Smtp As New System.Net.Mail.SmtpClient
-                Mail.From = New System.Net.Mail.MailAddress(FIRMAEPOSTA, FIRMAEPOSTAUNVAN)
-                Mail.To.Add(GONDERILECEKEPOSTA)
+                Mail.From = New System.Net.Mail.MailAddress(txtEposta.Text, txtEpostaAd.Text)
+                Mail.To.Add(txtEposta.Text)
                 Mail.IsBodyHtml = True
                 Mail.Subject = "Test Mail"
                 Mail.Body = "Test Mail"
-                Smtp.EnableSsl = FIRMAEPOSTASSL
-                Smtp.Credentials = New System.Net.NetworkCredential(CStr(FIRMAEPOSTA), CStr(FIRMAEPOSTASIFRE))
-                Smtp.Port = FIRMAEPOSTAPORT
-                Smtp.Host = FIRMAEPOSTAHOST
+                Smtp.EnableSsl = checkSSL.Checked
+                Smtp.Credentials = New System.Net.NetworkCredential(txtEposta.Text, txtEpostaSifre.Text)
+                Smtp.Port = txtPort.Text
+                Smtp.Host = txtHost.Text
                 Smtp.Send(Mail)
                 transaction.Commit()
                 Msg.Mesaj("Başarıyla Gönderildi ...", False)

@@ -1,0 +1,172 @@
+Imports AllaRex
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
+
+''' <summary>
+''' FrmProfil as the main window opens it (with its menu and the start-up check): my-menu and start-up screens, the
+''' profile save, the password change and the test mail; and the main window opening the start-up screens.
+''' </summary>
+Public Class ProfilTests
+    Inherits EkranTesti
+
+    ' The session user's row as the seed has it; the tests put it back (other developers log in with it).
+    Private Shared ReadOnly Asil As DataTable = Vt.Tablo("SELECT KULMAILADI, KULMAIL, KULMAILSIFRE, KULMAILHOST, KULMAILPORT, KULMAILSSL, KULMAILIMZA, KULTEMA FROM ERPMASTER..TKULDETAY WHERE KULKOD='ADMIN'")
+
+    Public Sub New()
+        Temizle()
+    End Sub
+
+    Protected Overrides Sub Temizle()
+        Vt.Yap("DELETE FROM ERPMASTER..TKULMENU WHERE KULKOD='ADMIN'")
+        Dim r = Asil.Rows(0)
+        Vt.Yap("UPDATE ERPMASTER..TKULDETAY SET KULSIFRE='1234', KULMAILADI=@p0, KULMAIL=@p1, KULMAILSIFRE=@p2, KULMAILHOST=@p3, KULMAILPORT=@p4, KULMAILSSL=@p5, KULMAILIMZA=@p6, KULTEMA=@p7 WHERE KULKOD='ADMIN'",
+               r(0), r(1), r(2), r(3), r(4), r(5), r(6), r(7))
+    End Sub
+
+    ''' <summary>Focuses the row of a view whose field holds the value.</summary>
+    Private Shared Sub Odakla(f As Form, gorunum As String, alan As String, deger As String)
+        Dim gv = Uye(Of GridView)(f, gorunum)
+        Dim satir = Ekran.Al(Function()
+                                 For i = 0 To gv.DataRowCount - 1
+                                     If CStr(gv.GetRowCellValue(i, alan)).Trim() = deger Then Return i
+                                 Next
+                                 Return -1
+                             End Function)
+        Assert.True(satir >= 0, deger & " listede yok")
+        Ekran.Calistir(Sub() gv.FocusedRowHandle = satir)
+    End Sub
+
+    ''' <summary>Selects a tab page as a user does (its buttons can be pressed only while it shows).</summary>
+    Private Shared Sub Sekme(f As Form, sayfa As String)
+        Dim tab = Uye(Of DevExpress.XtraTab.XtraTabControl)(f, "XtraTabControl1")
+        Dim p = Uye(Of DevExpress.XtraTab.XtraTabPage)(f, sayfa)
+        Ekran.Yap(Sub() tab.SelectedTabPage = p)
+    End Sub
+
+    Private Shared Function Degerler(f As Form, gorunum As String, alan As String) As List(Of String)
+        Dim gv = Uye(Of GridView)(f, gorunum)
+        Return Ekran.Al(Function() Enumerable.Range(0, gv.DataRowCount).Select(Function(i) CStr(gv.GetRowCellValue(i, alan)).Trim()).ToList())
+    End Function
+
+    Private Shared Sub Kaydet(f As Form)
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
+        Ekran.Cevapla("Yes")
+        Assert.StartsWith("Profil kaydedildi.", Ekran.Cevapla("OK"))
+    End Sub
+
+    <Fact>
+    Public Sub BenimMenumVeAcilisEkranlariKaydedilirVeYenidenAcilincaGorunur()
+        Dim f = Oturum.Ac("FrmProfil")
+        Sekme(f, "XtraTabPage2")
+        Odakla(f, "GridView1", "NAME", "FrmListSirket")
+        Ekran.Tikla(Uye(Of Control)(f, "btnEkle"))
+        Odakla(f, "GridView1", "NAME", "FrmListSatici")
+        Ekran.Tikla(Uye(Of Control)(f, "btnEkle"))
+        Sekme(f, "tabAcilisEkranlari")
+        Odakla(f, "GridViewAcilisKaynak", "NAME", "FrmListVerdaire")
+        Ekran.Tikla(Uye(Of Control)(f, "btnAcilisEkle"))
+        Kaydet(f)
+        Assert.Equal(2, Vt.Say("ERPMASTER..TKULMENU", "KULKOD='ADMIN' AND KONU=1 AND USTMENU='Listeler'"))
+        Assert.Equal("Vergi Daireleri", Vt.Deger("SELECT ALTMENU FROM ERPMASTER..TKULMENU WHERE KULKOD='ADMIN' AND KONU=2 AND NAME='FrmListVerdaire'"))
+        Ekran.Kapat(f)
+        Dim g = Oturum.Ac("FrmProfil")
+        Assert.Equal({"Şirketler", "Satıcılar"}, Degerler(g, "GridView2", "ALTMENU"))
+        Assert.Equal({"Vergi Daireleri"}, Degerler(g, "GridViewAcilis", "ALTMENU"))
+    End Sub
+
+    <Fact>
+    Public Sub MenuSirasiDegisirVeKaldirilanSilinir()
+        Dim f = Oturum.Ac("FrmProfil")
+        Sekme(f, "XtraTabPage2")
+        For Each ad In {"FrmListSirket", "FrmListSatici", "FrmBildirimlerim"}
+            Odakla(f, "GridView1", "NAME", ad)
+            Ekran.Tikla(Uye(Of Control)(f, "btnEkle"))
+        Next
+        Odakla(f, "GridView2", "NAME", "FrmListSatici")
+        Ekran.Tikla(Uye(Of Control)(f, "btnMenuYukari"))
+        Ekran.Tikla(Uye(Of Control)(f, "btnKategoriAsagi"))
+        Odakla(f, "GridView2", "NAME", "FrmListSirket")
+        Ekran.Tikla(Uye(Of Control)(f, "btnKaldir"))
+        Kaydet(f)
+        Dim dt = Vt.Tablo("SELECT NAME FROM ERPMASTER..TKULMENU WHERE KULKOD='ADMIN' AND KONU=1 ORDER BY MENUID")
+        Assert.Equal({"FrmBildirimlerim", "FrmListSatici"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub CiftEklemeVeSecimsizEklemeUyarir()
+        Dim f = Oturum.Ac("FrmProfil")
+        Sekme(f, "XtraTabPage2")
+        Odakla(f, "GridView1", "NAME", "FrmListSirket")
+        Ekran.Tikla(Uye(Of Control)(f, "btnEkle"))
+        Ekran.Baslat(Sub() Uye(Of SimpleButton)(f, "btnEkle").PerformClick())
+        Assert.Equal("İşlem Zaten Ekli ...", Ekran.Cevapla("OK"))
+        Sekme(f, "tabAcilisEkranlari")
+        Odakla(f, "GridViewAcilisKaynak", "NAME", "FrmListSirket")
+        Ekran.Tikla(Uye(Of Control)(f, "btnAcilisEkle"))
+        Ekran.Baslat(Sub() Uye(Of SimpleButton)(f, "btnAcilisEkle").PerformClick())
+        Assert.Equal("Bu ekran açılış listesinde zaten var.", Ekran.Cevapla("OK"))
+        Sekme(f, "XtraTabPage2")
+        Ekran.Calistir(Sub() Uye(Of GridView)(f, "GridView1").FocusedRowHandle = -1)
+        Ekran.Baslat(Sub() Uye(Of SimpleButton)(f, "btnEkle").PerformClick())
+        Assert.Equal("Lütfen geçerli bir satır seçiniz.", Ekran.Cevapla("OK"))
+    End Sub
+
+    <Fact>
+    Public Sub AnaPencereAcilisEkranlariniAcar()
+        Vt.Yap("INSERT INTO ERPMASTER..TKULMENU (KULKOD, KONU, USTMENU, ALTMENU, NAME) VALUES ('ADMIN', 2, 'Listeler', 'Vergi Daireleri', 'FrmListVerdaire')")
+        Ekran.Goster(Function() Ekran.Kaydet(New FrmAnaMenu))
+        Assert.NotNull(Ekran.FormBekle(Of FrmListVerdaire)(5))
+    End Sub
+
+    <Fact>
+    Public Sub SifreDegisikligiEskiSifreyiSorar()
+        Dim f = Oturum.Ac("FrmProfil")
+        Dim sifre = Uye(Of ButtonEdit)(f, "txtSifre")
+        SifreDialogu(sifre, "yanlis", "ZQ5678")
+        Assert.Equal("Eski Şifreniz Hatalı ...", Ekran.Cevapla("OK"))
+        Assert.Equal("1234", Ekran.Al(Function() sifre.Text))
+        SifreDialogu(sifre, "1234", "ZQ5678")
+        Assert.Equal("ZQ5678", Ekran.Al(Function() sifre.Text))
+    End Sub
+
+    Private Shared Sub SifreDialogu(sifre As ButtonEdit, eski As String, yeni As String)
+        Ekran.Baslat(Sub() sifre.PerformClick(sifre.Properties.Buttons(0)))
+        Dim d = Ekran.ModalBekle()
+        Assert.NotNull(d)
+        Dim kutular = Ekran.Al(Function() Ekran.TumKontroller(d).OfType(Of TextEdit)().ToList())
+        Ekran.Yaz(kutular(0), eski)
+        Ekran.Yaz(kutular(1), yeni)
+        Ekran.DugmeyeBas(d, "OK")
+        Ekran.Bekle()
+    End Sub
+
+    <Fact>
+    Public Sub TestPostasiYazilanSunucuyaGider()
+        Dim port = 2600 + Process.GetCurrentProcess().Id Mod 1000
+        Dim cikti = IO.Path.GetTempFileName()
+        Dim sunucu = Process.Start(New ProcessStartInfo("/bin/sh", "-c ""exec /usr/bin/python3 -u -m aiosmtpd -n -l 127.0.0.1:" & port & " > " & cikti & " 2>&1""") With {.UseShellExecute = False})
+        Try
+            Threading.Thread.Sleep(1500)
+            Dim f = Oturum.Ac("FrmProfil")
+            Ekran.Yaz(Uye(Of Control)(f, "txtEposta"), "")
+            Ekran.Tikla(Uye(Of Control)(f, "btnTest"))
+            Assert.Equal("Lütfen E-Posta Alanını Doldurunuz ...", Ekran.Cevapla("OK"))
+            Ekran.Yaz(Uye(Of Control)(f, "txtEpostaAd"), "ZQ Deneme")
+            Ekran.Yaz(Uye(Of Control)(f, "txtEposta"), "zq@deneme.local")
+            Ekran.Yaz(Uye(Of Control)(f, "txtEpostaSifre"), "gizli")
+            Ekran.Yaz(Uye(Of Control)(f, "txtHost"), "127.0.0.1")
+            Ekran.Yaz(Uye(Of Control)(f, "txtPort"), CStr(port))
+            Ekran.Tikla(Uye(Of Control)(f, "btnTest"))
+            Assert.Equal("Başarıyla Gönderildi ...", Ekran.Cevapla("OK", 30))
+            Threading.Thread.Sleep(500)
+            Dim alinan = IO.File.ReadAllText(cikti)
+            Assert.Contains("Subject: Test Mail", alinan)
+            Assert.Contains("zq@deneme.local", alinan)
+        Finally
+            sunucu.Kill()
+            sunucu.WaitForExit(5000)
+            IO.File.Delete(cikti)
+        End Try
+    End Sub
+End Class
