@@ -1,0 +1,91 @@
+Imports AllaRex
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
+
+''' <summary>FrmBildirimlerim: incoming and sent notifications with their recipients, marking read, opening the record.</summary>
+Public Class BildirimlerimTests
+    Inherits EkranTesti
+
+    Public Sub New()
+        Temizle()
+    End Sub
+
+    Protected Overrides Sub Temizle()
+        Vt.Yap("DELETE FROM TBILDIRIMAKT WHERE BILDIRIMID < 0 OR BILDIRIMID IN (SELECT ID FROM TBILDIRIM WHERE ACIKLAMA LIKE 'ZQ%')")
+        Vt.Yap("DELETE FROM TBILDIRIM WHERE ACIKLAMA LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM CARKART WHERE CARKOD LIKE 'ZQ%'")
+    End Sub
+
+    ''' <summary>A notification from olusturan to alici; returns its ID.</summary>
+    Private Shared Function Bildirim(aciklama As String, olusturan As String, alici As String, Optional modul As Integer = 0, Optional kod As String = "", Optional okundu As Integer = 0) As Integer
+        Vt.Yap("INSERT INTO TBILDIRIM (MODUL, KONU, TIPI, ACIKLAMA, ICERIK, KYTKOD, OLUSTURAN) VALUES (@p0, 1, 1, @p1, 'İçerik', @p2, @p3)", modul, aciklama, kod, olusturan)
+        Dim id = CInt(Vt.Deger("SELECT MAX(ID) FROM TBILDIRIM WHERE ACIKLAMA=@p0", aciklama))
+        Vt.Yap("INSERT INTO TBILDIRIMAKT (BILDIRIMID, KULKOD, OKUNDU) VALUES (@p0, @p1, @p2)", id, alici, okundu)
+        Return id
+    End Function
+
+    Private Shared Function Satir(gv As GridView, alan As String, deger As Object) As Integer
+        Return Ekran.Al(Function()
+                            For i = 0 To gv.DataRowCount - 1
+                                If Object.Equals(gv.GetRowCellValue(i, alan), deger) OrElse CStr(gv.GetRowCellValue(i, alan)) = CStr(deger) Then Return i
+                            Next
+                            Return -1
+                        End Function)
+    End Function
+
+    ''' <summary>Focuses the row as a click does (moving off first, so the focus change is raised).</summary>
+    Private Shared Sub Odakla(gv As GridView, alan As String, deger As Object)
+        Dim i = Satir(gv, alan, deger)
+        Assert.True(i >= 0, deger & " listede yok")
+        Ekran.Yap(Sub()
+                      gv.FocusedRowHandle = If(i = 0 AndAlso gv.DataRowCount > 1, 1, 0)
+                      gv.FocusedRowHandle = i
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GelenVeGidenBildirimlerAlicilariylaGorunur()
+        Dim gelen = Bildirim("ZQ gelen", "ZQK9", "ADMIN")
+        Dim giden = Bildirim("ZQ giden", "ADMIN", "ZQK1", okundu:=1)
+        Dim f = Oturum.Ac("FrmBildirimlerim")
+        Dim gv = Uye(Of GridView)(f, "GridViewGelenBildirimler")
+        Odakla(gv, "BILDIRIMID", gelen)
+        Assert.True(Satir(Uye(Of GridView)(f, "GridViewGelenBildirimlerKullanici"), "KULKOD", "ADMIN") >= 0)
+        Ekran.Yap(Sub() Uye(Of DevExpress.XtraTab.XtraTabControl)(f, "XtraTabControl1").SelectedTabPageIndex = 1)
+        Odakla(Uye(Of GridView)(f, "GridViewGidenBildirimler"), "BILDIRIMID", giden)
+        Dim alicilar = Uye(Of GridView)(f, "GridViewGidenBildirimKullanicilar")
+        Dim i = Satir(alicilar, "KULKOD", "ZQK1")
+        Assert.True(i >= 0)
+        Assert.Equal("Okundu", Ekran.Al(Function() CStr(alicilar.GetRowCellValue(i, "OKUMA_DURUMU"))))
+    End Sub
+
+    <Fact>
+    Public Sub IsaretlenenBildirimOkunduOlur()
+        Dim id = Bildirim("ZQ okunacak", "ZQK9", "ADMIN")
+        Dim f = Oturum.Ac("FrmBildirimlerim")
+        Dim gv = Uye(Of GridView)(f, "GridViewGelenBildirimler")
+        Dim i = Satir(gv, "BILDIRIMID", id)
+        Ekran.Yap(Sub() gv.SelectRow(i))
+        Ekran.Tikla(Uye(Of Object)(f, "btnOkunduOlarakIsaretle"))
+        Assert.Equal("İşaretlenen Bildirimler Okundu Olarak İşaretlensin Mi ?", Ekran.Cevapla("Yes"))
+        Ekran.Cevapla("OK")
+        Assert.Equal(1, Vt.Say("TBILDIRIMAKT", "BILDIRIMID=@p0 AND KULKOD='ADMIN' AND OKUNDU=1", {id}))
+    End Sub
+
+    <Fact>
+    Public Sub IlgiliKaydiAcCariKartiAcarYoksaUyarir()
+        Vt.Yap("INSERT INTO CARKART (CARKOD, CARUNVAN) VALUES ('ZQC1', 'ZQ Ticaret')")
+        Dim id = Bildirim("ZQ cari", "ZQK9", "ADMIN", 202, "ZQC1")
+        Vt.Yap("INSERT INTO TBILDIRIMAKT (BILDIRIMID, KULKOD) VALUES (-7, 'ADMIN')")
+        Dim f = Oturum.Ac("FrmBildirimlerim")
+        Dim gv = Uye(Of GridView)(f, "GridViewGelenBildirimler")
+        Odakla(gv, "BILDIRIMID", id)
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydaGit"))
+        Dim kart = Ekran.FormBekle(Of ObredexCariForms.FrmCariKart)(5)
+        Assert.NotNull(kart)
+        Assert.Contains("ZQC1", Ekran.Al(Function() kart.Text))
+        Odakla(gv, "BILDIRIMID", -7)
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydaGit"))
+        Assert.Equal("Kayıt Bulunamadı ...", Ekran.Cevapla("OK"))
+    End Sub
+End Class
