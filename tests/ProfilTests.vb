@@ -20,7 +20,7 @@ Public Class ProfilTests
     Protected Overrides Sub Temizle()
         Vt.Yap("DELETE FROM ERPMASTER..TKULMENU WHERE KULKOD='ADMIN'")
         Dim r = Asil.Rows(0)
-        Vt.Yap("UPDATE ERPMASTER..TKULDETAY SET KULSIFRE='1234', KULMAILADI=@p0, KULMAIL=@p1, KULMAILSIFRE=@p2, KULMAILHOST=@p3, KULMAILPORT=@p4, KULMAILSSL=@p5, KULMAILIMZA=@p6, KULTEMA=@p7 WHERE KULKOD='ADMIN'",
+        Vt.Yap("UPDATE ERPMASTER..TKULDETAY SET KULSIFRE='1234', KULMAILADI=@p0, KULMAIL=@p1, KULMAILSIFRE=@p2, KULMAILHOST=@p3, KULMAILPORT=@p4, KULMAILSSL=@p5, KULMAILIMZA=@p6, KULTEMA=@p7, KULFOTO=NULL, KULBANNER=NULL WHERE KULKOD='ADMIN'",
                r(0), r(1), r(2), r(3), r(4), r(5), r(6), r(7))
     End Sub
 
@@ -110,6 +110,19 @@ Public Class ProfilTests
         Ekran.Calistir(Sub() Uye(Of GridView)(f, "GridView1").FocusedRowHandle = -1)
         Ekran.Baslat(Sub() Uye(Of SimpleButton)(f, "btnEkle").PerformClick())
         Assert.Equal("Lütfen geçerli bir satır seçiniz.", Ekran.Cevapla("OK"))
+    End Sub
+
+    <Fact>
+    Public Sub FotografKaldirilincaVarsayilanResimKaydedilir()
+        Dim f = Oturum.Ac("FrmProfil")
+        Dim foto = Uye(Of Control)(f, "picFoto")
+        Ekran.Cagir(foto, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
+        Ekran.Cagir(foto, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+        Ekran.Tikla(Uye(Of Object)(f, "BarButtonItem3"))
+        Kaydet(f)
+        Dim veri = CType(Vt.Deger("SELECT KULFOTO FROM ERPMASTER..TKULDETAY WHERE KULKOD='ADMIN'"), Byte())
+        Assert.Equal({&H89, &H50, &H4E, &H47}, veri.Take(4).Select(Function(b) CInt(b)).ToArray())
+        Assert.Null(Vt.Deger("SELECT KULBANNER FROM ERPMASTER..TKULDETAY WHERE KULKOD='ADMIN'"))
     End Sub
 
     <Fact>
