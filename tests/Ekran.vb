@@ -21,6 +21,16 @@ Public Module Ekran
                     _thread = New Thread(
                         Sub()
                             Application.EnableVisualStyles()
+                            ' An error inside an event (a WndProc) would otherwise open Mono's modal error dialog and stall the run:
+                            ' it is kept and thrown to the test by the next Bekle.
+                            Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+                            ' (Messages still queued for a form a test has disposed throw ObjectDisposedException: not the job's.)
+                            AddHandler Application.ThreadException, Sub(s, e)
+                                                                        If TypeOf e.Exception Is ObjectDisposedException Then Return
+                                                                        SyncLock BaslatHatalari
+                                                                            BaslatHatalari.Add(e.Exception)
+                                                                        End SyncLock
+                                                                    End Sub
                             Dim c As New Control
                             c.CreateControl()
                             Dim h = c.Handle
@@ -264,11 +274,19 @@ Public Module Ekran
             End Sub)
     End Sub
 
-    ''' <summary>Moves the focus off a control to the next one, as Tab does (Leave and Validating fire).</summary>
+    ''' <summary>Moves the focus off a control to the next one that takes it, as Tab does (Leave and Validating fire).</summary>
     Public Sub Ayril(kontrol As Control)
         Yap(Sub()
                 Dim f = kontrol.FindForm()
-                If Not f.SelectNextControl(kontrol, True, True, True, True) Then f.ActiveControl = Nothing
+                Dim c As Control = kontrol
+                For i = 1 To 200
+                    c = If(f.GetNextControl(c, True), f.GetNextControl(Nothing, True))
+                    If c Is Nothing OrElse c Is kontrol Then Exit For
+                    If Not kontrol.Contains(c) AndAlso c.CanSelect AndAlso c.CanFocus Then
+                        c.Focus()
+                        If Not kontrol.ContainsFocus Then Exit For
+                    End If
+                Next
             End Sub)
     End Sub
 
@@ -350,6 +368,11 @@ Public Module Ekran
         For Each f In formlar.Distinct()
             Baslat(Sub() If Not f.IsDisposed Then f.Dispose())
             Calistir(Sub() Application.DoEvents())
+        Next
+        ' messages still queued for the disposed forms may throw: let them, before the errors are dropped
+        For i = 1 To 3
+            Calistir(Sub() Application.DoEvents())
+            Thread.Sleep(10)
         Next
         SyncLock BaslatHatalari
             BaslatHatalari.Clear()

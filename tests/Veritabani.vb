@@ -54,4 +54,17 @@ Public Module Vt
     Public Function Say(tablo As String, Optional kosul As String = "1=1", Optional degerler() As Object = Nothing) As Integer
         Return CInt(Deger("SELECT COUNT(*) FROM " & tablo & " WHERE " & kosul, If(degerler, New Object() {})))
     End Function
+
+    ''' <summary>Keeps a table's rows now and gives back the action that puts exactly those rows back.</summary>
+    Public Function Yedekle(tabloAdi As String) As Action
+        Dim dt = Tablo("SELECT * FROM " & tabloAdi)
+        Return Sub()
+                   Yap("DELETE FROM " & tabloAdi)
+                   Dim kolonlar = dt.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToArray()
+                   For Each r As DataRow In dt.Rows
+                       Yap("INSERT INTO " & tabloAdi & " (" & String.Join(",", kolonlar) & ") VALUES (" &
+                           String.Join(",", kolonlar.Select(Function(c, i) "@p" & i)) & ")", kolonlar.Select(Function(c) r(c)).ToArray())
+                   Next
+               End Sub
+    End Function
 End Module

@@ -4,18 +4,38 @@ set -u
 cd "$(dirname "$0")/.."
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 export MONO_IOMAP=all
-# The SQL Server stand-in must run before the tests (they open screens against it).
-if [ -f stubs/SqlServer/start.sh ]; then
-  bash stubs/SqlServer/start.sh || { echo "SQL Server stand-in did not start"; echo "0 passed, 1 failed, 0 skipped"; exit 1; }
-fi
-xml=${ALLAREX_TESTS_XML:-$(mktemp --suffix=.xml)}
-# The screens write their grid layouts under the working folder (settings LayoutPath, DizaynPath): run in a scratch one.
+# Each run has its own SQL Server stand-in (port and data folder), created fresh from src/Database, so runs side by
+# side do not share rows; ALLAREX_TEST_PORT picks the port. The tests and the program's settings are pointed at it.
 root=$(pwd)
 work=$(mktemp -d)
-( cd "$work" && timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$root/tests/bin/Debug/net48/AllaRex.Tests.dll" -noshadow -noappdomain -xml "$xml" "$@" )
+server=""
+cleanup() {
+  # stop the stand-in this run started (its command line names this run's data folder), then drop the folder
+  if [ -n "$server" ] && grep -q "$work/data" "/proc/$server/cmdline" 2>/dev/null; then kill "$server"; fi
+  rm -rf "$work"
+}
+trap cleanup EXIT
+fail() { echo "$1"; echo "0 passed, 1 failed, 0 skipped"; exit 1; }
+[ -f stubs/SqlServer/start.sh ] || fail "stubs/SqlServer/start.sh is missing"
+port=${ALLAREX_TEST_PORT:-}
+if [ -z "$port" ]; then
+  for i in 1 2 3 4 5 6 7 8 9 10; do
+    port=$(( 20000 + RANDOM % 20000 ))
+    ss -ltnH "sport = :$port" 2>/dev/null | grep -q . || break
+  done
+fi
+SQLSTANDIN_PORT=$port SQLSTANDIN_DATA="$work/data" bash stubs/SqlServer/start.sh || fail "SQL Server stand-in did not start on port $port"
+server=$(ss -ltnpH "sport = :$port" 2>/dev/null | grep -o 'pid=[0-9]*' | head -1 | tr -dc 0-9)
+# The program reads its settings (My.Settings: the connection) from the running exe's config, which under Mono is the
+# runner's: the runner runs from a copy whose config is the tests' config naming this run's port.
+cp -r "$(dirname "$runner")" "$work/runner"
+sed "s/127\.0\.0\.1,[0-9]*/127.0.0.1,$port/" tests/bin/Debug/net48/AllaRex.Tests.dll.config > "$work/runner/xunit.console.exe.config"
+export ALLAREX_SQL="127.0.0.1,$port"
+xml=${ALLAREX_TESTS_XML:-$work/results.xml}
+# the screens write their layouts under the working folder ($work)
+( cd "$work" && timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$work/runner/xunit.console.exe" "$root/tests/bin/Debug/net48/AllaRex.Tests.dll" -noshadow -noappdomain -xml "$xml" "$@" )
 rc=$?
-rm -rf "$work"
-if [ ! -s "$xml" ]; then echo "the test run ended without results (rc $rc)"; echo "0 passed, 1 failed, 0 skipped"; exit 1; fi
+[ -s "$xml" ] || fail "the test run ended without results (rc $rc)"
 total=$(grep -o 'total="[0-9]*"' "$xml" | head -1 | tr -dc 0-9)
 failed=$(grep -o 'failed="[0-9]*"' "$xml" | head -1 | tr -dc 0-9)
 errors=$(grep -o 'errors="[0-9]*"' "$xml" | head -1 | tr -dc 0-9)

@@ -1,0 +1,106 @@
+Imports Xunit
+
+''' <summary>FrmKodDegisiklik, renaming one card code across the company tables, opened from the main menu.</summary>
+Public Class KodDegisiklikTests
+    Inherits EkranTesti
+
+    Public Sub New()
+        Temizle()
+    End Sub
+
+    Protected Overrides Sub Temizle()
+        Vt.Yap("DELETE FROM HIZMET WHERE HIZKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM FATHAR WHERE FATHARSTKKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM SIRKETLOG WHERE SIRLOGKYTKODU LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM CARKART WHERE CARKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM ERPMASTER..TKODLOG WHERE ESKIKOD LIKE 'ZQ%'")
+    End Sub
+
+    Private Shared Function Alan(f As Form, ad As String) As Control
+        Return Uye(Of Control)(f, ad)
+    End Function
+
+    ' Job: the old service code is typed and left (the name is filled from the card), the new code typed, the save
+    ' confirmed: the card, its invoice lines and its log rows carry the new code, and the change is logged in TKODLOG.
+    <Fact>
+    Public Sub HizmetKoduDegisir()
+        Vt.Yap("INSERT INTO HIZMET (HIZKOD, HIZADI) VALUES ('ZQH1', 'Nakliye Hizmeti')")
+        Vt.Yap("INSERT INTO FATHAR (FATHARSTKKOD, FATHARKODTIP) VALUES ('ZQH1', 2), ('ZQH1', 1)")
+        Vt.Yap("INSERT INTO SIRKETLOG (SIRLOGMODUL, SIRLOGKONU, SIRLOGKYTTIPI, SIRLOGKYTKODU) VALUES (41, 1, 1, 'ZQH1')")
+        Dim f = Oturum.Ac("FrmKodDegisiklik_Hizmet")
+        Ekran.Yaz(Alan(f, "txtEskiKod"), "ZQH1")
+        Ekran.Ayril(Alan(f, "txtEskiKod"))
+        Assert.Equal("Nakliye Hizmeti", Ekran.Al(Function() Alan(f, "txtAdi").Text))
+        Ekran.Yaz(Alan(f, "txtYeniKod"), "ZQH2")
+        Ekran.Tikla(Ekran.Bul(f, "btnKaydet"))
+        Assert.Equal("Kayıt yapılacaktır. Onaylıyor musunuz?", Ekran.Cevapla("Yes"))
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
+        Assert.Equal("ZQH2", Vt.Deger("SELECT HIZKOD FROM HIZMET WHERE HIZADI='Nakliye Hizmeti'"))
+        Assert.Equal("ZQH2|2;ZQH1|1", String.Join(";", Vt.Tablo("SELECT FATHARSTKKOD, FATHARKODTIP FROM FATHAR WHERE FATHARSTKKOD LIKE 'ZQ%' ORDER BY FATHARKODTIP DESC").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & "|" & r(1).ToString)))
+        Assert.Equal(1, Vt.Say("SIRKETLOG", "SIRLOGKYTKODU='ZQH2'"))
+        Dim log = Vt.Tablo("SELECT * FROM ERPMASTER..TKODLOG WHERE ESKIKOD='ZQH1'").Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"Nakliye Hizmeti", "ZQH2", "ADMIN", "SIRKET01", "41"},
+                     {log("ESKIAD").ToString, log("YENIKOD").ToString, log("DUZENLEYEN").ToString, log("SIRKETNAME").ToString, log("KODMODUL").ToString})
+    End Sub
+
+    ' Job for the customer module: Cari's own queries rename the customer card.
+    <Fact>
+    Public Sub CariKoduDegisir()
+        Vt.Yap("INSERT INTO CARKART (CARKOD, CARUNVAN) VALUES ('ZQC1', 'Deneme Ticaret')")
+        Dim f = Oturum.Ac("FrmKodDegisiklik_Cari")
+        Ekran.Yaz(Alan(f, "txtEskiKod"), "ZQC1")
+        Ekran.Ayril(Alan(f, "txtEskiKod"))
+        Ekran.Yaz(Alan(f, "txtYeniKod"), "ZQC2")
+        Ekran.Tikla(Ekran.Bul(f, "btnKaydet"))
+        Ekran.Cevapla("Yes")
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
+        Assert.Equal({"ZQC2"}, Vt.Tablo("SELECT CARKOD FROM CARKART WHERE CARKOD LIKE 'ZQ%'").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
+        Assert.Equal(1, Vt.Say("ERPMASTER..TKODLOG", "ESKIKOD='ZQC1' AND YENIKOD='ZQC2' AND KODMODUL=2"))
+    End Sub
+
+    ' Job: the old code is picked from the service list (the field's button): code and name are filled.
+    <Fact>
+    Public Sub EskiKodListedenSecilir()
+        Vt.Yap("INSERT INTO HIZMET (HIZKOD, HIZADI) VALUES ('ZQH1', 'Nakliye Hizmeti'), ('ZQH3', 'Montaj')")
+        Dim f = Oturum.Ac("FrmKodDegisiklik_Hizmet")
+        Dim eski = Uye(Of DevExpress.XtraEditors.ButtonEdit)(f, "txtEskiKod")
+        Ekran.Yap(Sub() eski.PerformClick(eski.Properties.Buttons(0)))
+        Dim liste = Ekran.FormBekle(Of AllaRex.FrmListHizmet)()
+        Ekran.Yaz(Alan(liste, "txtara"), "montaj")
+        Ekran.Tus(Alan(liste, "GridControl1"), Keys.Enter)
+        Assert.Equal({"ZQH3", "Montaj"}, {Ekran.Al(Function() eski.Text), Ekran.Al(Function() Alan(f, "txtAdi").Text)})
+    End Sub
+
+    ' The rename refuses with its message and changes nothing: only the new code, only the old code, an old code that
+    ' is no card, a new code that already is one. Leaving an old code that is not exactly one card opens the service
+    ' list filtered by it (closed here without a pick).
+    <Theory>
+    <InlineData("", "ZQH9", True, False, "Lütfen Eski Hizmet Kodu Alanını Doldurunuz ...")>
+    <InlineData("ZQH1", "", False, False, "Lütfen Yeni Hizmet Kodu Alanını Doldurunuz ...")>
+    <InlineData("ZQH8", "ZQH9", True, True, "Eski Hizmet Kodu Hizmet Listesinde Bulunmamaktadır. Lütfen Başka Hizmet Kodu Deneyiniz ...")>
+    <InlineData("ZQH1", "ZQH3", False, True, "Yeni Hizmet Kodu Hizmet Listesinde Bulunmaktadır. Lütfen Başka Hizmet Kodu Deneyiniz ...")>
+    Public Sub DegisiklikKurallari(eski As String, yeni As String, listeAcilir As Boolean, sorar As Boolean, mesaj As String)
+        Vt.Yap("INSERT INTO HIZMET (HIZKOD, HIZADI) VALUES ('ZQH1', 'Bir'), ('ZQH3', 'Üç')")
+        Dim f = Oturum.Ac("FrmKodDegisiklik_Hizmet")
+        Ekran.Yaz(Alan(f, "txtEskiKod"), eski)
+        Ekran.Yaz(Alan(f, "txtYeniKod"), yeni)
+        Dim liste = Ekran.FormBekle(Of AllaRex.FrmListHizmet)(If(listeAcilir, 10, 0.3))
+        Assert.Equal(listeAcilir, liste IsNot Nothing)
+        If liste IsNot Nothing Then
+            Assert.Equal(eski, Ekran.Al(Function() Alan(liste, "txtara").Text))
+            Ekran.Kapat(liste)
+        End If
+        Ekran.Tikla(Ekran.Bul(f, "btnKaydet"))
+        If sorar Then Assert.Equal("Kayıt yapılacaktır. Onaylıyor musunuz?", Ekran.Cevapla("Yes"))
+        Assert.Equal(mesaj, Ekran.Cevapla("OK"))
+        Assert.Equal("ZQH1;ZQH3", String.Join(";", Vt.Tablo("SELECT HIZKOD FROM HIZMET WHERE HIZKOD LIKE 'ZQ%' ORDER BY HIZKOD").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+        Assert.Equal(0, Vt.Say("ERPMASTER..TKODLOG", "ESKIKOD LIKE 'ZQ%'"))
+        ' a refused rename leaves the screen usable: a correct one goes through next
+        Ekran.Yaz(Alan(f, "txtEskiKod"), "ZQH1")
+        Ekran.Yaz(Alan(f, "txtYeniKod"), "ZQH2")
+        Ekran.Tikla(Ekran.Bul(f, "btnKaydet"))
+        Ekran.Cevapla("Yes")
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
+        Assert.Equal(1, Vt.Say("HIZMET", "HIZKOD='ZQH2'"))
+    End Sub
+End Class
