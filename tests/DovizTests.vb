@@ -20,31 +20,6 @@ Public Class DovizTests
         Vt.Yap("DELETE FROM ERPMASTER..DOVTUR WHERE DOVTURKOD LIKE 'ZQ%'")
     End Sub
 
-    ''' <summary>A feed file in the central bank's layout: ZQA, ZQB, then filler currencies up to 20.</summary>
-    Friend Shared Function FeedDosyasi() As String
-        Dim sb As New Text.StringBuilder("<?xml version=""1.0"" encoding=""UTF-8""?><Tarih_Date Tarih=""03.02.2001"" Date=""02/03/2001"">")
-        For i = 0 To 19
-            Dim kod = If(i = 0, "ZQA", If(i = 1, "ZQB", "Z" & Chr(65 + i \ 10) & Chr(65 + i Mod 10)))
-            sb.AppendFormat("<Currency CrossOrder=""{0}"" Kod=""{1}"" CurrencyCode=""{1}""><Unit>1</Unit><Isim>{1} PARA</Isim><CurrencyName>{1}</CurrencyName>" &
-                            "<ForexBuying>{2}.1234</ForexBuying><ForexSelling>{2}.5678</ForexSelling><BanknoteBuying>{2}.1</BanknoteBuying><BanknoteSelling>{2}.9</BanknoteSelling></Currency>", i, kod, 30 + i)
-        Next
-        sb.Append("</Tarih_Date>")
-        Dim yol = IO.Path.Combine(IO.Path.GetTempPath(), "zq_today.xml")
-        IO.File.WriteAllText(yol, sb.ToString())
-        Return yol
-    End Function
-
-    ''' <summary>Types a value into a grid cell through the cell's editor, as a user does, and leaves the row.</summary>
-    Friend Shared Sub HucreYaz(view As GridView, satir As Integer, alan As String, deger As String)
-        Ekran.Calistir(Sub()
-                           view.FocusedRowHandle = satir
-                           view.FocusedColumn = view.Columns(alan)
-                           view.ShowEditor()
-                       End Sub)
-        Ekran.Yaz(Ekran.Al(Function() view.ActiveEditor), deger)
-        Ekran.Yap(Sub() view.FocusedRowHandle = If(satir = 0, 1, 0))
-    End Sub
-
     Private Shared Function Satir(view As GridView, alan As String, deger As String) As Integer
         Return Ekran.Al(Function()
                             For i = 0 To view.DataRowCount - 1
@@ -68,7 +43,7 @@ Public Class DovizTests
     Public Sub KurGirisiKaydedilirVeYenidenAcilincaGorunur()
         Dim f = KurEkrani()
         Dim view = Uye(Of GridView)(f, "GridViewDovKur")
-        HucreYaz(view, Satir(view, "DOVTANESLKOD", "ZQA"), "MBNKALS", "12.5")
+        Ekran.HucreYazSatirdanCik(view, Satir(view, "DOVTANESLKOD", "ZQA"), "MBNKALS", "12.5")
         Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
         Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
         Assert.Equal(12.5D, CDec(Kur("MBNKALS")))
@@ -105,16 +80,9 @@ Public Class DovizTests
         Ekran.Tikla(Uye(Of Object)(f, "btnSonraki"))
         Assert.Equal(New Date(2001, 1, 20), Ekran.Al(Function() CDate(tarih.EditValue)).Date)
     End Sub
-    ''' <summary>Points the setting DovizKurlariAdres (application-scoped, read-only in code) at a file, as the config file would.</summary>
-    Friend Shared Sub FeedAyari(yol As String)
-        Dim ayarlar = CType(GetType(AllaRex.FrmListDovizKurlari).Assembly.GetType("AllaRex.My.MySettings").GetProperty("Default",
-            Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), Configuration.ApplicationSettingsBase)
-        ayarlar("DovizKurlariAdres") = yol
-    End Sub
-
     <Fact>
     Public Sub GunlukKurlarAyardakiKaynaktanListelenir()
-        FeedAyari(FeedDosyasi())
+        Oturum.FeedAyari(Oturum.FeedDosyasi())
         Dim f = Oturum.Ac("FrmListDovizKurlari")
         Dim view = Uye(Of GridView)(f, "GridViewDovKurList")
         Assert.Equal(19, Ekran.Al(Function() view.DataRowCount))
@@ -154,7 +122,7 @@ Public Class DovizTests
     Public Sub KaydedilmemisKurKapanirkenSorulur()
         Dim f = KurEkrani()
         Dim view = Uye(Of GridView)(f, "GridViewDovKur")
-        HucreYaz(view, Satir(view, "DOVTANESLKOD", "ZQA"), "MBNKSAT", "9")
+        Ekran.HucreYazSatirdanCik(view, Satir(view, "DOVTANESLKOD", "ZQA"), "MBNKSAT", "9")
         Ekran.Kapat(f)
         Assert.Equal("Kaydedilmemiş değişiklikler kaybolacak. Yine de kapatılsın mı?", Ekran.Cevapla("No"))
         Assert.True(Ekran.Al(Function() f.Visible))

@@ -1,5 +1,8 @@
 Imports System.Reflection
 Imports System.Threading
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Xunit
 
 ''' <summary>
 ''' The screen side of the tests: one STA thread runs a WinForms message loop for the whole run (Mono wants one UI
@@ -388,5 +391,140 @@ Public Module Ekran
             Olusanlar.Add(f)
         End SyncLock
         Return f
+    End Function
+
+    ' ---- Helpers shared by the screen tests: editors, grid cells, pick-lists, files. ----
+
+    ''' <summary>Types into the named editors of a form in turn: name, text, name, text...</summary>
+    Public Sub AlanlaraYaz(f As Form, ParamArray alanDeger() As String)
+        For i = 0 To alanDeger.Length - 1 Step 2
+            Yaz(CType(Bul(f, alanDeger(i)), Control), alanDeger(i + 1))
+        Next
+    End Sub
+
+    ''' <summary>The text of a form's named control.</summary>
+    Public Function AlanMetni(f As Form, ad As String) As String
+        Return Al(Function() CType(Bul(f, ad), Control).Text)
+    End Function
+
+    ''' <summary>Cell typing as a user does it: focus the cell, open its editor, type, press Enter (the value is posted).</summary>
+    Public Sub HucreYaz(view As GridView, satir As Integer, alan As String, metin As String)
+        Calistir(Sub()
+                     view.FocusedRowHandle = satir
+                     view.FocusedColumn = view.Columns(alan)
+                     view.ShowEditor()
+                 End Sub)
+        Dim ed = Al(Function() view.ActiveEditor)
+        Assert.NotNull(ed)
+        Yaz(ed, metin)
+        Tus(ed, Keys.Enter)
+    End Sub
+
+    ''' <summary>Types a value into a grid cell through the cell's editor, as a user does, and leaves the row.</summary>
+    Public Sub HucreYazSatirdanCik(view As GridView, satir As Integer, alan As String, deger As String)
+        Calistir(Sub()
+                     view.FocusedRowHandle = satir
+                     view.FocusedColumn = view.Columns(alan)
+                     view.ShowEditor()
+                 End Sub)
+        Yaz(Al(Function() view.ActiveEditor), deger)
+        Yap(Sub() view.FocusedRowHandle = If(satir = 0, 1, 0))
+    End Sub
+
+    ''' <summary>Presses a button of a cell's editor as the user does: focuses the cell, opens its editor, clicks the button.</summary>
+    Public Sub HucreDugmesi(v As GridView, satir As Integer, kolon As GridColumn, Optional dugme As Integer = 0)
+        Yap(Sub()
+                v.FocusedRowHandle = satir
+                v.FocusedColumn = kolon
+                v.ShowEditor()
+                Dim ed = CType(v.ActiveEditor, DevExpress.XtraEditors.ButtonEdit)
+                ed.PerformClick(ed.Properties.Buttons(dugme))
+            End Sub)
+    End Sub
+
+    ''' <summary>Presses a button of a cell's editor; the column by its field name.</summary>
+    Public Sub HucreDugmesi(v As GridView, satir As Integer, alan As String, Optional dugme As Integer = 0)
+        HucreDugmesi(v, satir, Al(Function() v.Columns.ColumnByFieldName(alan)), dugme)
+    End Sub
+
+    ''' <summary>The first row whose field is empty (the blank rows the screens add for typing).</summary>
+    Public Function BosSatir(view As GridView, alan As String) As Integer
+        Return Al(Function()
+                      For i = 0 To view.DataRowCount - 1
+                          If view.GetRowCellValue(i, alan).ToString.Trim = "" Then Return i
+                      Next
+                      Return -1
+                  End Function)
+    End Function
+
+    ''' <summary>The row handles of a view whose field has the value.</summary>
+    Public Function SatirBul(view As GridView, alan As String, deger As String) As Integer
+        Return Al(Function()
+                      For i = 0 To view.DataRowCount - 1
+                          If view.GetRowCellValue(i, alan).ToString.Trim = deger Then Return i
+                      Next
+                      Return -1
+                  End Function)
+    End Function
+
+    ''' <summary>Focuses the row of a form's named view whose field holds the value (fails when the list does not show it).</summary>
+    Public Sub SatirOdakla(f As Form, gorunum As String, alan As String, deger As String)
+        Dim gv = CType(Bul(f, gorunum), GridView)
+        Dim satir = Al(Function()
+                           For i = 0 To gv.DataRowCount - 1
+                               If CStr(gv.GetRowCellValue(i, alan)).Trim() = deger Then Return i
+                           Next
+                           Return -1
+                       End Function)
+        Assert.True(satir >= 0, deger & " listede yok")
+        Calistir(Sub() gv.FocusedRowHandle = satir)
+    End Sub
+
+    ''' <summary>Focuses the row whose field holds the value (fails when the list does not show it) and double-clicks the grid.</summary>
+    Public Sub SecVeCiftTikla(f As Form, gorunum As String, alan As String, deger As String)
+        SatirOdakla(f, gorunum, alan, deger)
+        CiftTikla(CType(Bul(f, gorunum), GridView).GridControl)
+    End Sub
+
+    ''' <summary>The trimmed values of a field in every row of a form's named view.</summary>
+    Public Function Degerler(f As Form, gorunum As String, alan As String) As List(Of String)
+        Dim gv = CType(Bul(f, gorunum), GridView)
+        Return Al(Function() Enumerable.Range(0, gv.DataRowCount).Select(Function(i) CStr(gv.GetRowCellValue(i, alan)).Trim()).ToList())
+    End Function
+
+    ''' <summary>Clicks a toolbar item, answers the question "Yes" and returns the next message's text.</summary>
+    Public Function KaydetEvet(dugme As Object) As String
+        Tikla(dugme)
+        Cevapla("Yes")
+        Return Cevapla("OK")
+    End Function
+
+    ''' <summary>Answers an open-file dialog (Mono's FileDialog form) with a path: types the name and presses Open.</summary>
+    Public Sub DosyaSec(yol As String, haric As Form)
+        Dim d = ModalBekle(10, {haric})
+        Assert.NotNull(d)
+        Calistir(Sub()
+                     Dim kutu = TumKontroller(d).OfType(Of ComboBox)().First(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                     kutu.Text = yol
+                 End Sub)
+        DugmeyeBas(d, "Open")
+        Bekle()
+    End Sub
+
+    ''' <summary>An .xlsx of the given rows (the first is the header).</summary>
+    Public Function Xlsx(ParamArray satirlar()() As String) As String
+        Dim yol = IO.Path.Combine(IO.Path.GetTempPath(), "zq_import_" & Guid.NewGuid.ToString("N") & ".xlsx")
+        Dim wb As New NPOI.XSSF.UserModel.XSSFWorkbook
+        Dim sh = wb.CreateSheet("Sayfa1")
+        For r = 0 To satirlar.Length - 1
+            Dim row = sh.CreateRow(r)
+            For c = 0 To satirlar(r).Length - 1
+                row.CreateCell(c).SetCellValue(satirlar(r)(c))
+            Next
+        Next
+        Using fs As New IO.FileStream(yol, IO.FileMode.Create)
+            wb.Write(fs)
+        End Using
+        Return yol
     End Function
 End Module

@@ -19,7 +19,7 @@ Public Class ExportTests
 
     ''' <summary>The rates list with the tests' feed, and its export dialog (format button, Excel/Word kind index, target).</summary>
     Private Function DisaVer(dugme As String, tur As Integer, hedef As Integer) As Form
-        DovizTests.FeedAyari(DovizTests.FeedDosyasi())
+        Oturum.FeedAyari(Oturum.FeedDosyasi())
         Dim liste = Oturum.Ac("FrmListDovizKurlari")
         Ekran.Tikla(Uye(Of Object)(liste, "btnDisaVer"))
         Dim f = Ekran.FormBekle(Of AllaRex.FrmExport)()
@@ -69,7 +69,7 @@ Public Class ExportTests
     <InlineData(False, "Dosyanın Kayıt Edileceği ""Dosya Yolu"" Bulunamadı ...")>
     <InlineData(True, "Lütfen Dosya Adı Belirtiniz ...")>
     Public Sub EksikYolVeAdUyarir(yolVar As Boolean, mesaj As String)
-        DovizTests.FeedAyari(DovizTests.FeedDosyasi())
+        Oturum.FeedAyari(Oturum.FeedDosyasi())
         Dim liste = Oturum.Ac("FrmListDovizKurlari")
         Ekran.Tikla(Uye(Of Object)(liste, "btnDisaVer"))
         Dim f = Ekran.FormBekle(Of AllaRex.FrmExport)()

@@ -25,9 +25,9 @@ Public Class GTIPTests
         Dim view = Uye(Of GridView)(f, "GridViewGTIPTanim")
         Ekran.Tikla(Uye(Of Object)(f, "btnSatirEkle"))
         Dim i = Ekran.Al(Function() view.FocusedRowHandle)
-        DovizTests.HucreYaz(view, i, "GTIPKODU", "ZQ8471")
-        DovizTests.HucreYaz(view, i, "GTIPMALGRUPTANIM", "ZQ Bilgisayarlar")
-        DovizTests.HucreYaz(view, i, "BIRIM", "ADET")
+        Ekran.HucreYazSatirdanCik(view, i, "GTIPKODU", "ZQ8471")
+        Ekran.HucreYazSatirdanCik(view, i, "GTIPMALGRUPTANIM", "ZQ Bilgisayarlar")
+        Ekran.HucreYazSatirdanCik(view, i, "BIRIM", "ADET")
         Kaydet(f)
         Dim dt = Vt.Tablo("SELECT GTIPMALGRUPTANIM, BIRIM FROM ERPMASTER..TGTIPKOD WHERE GTIPKODU='ZQ8471'")
         Assert.Equal({"ZQ Bilgisayarlar", "ADET"}, dt.Rows(0).ItemArray.Select(Function(x) x.ToString))
@@ -53,43 +53,14 @@ Public Class GTIPTests
         Assert.Equal(1, Vt.Say("ERPMASTER..TGTIPKOD", "GTIPKODU='ZQ0102'"))
     End Sub
 
-    ''' <summary>Answers an open-file dialog (Mono's FileDialog form) with a path: types the name and presses Open.</summary>
-    Friend Shared Sub DosyaSec(yol As String, haric As Form)
-        Dim d = Ekran.ModalBekle(10, {haric})
-        Assert.NotNull(d)
-        Ekran.Calistir(Sub()
-                           Dim kutu = Ekran.TumKontroller(d).OfType(Of ComboBox)().First(Function(c) c.Visible AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
-                           kutu.Text = yol
-                       End Sub)
-        Ekran.DugmeyeBas(d, "Open")
-        Ekran.Bekle()
-    End Sub
-
-    ''' <summary>An .xlsx of the given rows (the first is the header).</summary>
-    Friend Shared Function Xlsx(ParamArray satirlar()() As String) As String
-        Dim yol = IO.Path.Combine(IO.Path.GetTempPath(), "zq_import_" & Guid.NewGuid.ToString("N") & ".xlsx")
-        Dim wb As New NPOI.XSSF.UserModel.XSSFWorkbook
-        Dim sh = wb.CreateSheet("Sayfa1")
-        For r = 0 To satirlar.Length - 1
-            Dim row = sh.CreateRow(r)
-            For c = 0 To satirlar(r).Length - 1
-                row.CreateCell(c).SetCellValue(satirlar(r)(c))
-            Next
-        Next
-        Using fs As New IO.FileStream(yol, IO.FileMode.Create)
-            wb.Write(fs)
-        End Using
-        Return yol
-    End Function
-
     <Fact>
     Public Sub DisardanAlExceldekiSatirlariGrideAktarir()
-        Dim dosya = Xlsx({"GTIPKODU", "GTIPMALGRUPTANIM", "BIRIM"}, {"ZQ9001", "ZQ Oyuncak", "ADET"}, {"ZQ9002", "ZQ Kalem", "KG"})
+        Dim dosya = Ekran.Xlsx({"GTIPKODU", "GTIPMALGRUPTANIM", "BIRIM"}, {"ZQ9001", "ZQ Oyuncak", "ADET"}, {"ZQ9002", "ZQ Kalem", "KG"})
         Dim f = Oturum.Ac("FrmTanGTIP")
         Ekran.Tikla(Uye(Of Object)(f, "btnDisardanAl"))
         Dim imp = Ekran.FormBekle(Of AllaRex.FrmImports)()
         Ekran.Tikla(Uye(Of Object)(imp, "SimpleButton1"))
-        DosyaSec(dosya, imp)
+        Ekran.DosyaSec(dosya, imp)
         Ekran.Tikla(Uye(Of Object)(imp, "SimpleButton2"))
         IO.File.Delete(dosya)
         Kaydet(f)

@@ -23,20 +23,10 @@ Public Class HizmetKartiTests
         Vt.Yap("INSERT INTO HIZMET (HIZKOD, HIZADI, HIZBARKOD, HIZMALMUHKOD, HIZYANMUHKOD, HIZGENISK5) VALUES (@p0, @p1, 'B1', 'ZQW1MAL', 'ZQW1YAN', 7)", kod, ad)
     End Sub
 
-    Private Shared Sub Yaz(f As Form, ParamArray alanDeger() As String)
-        For i = 0 To alanDeger.Length - 1 Step 2
-            Ekran.Yaz(Uye(Of Control)(f, alanDeger(i)), alanDeger(i + 1))
-        Next
-    End Sub
-
     ' Moves the focus to another editor (Ekran.Ayril stays inside a ButtonEdit: its next control is its own box).
     Private Shared Sub Odakla(f As Form, ad As String)
         Ekran.Yap(Sub() Uye(Of Control)(f, ad).Focus())
     End Sub
-
-    Private Shared Function Metin(f As Form, ad As String) As String
-        Return Ekran.Al(Function() Uye(Of Control)(f, ad).Text)
-    End Function
 
     Private Shared Sub Kaydet(f As Form, Optional dugme As String = "btnKaydet")
         Ekran.Tikla(Uye(Of Object)(f, dugme))
@@ -45,7 +35,7 @@ Public Class HizmetKartiTests
     <Fact>
     Public Sub YeniKartKaydedilirVeKodlaYenidenAcilir()
         Dim f = Oturum.Ac("FrmHizmetKarti")
-        Yaz(f, "txthizkod", "ZQW1A", "txthizadi", "Danışmanlık", "txtbarkod", "869", "txtmaliyetmuhkod", "ZQW1MAL",
+        Ekran.AlanlaraYaz(f, "txthizkod", "ZQW1A", "txthizadi", "Danışmanlık", "txtbarkod", "869", "txtmaliyetmuhkod", "ZQW1MAL",
             "txtyansitmamuhkod", "ZQW1YAN", "txtIskYuz5", "5", "txtIskYuz4", "4")
         Ekran.Yap(Sub() Uye(Of DevExpress.XtraEditors.CalcEdit)(f, "txtFiyat").EditValue = 12.5D)
         Ekran.Yap(Sub() Uye(Of DevExpress.XtraEditors.CalcEdit)(f, "txtKatsayi").EditValue = 4D)
@@ -63,13 +53,13 @@ Public Class HizmetKartiTests
 
         ' A new screen: the typed code of an existing card offers to open it.
         f = Oturum.Ac("FrmHizmetKarti")
-        Yaz(f, "txthizkod", "ZQW1A")
+        Ekran.AlanlaraYaz(f, "txthizkod", "ZQW1A")
         Odakla(f, "txthizadi")
         Assert.Contains("Hizmet Kartı Bulundu", Ekran.Cevapla("Yes"))
-        Assert.Equal("Danışmanlık", Metin(f, "txthizadi"))
-        Assert.Equal("ZQW1MAL", Metin(f, "txtmaliyetmuhkod"))
-        Assert.Equal("ZQW1YAN", Metin(f, "txtyansitmamuhkod"))
-        Assert.Equal("Eski Kart", Metin(f, "durum"))
+        Assert.Equal("Danışmanlık", Ekran.AlanMetni(f, "txthizadi"))
+        Assert.Equal("ZQW1MAL", Ekran.AlanMetni(f, "txtmaliyetmuhkod"))
+        Assert.Equal("ZQW1YAN", Ekran.AlanMetni(f, "txtyansitmamuhkod"))
+        Assert.Equal("Eski Kart", Ekran.AlanMetni(f, "durum"))
     End Sub
 
     <Fact>
@@ -79,25 +69,25 @@ Public Class HizmetKartiTests
         Dim f = Oturum.Ac("FrmHizmetKarti")
         Kaydet(f)
         Assert.Contains("Lütfen Hizmet Kodu Belirtiniz", Ekran.Cevapla("OK"))
-        Yaz(f, "txthizkod", "ZQW1C")
+        Ekran.AlanlaraYaz(f, "txthizkod", "ZQW1C")
         Kaydet(f)
         Assert.Contains("Lütfen Hizmet Adı Giriniz", Ekran.Cevapla("OK"))
-        Yaz(f, "txthizadi", "Yeni", "txtmuhkod", "ZQW1 999")
+        Ekran.AlanlaraYaz(f, "txthizadi", "Yeni", "txtmuhkod", "ZQW1 999")
         Kaydet(f)
         Ekran.Cevapla("Yes")
         Assert.Contains("ZQW1 999 Nolu Muhasebe Hesabı Tabloda Bulunamadı", Ekran.Cevapla("OK"))
-        Yaz(f, "txtmuhkod", "ZQW1 600")
+        Ekran.AlanlaraYaz(f, "txtmuhkod", "ZQW1 600")
         Kaydet(f)
         Ekran.Cevapla("Yes")
         Assert.Contains("ZQW1 600 Nolu Muhasebe Hesabının Alt Seviyesi Mevcut", Ekran.Cevapla("OK"))
-        Yaz(f, "txtmuhkod", "ZQW1 600 01")
+        Ekran.AlanlaraYaz(f, "txtmuhkod", "ZQW1 600 01")
         Kaydet(f, "btnKaydetYeni")
         Ekran.Cevapla("Yes")
         Ekran.Cevapla("OK")
         Assert.Equal("ZQW1 600 01", Vt.Deger("SELECT HIZMUHKOD FROM HIZMET WHERE HIZKOD='ZQW1C'"))
-        Assert.Equal("", Metin(f, "txthizkod"))
+        Assert.Equal("", Ekran.AlanMetni(f, "txthizkod"))
         ' The code typed last and saved with F2 (leaving the box would offer to open the card).
-        Yaz(f, "txthizadi", "İkinci", "txthizkod", "ZQW1B")
+        Ekran.AlanlaraYaz(f, "txthizadi", "İkinci", "txthizkod", "ZQW1B")
         Kaydet(f)
         Ekran.Cevapla("Yes")
         Assert.Contains("Daha Önce Tanımlanmış", Ekran.Cevapla("OK"))
@@ -115,10 +105,10 @@ Public Class HizmetKartiTests
         Dim grid = Uye(Of DevExpress.XtraGrid.GridControl)(l, "GridControl1")
         Assert.Equal(1, Ekran.Al(Function() Uye(Of DevExpress.XtraGrid.Views.Grid.GridView)(l, "GridViewHizList").DataRowCount))
         Ekran.CiftTikla(grid)
-        Assert.Equal("ZQW1D", Metin(f, "txthizkod"))
+        Assert.Equal("ZQW1D", Ekran.AlanMetni(f, "txthizkod"))
         Assert.Equal("B1", Ekran.Al(Function() l.Result(0).HizBarkod))
 
-        Yaz(f, "txthizadi", "Bakım Onarım")
+        Ekran.AlanlaraYaz(f, "txthizadi", "Bakım Onarım")
         Kaydet(f)
         Ekran.Cevapla("Yes")
         Ekran.Cevapla("OK")
@@ -126,12 +116,12 @@ Public Class HizmetKartiTests
         Assert.Equal(7D, CDec(Vt.Deger("SELECT HIZGENISK5 FROM HIZMET WHERE HIZKOD='ZQW1D'")))
 
         Ekran.Tikla(Uye(Of Object)(f, "btnSonraki"))
-        Assert.Equal("ZQW1E", Metin(f, "txthizkod"))
+        Assert.Equal("ZQW1E", Ekran.AlanMetni(f, "txthizkod"))
         Ekran.Tikla(Uye(Of Object)(f, "btnSil"))
         Ekran.Cevapla("Yes")
         Ekran.Cevapla("OK")
         Assert.Equal(0, Vt.Say("HIZMET", "HIZKOD='ZQW1E'"))
-        Assert.Equal("Yeni Kart", Metin(f, "durum"))
+        Assert.Equal("Yeni Kart", Ekran.AlanMetni(f, "durum"))
     End Sub
 
     ' Presses an editor's button; the pick-list it opens gets the search text and a double-click.
@@ -156,11 +146,11 @@ Public Class HizmetKartiTests
         Sec(f, "txtbirim", 0, "ZQW1")
         Sec(f, "txtDovKod", 0, "ZQW1")
         Sec(f, "txtDovTur", 0, "ZQW1")
-        Assert.Equal("ZQW1 770", Metin(f, "txtyansitmamuhkod"))
-        Assert.Equal("ZQW1OZ2", Metin(f, "txtozkod2"))
-        Assert.Equal("ZQW1SA", Metin(f, "txtbirim"))
-        Assert.Equal("ZQW1D", Metin(f, "txtDovKod"))
-        Assert.Equal("ZQW1T", Metin(f, "txtDovTur"))
+        Assert.Equal("ZQW1 770", Ekran.AlanMetni(f, "txtyansitmamuhkod"))
+        Assert.Equal("ZQW1OZ2", Ekran.AlanMetni(f, "txtozkod2"))
+        Assert.Equal("ZQW1SA", Ekran.AlanMetni(f, "txtbirim"))
+        Assert.Equal("ZQW1D", Ekran.AlanMetni(f, "txtDovKod"))
+        Assert.Equal("ZQW1T", Ekran.AlanMetni(f, "txtDovTur"))
     End Sub
 
     <Fact>
@@ -169,13 +159,13 @@ Public Class HizmetKartiTests
         Dim f = Oturum.Ac("FrmHizmetKarti")
         Dim be = Uye(Of DevExpress.XtraEditors.ButtonEdit)(f, "txthizkod")
         Ekran.Yap(Sub() be.PerformClick(be.Properties.Buttons(1)))
-        Assert.Equal("ZQW1SON", Metin(f, "txthizkod"))
+        Assert.Equal("ZQW1SON", Ekran.AlanMetni(f, "txthizkod"))
     End Sub
 
     <Fact>
     Public Sub KaydedilmemisKartKapatilirkenSorar()
         Dim f = Oturum.Ac("FrmHizmetKarti")
-        Yaz(f, "txthizadi", "Yarım")
+        Ekran.AlanlaraYaz(f, "txthizadi", "Yarım")
         Ekran.Kapat(f)
         Assert.Contains("Kaydedilmemiş", Ekran.Cevapla("No"))
         Assert.True(Ekran.Al(Function() f.Visible))
@@ -194,9 +184,9 @@ Public Class HizmetKartiTests
         Ekran.Tikla(Uye(Of Object)(f, "btnKayitBilgi"))
         Dim k = Ekran.FormBekle(Of FrmKayitBilgi)()
         Assert.NotNull(k)
-        Assert.Equal("ADMIN", Metin(k, "txtOlusKulKod"))
-        Assert.Equal("Yönetici", Metin(k, "txtOlusKulAdi"))
-        Assert.Equal("ZQYOK", Metin(k, "txtGünKulKod"))
+        Assert.Equal("ADMIN", Ekran.AlanMetni(k, "txtOlusKulKod"))
+        Assert.Equal("Yönetici", Ekran.AlanMetni(k, "txtOlusKulAdi"))
+        Assert.Equal("ZQYOK", Ekran.AlanMetni(k, "txtGünKulKod"))
         Assert.Equal(New Date(2024, 3, 5), CDate(Ekran.Al(Function() Uye(Of DevExpress.XtraEditors.BaseEdit)(k, "txtOlusTar").EditValue)).Date)
     End Sub
 End Class

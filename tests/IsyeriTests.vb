@@ -17,21 +17,11 @@ Public Class IsyeriTests
         Vt.Yap("INSERT INTO ISYKART (ISYKOD, ISYUNVAN, ISYUNVAN2, ISYSICILNO, ISYYETKILI, ISYVERDAIREKODU, ISYVERDAIREADI, ISYSEVNO) VALUES (@p0, @p1, 'U2', 'S1', 'Y1', 'V1', 'Vergi', @p2)", kod, unvan, seviye)
     End Sub
 
-    Private Shared Sub Yaz(f As Form, ParamArray alanDeger() As String)
-        For i = 0 To alanDeger.Length - 1 Step 2
-            Ekran.Yaz(Uye(Of Control)(f, alanDeger(i)), alanDeger(i + 1))
-        Next
-    End Sub
-
-    Private Shared Function Metin(f As Form, ad As String) As String
-        Return Ekran.Al(Function() Uye(Of Control)(f, ad).Text)
-    End Function
-
     <Fact>
     Public Sub YeniIsyeriKaydedilirListedenAcilipGuncellenir()
         Dim f = Oturum.Ac("FrmTanIsyeri")
-        Assert.Equal("Yeni Kart", Metin(f, "txtDurum"))
-        Yaz(f, "txtIsyeriKodu", "ZQW1A", "txtIsyeriUnvani", "Merkez Şube", "txtIsyeriUnvani2", "Ltd", "txtIsyeriSicilNo", "123",
+        Assert.Equal("Yeni Kart", Ekran.AlanMetni(f, "txtDurum"))
+        Ekran.AlanlaraYaz(f, "txtIsyeriKodu", "ZQW1A", "txtIsyeriUnvani", "Merkez Şube", "txtIsyeriUnvani2", "Ltd", "txtIsyeriSicilNo", "123",
             "txtIsyeriYetkili2", "Ayşe", "txtIsyeriVergiDairesiKodu", "034", "txtIsyeriVergiDairesiAdi", "Kadıköy", "txtIsyeriOzelKod3", "OZ3")
         Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
         Ekran.Cevapla("Yes")
@@ -40,7 +30,7 @@ Public Class IsyeriTests
         Assert.Equal("Merkez Şube", r("ISYUNVAN"))
         Assert.Equal("Ayşe", r("ISYYETKILI2"))
         Assert.Equal("OZ3", r("ISYOZKOD3"))
-        Assert.Equal("Eski Kart", Metin(f, "txtDurum"))
+        Assert.Equal("Eski Kart", Ekran.AlanMetni(f, "txtDurum"))
         Ekran.Kapat(f)
 
         Isyeri("ZQW1B", "Depo Şube")
@@ -50,9 +40,9 @@ Public Class IsyeriTests
         Ekran.Yaz(Uye(Of Control)(l, "txtAra"), "ZQW1*Depo")
         Assert.Equal(1, Ekran.Al(Function() Uye(Of DevExpress.XtraGrid.Views.Grid.GridView)(l, "GridViewIsyeriList").DataRowCount))
         Ekran.CiftTikla(Uye(Of Control)(l, "GridControl1"))
-        Assert.Equal("ZQW1B", Metin(f, "txtIsyeriKodu"))
-        Assert.Equal("Vergi", Metin(f, "txtIsyeriVergiDairesiAdi"))
-        Yaz(f, "txtIsyeriUnvani3", "Üçüncü")
+        Assert.Equal("ZQW1B", Ekran.AlanMetni(f, "txtIsyeriKodu"))
+        Assert.Equal("Vergi", Ekran.AlanMetni(f, "txtIsyeriVergiDairesiAdi"))
+        Ekran.AlanlaraYaz(f, "txtIsyeriUnvani3", "Üçüncü")
         Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
         Ekran.Cevapla("Yes")
         Ekran.Cevapla("OK")
@@ -65,7 +55,7 @@ Public Class IsyeriTests
         Dim f = Oturum.Ac("FrmTanIsyeri")
         For Each adim In {({"", "İş Yeri Kodu"}), ({"txtIsyeriKodu", "Ünvanını"}), ({"txtIsyeriUnvani", "Ünvanı 2"}), ({"txtIsyeriUnvani2", "Sicil No"}),
                           ({"txtIsyeriSicilNo", "İçin Yetkili"}), ({"txtIsyeriYetkili3", "Vergi Dairesi Kodunu"}), ({"txtIsyeriVergiDairesiKodu", "Vergi Dairesinin Adını"})}
-            If adim(0) <> "" Then Yaz(f, adim(0), "ZQW1C")
+            If adim(0) <> "" Then Ekran.AlanlaraYaz(f, adim(0), "ZQW1C")
             Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
             Assert.Contains(adim(1), Ekran.Cevapla("OK"))
         Next
@@ -74,7 +64,7 @@ Public Class IsyeriTests
         ' A card of a level below the user's own is not saved.
         Isyeri("ZQW1D", "Alt Seviye", -1)
         Ekran.Yap(Sub() CType(f, FrmTanIsyeri).eski("ZQW1D"))
-        Yaz(f, "txtIsyeriUnvani", "Değişti")
+        Ekran.AlanlaraYaz(f, "txtIsyeriUnvani", "Değişti")
         Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
         Assert.Contains("seviye", Ekran.Cevapla("OK").ToLowerInvariant())
         Assert.Equal("Alt Seviye", Vt.Deger("SELECT ISYUNVAN FROM ISYKART WHERE ISYKOD='ZQW1D'"))
@@ -83,14 +73,14 @@ Public Class IsyeriTests
     <Fact>
     Public Sub YeniKartDegisiklikVarkenSorar()
         Dim f = Oturum.Ac("FrmTanIsyeri")
-        Yaz(f, "txtIsyeriKodu", "ZQW1F", "txtIsyeriUnvani", "Yarım")
+        Ekran.AlanlaraYaz(f, "txtIsyeriKodu", "ZQW1F", "txtIsyeriUnvani", "Yarım")
         Ekran.Tikla(Uye(Of Object)(f, "btnYeni"))
         Assert.Contains("Kaydedilmemiş", Ekran.Cevapla("No"))
-        Assert.Equal("Yarım", Metin(f, "txtIsyeriUnvani"))
+        Assert.Equal("Yarım", Ekran.AlanMetni(f, "txtIsyeriUnvani"))
         Ekran.Tikla(Uye(Of Object)(f, "btnYeni"))
         Ekran.Cevapla("Yes")
-        Assert.Equal("", Metin(f, "txtIsyeriUnvani"))
-        Assert.Equal("", Metin(f, "txtIsyeriKodu"))
+        Assert.Equal("", Ekran.AlanMetni(f, "txtIsyeriUnvani"))
+        Assert.Equal("", Ekran.AlanMetni(f, "txtIsyeriKodu"))
     End Sub
 
     <Fact>
@@ -100,16 +90,16 @@ Public Class IsyeriTests
         Ekran.Yaz(Uye(Of Control)(l, "txtAra"), "ZQW1E")
         Ekran.CiftTikla(Uye(Of Control)(l, "GridControl1"))
         Dim f = Ekran.FormBekle(Of FrmTanIsyeri)()
-        Assert.Equal("Silinecek", Metin(f, "txtIsyeriUnvani"))
+        Assert.Equal("Silinecek", Ekran.AlanMetni(f, "txtIsyeriUnvani"))
         Ekran.Tikla(Uye(Of Object)(f, "btnSil"))
         Ekran.Cevapla("Yes")
         Ekran.Cevapla("OK")
         Assert.Equal(0, Vt.Say("ISYKART", "ISYKOD='ZQW1E'"))
-        Assert.Equal("Yeni Kart", Metin(f, "txtDurum"))
+        Assert.Equal("Yeni Kart", Ekran.AlanMetni(f, "txtDurum"))
 
         Ekran.Tikla(Uye(Of Object)(l, "btnYeni"))
         Dim y = Ekran.Al(Function() Application.OpenForms.OfType(Of FrmTanIsyeri)().Last())
         Assert.NotSame(f, y)
-        Assert.Equal("Yeni Kart", Metin(y, "txtDurum"))
+        Assert.Equal("Yeni Kart", Ekran.AlanMetni(y, "txtDurum"))
     End Sub
 End Class

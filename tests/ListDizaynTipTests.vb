@@ -33,13 +33,8 @@ Public Class ListDizaynTipTests
     Private Shared Sub Dugme(f As Form, baslik As String, indeks As Integer)
         Dim v = Uye(Of GridView)(f, "GridView3")
         Dim kolon = Uye(Of GridColumn)(f, "GridColumn1")
-        Ekran.Yap(Sub()
-                      v.FocusedRowHandle = Enumerable.Range(0, v.DataRowCount).First(Function(i) CStr(v.GetRowCellValue(i, "DESCAPTION")) = baslik)
-                      v.FocusedColumn = kolon
-                      v.ShowEditor()
-                      Dim ed = CType(v.ActiveEditor, ButtonEdit)
-                      ed.PerformClick(ed.Properties.Buttons(indeks))
-                  End Sub)
+        Dim satir = Ekran.Al(Function() Enumerable.Range(0, v.DataRowCount).First(Function(i) CStr(v.GetRowCellValue(i, "DESCAPTION")) = baslik))
+        Ekran.HucreDugmesi(v, satir, kolon, indeks)
     End Sub
 
     ' Job: the module's designs are listed (an administrator sees all); the preview runs the design's query with the

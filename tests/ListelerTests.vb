@@ -29,37 +29,18 @@ Public Class ListelerTests
         Vt.Yap("DELETE FROM ERPMASTER..TVERDAIRE WHERE VERKOD LIKE 'ZQ%'")
     End Sub
 
-    ''' <summary>Focuses the row whose field holds the value (fails when the list does not show it) and double-clicks the grid.</summary>
-    Friend Shared Sub SecVeCiftTikla(f As Form, gorunum As String, alan As String, deger As String)
-        Dim gv = Uye(Of GridView)(f, gorunum)
-        Dim satir = Ekran.Al(Function()
-                                 For i = 0 To gv.DataRowCount - 1
-                                     If CStr(gv.GetRowCellValue(i, alan)).Trim() = deger Then Return i
-                                 Next
-                                 Return -1
-                             End Function)
-        Assert.True(satir >= 0, deger & " listede yok")
-        Ekran.Calistir(Sub() gv.FocusedRowHandle = satir)
-        Ekran.CiftTikla(gv.GridControl)
-    End Sub
-
-    Private Shared Function Satirlar(f As Form, gorunum As String, alan As String) As List(Of String)
-        Dim gv = Uye(Of GridView)(f, gorunum)
-        Return Ekran.Al(Function() Enumerable.Range(0, gv.DataRowCount).Select(Function(i) CStr(gv.GetRowCellValue(i, alan)).Trim()).ToList())
-    End Function
-
     <Fact>
     Public Sub AracPlakaListesiAraclariGosterir()
         Vt.Yap("INSERT INTO EFATARAC (EFATARACPLAKA, EFATARACMARKA, EFATARACMODEL, EFATARACSURKOD) VALUES ('ZQ34ABC', 'Marka', 'Model', 'ZQS1')")
         Dim f = Oturum.Ac("FrmListAracPlaka")
-        Assert.Contains("ZQ34ABC", Satirlar(f, "GridViewListAracPlaka", "EFATARACPLAKA"))
+        Assert.Contains("ZQ34ABC", Ekran.Degerler(f, "GridViewListAracPlaka", "EFATARACPLAKA"))
     End Sub
 
     <Fact>
     Public Sub AracPlakaSeciciPlakayiDondurur()
         Vt.Yap("INSERT INTO EFATARAC (EFATARACPLAKA, EFATARACMARKA, EFATARACMODEL, EFATARACSURKOD) VALUES ('ZQ34ABC', 'Marka', 'Model', 'ZQS1')")
         Dim d = Oturum.DiyalogAc(Function() New FrmListAracPlaka(True))
-        SecVeCiftTikla(d.Form, "GridViewListAracPlaka", "EFATARACPLAKA", "ZQ34ABC")
+        Ekran.SecVeCiftTikla(d.Form, "GridViewListAracPlaka", "EFATARACPLAKA", "ZQ34ABC")
         Assert.Equal(DialogResult.OK, d.Sonuc)
         Assert.Equal("ZQS1", d.Form.Result(0).AracSurucuKodu)
     End Sub
@@ -68,12 +49,12 @@ Public Class ListelerTests
     Public Sub BolgeListesiUlkeIlIlceSecer()
         Vt.Yap("INSERT INTO ERPMASTER..BOLGE (BOLGEULKE, BOLGEIL, BOLGEADI) VALUES ('ZQÜLKE', 'ZQİL', 'ZQİLÇE')")
         Dim f = Oturum.Ac("FrmListBolgeAdres")
-        SecVeCiftTikla(f, "GridView1", "BOLGEULKE", "ZQÜLKE")
+        Ekran.SecVeCiftTikla(f, "GridView1", "BOLGEULKE", "ZQÜLKE")
         Assert.Equal("ZQÜLKE", CType(f, FrmListBolgeAdres).Result(0).BolgeUlke)
         Dim il = Oturum.DiyalogAc(Function() New FrmListBolgeAdres("ZQÜLKE", FrmListBolgeAdres.Bolge.Il))
-        Assert.Equal({"ZQİL"}, Satirlar(il.Form, "GridView1", "BOLGEIL"))
+        Assert.Equal({"ZQİL"}, Ekran.Degerler(il.Form, "GridView1", "BOLGEIL"))
         Dim ilce = Oturum.DiyalogAc(Function() New FrmListBolgeAdres("ZQİL", FrmListBolgeAdres.Bolge.Ilce))
-        SecVeCiftTikla(ilce.Form, "GridView1", "BOLGEADI", "ZQİLÇE")
+        Ekran.SecVeCiftTikla(ilce.Form, "GridView1", "BOLGEADI", "ZQİLÇE")
         Assert.Equal("ZQİLÇE", ilce.Form.Result(0).BolgeIlce)
     End Sub
 
@@ -81,13 +62,13 @@ Public Class ListelerTests
     Public Sub IstisnaListesiAraVeSec()
         Vt.Yap("INSERT INTO ERPMASTER..ISTISNALAR (ISTKOD, ISTMADDENO, ISTACIKLAMA) VALUES ('ZQ301', '11/1-a', 'Mal ihracatı'), ('ZQ302', '13/a', 'Deniz araçları')")
         Dim f = Oturum.Ac("FrmListIstisna")
-        Assert.Contains("ZQ302", Satirlar(f, "GridViewIstisna", "ISTKOD"))
+        Assert.Contains("ZQ302", Ekran.Degerler(f, "GridViewIstisna", "ISTKOD"))
         Dim d = Oturum.DiyalogAc(Function() New FrmListIstisna(True))
         Dim ara = Uye(Of Control)(d.Form, "txtAra")
         Ekran.Yaz(ara, "zq3*mal")
         Ekran.Tus(ara, Keys.Enter)
-        Assert.Equal({"ZQ301"}, Satirlar(d.Form, "GridViewIstisna", "ISTKOD"))
-        SecVeCiftTikla(d.Form, "GridViewIstisna", "ISTKOD", "ZQ301")
+        Assert.Equal({"ZQ301"}, Ekran.Degerler(d.Form, "GridViewIstisna", "ISTKOD"))
+        Ekran.SecVeCiftTikla(d.Form, "GridViewIstisna", "ISTKOD", "ZQ301")
         Assert.Equal("11/1-a", d.Form.IResult(0).IstisnaMaddeNo)
     End Sub
 
@@ -96,8 +77,8 @@ Public Class ListelerTests
         Vt.Yap("INSERT INTO ERPMASTER..TKULDETAY (KULKOD, KULADI, KULFLAG, KULDEPARTMAN) VALUES ('ZQK1', 'Zeki Kaya', 1, 'SATIS'), ('ZQK2', 'Pasif', 0, '')")
         Dim f = Oturum.Ac("FrmListKulKart")
         Ekran.Yaz(Uye(Of Control)(f, "txtAra"), "zq")
-        Assert.Equal({"ZQK1"}, Satirlar(f, "GridViewListKulkart", "KULKOD"))
-        SecVeCiftTikla(f, "GridViewListKulkart", "KULKOD", "ZQK1")
+        Assert.Equal({"ZQK1"}, Ekran.Degerler(f, "GridViewListKulkart", "KULKOD"))
+        Ekran.SecVeCiftTikla(f, "GridViewListKulkart", "KULKOD", "ZQK1")
         Assert.Equal("SATIS", CType(f, FrmListKulKart).Result(0).Departman)
     End Sub
 
@@ -106,8 +87,8 @@ Public Class ListelerTests
         Vt.Yap("INSERT INTO MUHSINIFGRUP (MUHSGKOD, MUHSGADI1, MUHSGADI2, MUHSGADI3) VALUES ('ZQG1', 'Ticari', 'Mallar', 'Üç'), ('ZQG2', 'Diğer', '', '')")
         Dim f = Oturum.Ac("FrmListMuhSinifGrup")
         Ekran.Yaz(Uye(Of Control)(f, "txtAra"), "ZQ*mal")
-        Assert.Equal({"ZQG1"}, Satirlar(f, "GridView1", "MUHSGKOD"))
-        SecVeCiftTikla(f, "GridView1", "MUHSGKOD", "ZQG1")
+        Assert.Equal({"ZQG1"}, Ekran.Degerler(f, "GridView1", "MUHSGKOD"))
+        Ekran.SecVeCiftTikla(f, "GridView1", "MUHSGKOD", "ZQG1")
         Assert.Equal("Üç", CType(f, FrmListMuhSınıfGrup).Result(0).GrupAd3)
     End Sub
 
@@ -116,8 +97,8 @@ Public Class ListelerTests
         Vt.Yap("INSERT INTO TOPERATOR (OPRKOD, OPRADISOYADI, OPRPKNO, OPRDURUM) VALUES ('ZQO1', 'Ali Veli', 'PK7', 1), ('ZQO2', 'Pasif', '', 0)")
         Dim f = Oturum.Ac("FrmListOperator")
         Ekran.Yaz(Uye(Of Control)(f, "txtAra"), "zq")
-        Assert.Equal({"ZQO1"}, Satirlar(f, "GridViewListOperator", "OPRKOD"))
-        SecVeCiftTikla(f, "GridViewListOperator", "OPRKOD", "ZQO1")
+        Assert.Equal({"ZQO1"}, Ekran.Degerler(f, "GridViewListOperator", "OPRKOD"))
+        Ekran.SecVeCiftTikla(f, "GridViewListOperator", "OPRKOD", "ZQO1")
         Assert.Equal("PK7", CType(f, FrmListOperator).Result(0).OPRPKKOD)
     End Sub
 
@@ -126,8 +107,8 @@ Public Class ListelerTests
         Vt.Yap("INSERT INTO SATPLSKART (SATPLSKOD, SATPLSUNVAN, SATPLSUNVAN2, SATPLSPRMGRUP, SATPLSCALFLAG) VALUES ('ZQS1', 'Ayşe', 'Yılmaz', 'GRP', 1), ('ZQS2', 'Mehmet', '', '', 1)")
         Dim f = Oturum.Ac("FrmListSatici")
         Ekran.Yaz(Uye(Of Control)(f, "txtAra"), "zq*yılmaz")
-        Assert.Equal({"ZQS1"}, Satirlar(f, "GridView1", "SATPLSKOD"))
-        SecVeCiftTikla(f, "GridView1", "SATPLSKOD", "ZQS1")
+        Assert.Equal({"ZQS1"}, Ekran.Degerler(f, "GridView1", "SATPLSKOD"))
+        Ekran.SecVeCiftTikla(f, "GridView1", "SATPLSKOD", "ZQS1")
         Assert.Equal("GRP", CType(f, FrmListSatici).Result(0).SatGrup)
     End Sub
 
@@ -136,8 +117,8 @@ Public Class ListelerTests
         Vt.Yap("INSERT INTO ERPMASTER..SIRKET (SIRKOD, SIRDONEM, SIRKISAADI, SIRDBNAME) VALUES ('ZQ1', 2025, 'Deneme', 'ZQDB2025')")
         Dim f = Oturum.Ac("FrmListSirket")
         Ekran.Yaz(Uye(Of Control)(f, "txtAra"), "zq")
-        Assert.Equal({"ZQ1"}, Satirlar(f, "GridView1", "SIRKOD"))
-        SecVeCiftTikla(f, "GridView1", "SIRKOD", "ZQ1")
+        Assert.Equal({"ZQ1"}, Ekran.Degerler(f, "GridView1", "SIRKOD"))
+        Ekran.SecVeCiftTikla(f, "GridView1", "SIRKOD", "ZQ1")
         Dim r = CType(f, FrmListSirket).Result(0)
         Assert.Equal(2025, r.SirketDonem)
         Assert.Equal("ZQDB2025", r.SirketDB)
@@ -147,11 +128,11 @@ Public Class ListelerTests
     Public Sub SurucuListesiAktifleriSecer()
         Vt.Yap("INSERT INTO EFATSURUCU (EFATSURKOD, EFATSURADI, EFATSURSOYADI, EFATSURTCKIMLIKNO, EFATSURARACPLAKA, EFATSURCALFLAG) VALUES ('ZQD1', 'Can', 'Er', '111', 'ZQ34ABC', 1), ('ZQD2', 'Pasif', '', '', '', 0)")
         Dim f = Oturum.Ac("FrmListSurucu")
-        Dim kodlar = Satirlar(f, "GridViewSurucuList", "EFATSURKOD")
+        Dim kodlar = Ekran.Degerler(f, "GridViewSurucuList", "EFATSURKOD")
         Assert.Contains("ZQD1", kodlar)
         Assert.DoesNotContain("ZQD2", kodlar)
         Dim d = Oturum.DiyalogAc(Function() New FrmListSurucu(True))
-        SecVeCiftTikla(d.Form, "GridViewSurucuList", "EFATSURKOD", "ZQD1")
+        Ekran.SecVeCiftTikla(d.Form, "GridViewSurucuList", "EFATSURKOD", "ZQD1")
         Assert.Equal(DialogResult.OK, d.Sonuc)
         Assert.Equal("ZQ34ABC", d.Form.Result(0).SurucuAracPlaka)
     End Sub
@@ -161,8 +142,8 @@ Public Class ListelerTests
         Vt.Yap("INSERT INTO ERPMASTER..TVERDAIRE (VERKOD, VERIL, VERDAIRE) VALUES ('ZQV1', 'ZQİZMİR', 'Konak'), ('ZQV2', 'ZQİZMİR', 'Bornova')")
         Dim f = Oturum.Ac("FrmListVerdaire")
         Ekran.Yaz(Uye(Of Control)(f, "txtAra"), "ZQİZMİR*bornova")
-        Assert.Equal({"ZQV2"}, Satirlar(f, "VergiDaireGridView1", "VERKOD"))
-        SecVeCiftTikla(f, "VergiDaireGridView1", "VERKOD", "ZQV2")
+        Assert.Equal({"ZQV2"}, Ekran.Degerler(f, "VergiDaireGridView1", "VERKOD"))
+        Ekran.SecVeCiftTikla(f, "VergiDaireGridView1", "VERKOD", "ZQV2")
         Assert.Equal("Bornova", CType(f, FrmListVerdaire).Result(0).VergiDairesi)
     End Sub
 
@@ -171,8 +152,8 @@ Public Class ListelerTests
         Vt.Yap("INSERT INTO STKBIRIM (STKBIRIMKOD, STKBIRIMAD, STKBIRIMCARPAN, STKBIRIMBOLEN) VALUES ('ZQKOLI', 'Koli', 12, 1), ('ZQADET', 'Adet', 1, 1)")
         Dim d = Oturum.DiyalogAc(Function() New FrmListStkBirim)
         Ekran.Yaz(Uye(Of Control)(d.Form, "txtAra"), "zqko")
-        Assert.Equal({"ZQKOLI"}, Satirlar(d.Form, "GridView1", "STKBIRIMKOD"))
-        SecVeCiftTikla(d.Form, "GridView1", "STKBIRIMKOD", "ZQKOLI")
+        Assert.Equal({"ZQKOLI"}, Ekran.Degerler(d.Form, "GridView1", "STKBIRIMKOD"))
+        Ekran.SecVeCiftTikla(d.Form, "GridView1", "STKBIRIMKOD", "ZQKOLI")
         Assert.Equal(DialogResult.OK, d.Sonuc)
         Assert.Equal(12D, CDec(d.Form.Result(0).BrmCarpan))
     End Sub

@@ -2,48 +2,6 @@ Imports AllaRex
 Imports DevExpress.XtraGrid.Views.Grid
 Imports Xunit
 
-''' <summary>Cell typing as a user does it: focus the cell, open its editor, type, press Enter (the value is posted).</summary>
-Friend Module W2Hucre
-    Public Sub HucreYaz(view As GridView, satir As Integer, alan As String, metin As String)
-        Ekran.Calistir(Sub()
-                           view.FocusedRowHandle = satir
-                           view.FocusedColumn = view.Columns(alan)
-                           view.ShowEditor()
-                       End Sub)
-        Dim ed = Ekran.Al(Function() view.ActiveEditor)
-        Assert.NotNull(ed)
-        Ekran.Yaz(ed, metin)
-        Ekran.Tus(ed, Keys.Enter)
-    End Sub
-
-    ''' <summary>The first row whose field is empty (the blank rows the screens add for typing).</summary>
-    Public Function BosSatir(view As GridView, alan As String) As Integer
-        Return Ekran.Al(Function()
-                            For i = 0 To view.DataRowCount - 1
-                                If view.GetRowCellValue(i, alan).ToString.Trim = "" Then Return i
-                            Next
-                            Return -1
-                        End Function)
-    End Function
-
-    ''' <summary>Clicks a toolbar item, answers the question "Yes" and returns the next message's text.</summary>
-    Public Function KaydetEvet(dugme As Object) As String
-        Ekran.Tikla(dugme)
-        Ekran.Cevapla("Yes")
-        Return Ekran.Cevapla("OK")
-    End Function
-
-    ''' <summary>The row handles of a view whose field has the value.</summary>
-    Public Function SatirBul(view As GridView, alan As String, deger As String) As Integer
-        Return Ekran.Al(Function()
-                            For i = 0 To view.DataRowCount - 1
-                                If view.GetRowCellValue(i, alan).ToString.Trim = deger Then Return i
-                            Next
-                            Return -1
-                        End Function)
-    End Function
-End Module
-
 Public Class MasMerTests
     Inherits EkranTesti
 

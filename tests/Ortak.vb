@@ -40,6 +40,27 @@ Public Module Oturum
         Return d
     End Function
 
+    ''' <summary>A feed file in the central bank's layout: ZQA, ZQB, then filler currencies up to 20.</summary>
+    Public Function FeedDosyasi() As String
+        Dim sb As New Text.StringBuilder("<?xml version=""1.0"" encoding=""UTF-8""?><Tarih_Date Tarih=""03.02.2001"" Date=""02/03/2001"">")
+        For i = 0 To 19
+            Dim kod = If(i = 0, "ZQA", If(i = 1, "ZQB", "Z" & Chr(65 + i \ 10) & Chr(65 + i Mod 10)))
+            sb.AppendFormat("<Currency CrossOrder=""{0}"" Kod=""{1}"" CurrencyCode=""{1}""><Unit>1</Unit><Isim>{1} PARA</Isim><CurrencyName>{1}</CurrencyName>" &
+                            "<ForexBuying>{2}.1234</ForexBuying><ForexSelling>{2}.5678</ForexSelling><BanknoteBuying>{2}.1</BanknoteBuying><BanknoteSelling>{2}.9</BanknoteSelling></Currency>", i, kod, 30 + i)
+        Next
+        sb.Append("</Tarih_Date>")
+        Dim yol = IO.Path.Combine(IO.Path.GetTempPath(), "zq_today.xml")
+        IO.File.WriteAllText(yol, sb.ToString())
+        Return yol
+    End Function
+
+    ''' <summary>Points the setting DovizKurlariAdres (application-scoped, read-only in code) at a file, as the config file would.</summary>
+    Public Sub FeedAyari(yol As String)
+        Dim ayarlar = CType(GetType(AllaRex.FrmListDovizKurlari).Assembly.GetType("AllaRex.My.MySettings").GetProperty("Default",
+            Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), Configuration.ApplicationSettingsBase)
+        ayarlar("DovizKurlariAdres") = yol
+    End Sub
+
     Public Class Diyalog(Of T As Form)
         Public Form As T
         ''' <summary>What ShowDialog returned; -1 while the dialog is open.</summary>

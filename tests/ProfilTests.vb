@@ -24,30 +24,12 @@ Public Class ProfilTests
                r(0), r(1), r(2), r(3), r(4), r(5), r(6), r(7))
     End Sub
 
-    ''' <summary>Focuses the row of a view whose field holds the value.</summary>
-    Private Shared Sub Odakla(f As Form, gorunum As String, alan As String, deger As String)
-        Dim gv = Uye(Of GridView)(f, gorunum)
-        Dim satir = Ekran.Al(Function()
-                                 For i = 0 To gv.DataRowCount - 1
-                                     If CStr(gv.GetRowCellValue(i, alan)).Trim() = deger Then Return i
-                                 Next
-                                 Return -1
-                             End Function)
-        Assert.True(satir >= 0, deger & " listede yok")
-        Ekran.Calistir(Sub() gv.FocusedRowHandle = satir)
-    End Sub
-
     ''' <summary>Selects a tab page as a user does (its buttons can be pressed only while it shows).</summary>
     Private Shared Sub Sekme(f As Form, sayfa As String)
         Dim tab = Uye(Of DevExpress.XtraTab.XtraTabControl)(f, "XtraTabControl1")
         Dim p = Uye(Of DevExpress.XtraTab.XtraTabPage)(f, sayfa)
         Ekran.Yap(Sub() tab.SelectedTabPage = p)
     End Sub
-
-    Private Shared Function Degerler(f As Form, gorunum As String, alan As String) As List(Of String)
-        Dim gv = Uye(Of GridView)(f, gorunum)
-        Return Ekran.Al(Function() Enumerable.Range(0, gv.DataRowCount).Select(Function(i) CStr(gv.GetRowCellValue(i, alan)).Trim()).ToList())
-    End Function
 
     Private Shared Sub Kaydet(f As Form)
         Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
@@ -59,20 +41,20 @@ Public Class ProfilTests
     Public Sub BenimMenumVeAcilisEkranlariKaydedilirVeYenidenAcilincaGorunur()
         Dim f = Oturum.Ac("FrmProfil")
         Sekme(f, "XtraTabPage2")
-        Odakla(f, "GridView1", "NAME", "FrmListSirket")
+        Ekran.SatirOdakla(f, "GridView1", "NAME", "FrmListSirket")
         Ekran.Tikla(Uye(Of Control)(f, "btnEkle"))
-        Odakla(f, "GridView1", "NAME", "FrmListSatici")
+        Ekran.SatirOdakla(f, "GridView1", "NAME", "FrmListSatici")
         Ekran.Tikla(Uye(Of Control)(f, "btnEkle"))
         Sekme(f, "tabAcilisEkranlari")
-        Odakla(f, "GridViewAcilisKaynak", "NAME", "FrmListVerdaire")
+        Ekran.SatirOdakla(f, "GridViewAcilisKaynak", "NAME", "FrmListVerdaire")
         Ekran.Tikla(Uye(Of Control)(f, "btnAcilisEkle"))
         Kaydet(f)
         Assert.Equal(2, Vt.Say("ERPMASTER..TKULMENU", "KULKOD='ADMIN' AND KONU=1 AND USTMENU='Listeler'"))
         Assert.Equal("Vergi Daireleri", Vt.Deger("SELECT ALTMENU FROM ERPMASTER..TKULMENU WHERE KULKOD='ADMIN' AND KONU=2 AND NAME='FrmListVerdaire'"))
         Ekran.Kapat(f)
         Dim g = Oturum.Ac("FrmProfil")
-        Assert.Equal({"Şirketler", "Satıcılar"}, Degerler(g, "GridView2", "ALTMENU"))
-        Assert.Equal({"Vergi Daireleri"}, Degerler(g, "GridViewAcilis", "ALTMENU"))
+        Assert.Equal({"Şirketler", "Satıcılar"}, Ekran.Degerler(g, "GridView2", "ALTMENU"))
+        Assert.Equal({"Vergi Daireleri"}, Ekran.Degerler(g, "GridViewAcilis", "ALTMENU"))
     End Sub
 
     <Fact>
@@ -80,13 +62,13 @@ Public Class ProfilTests
         Dim f = Oturum.Ac("FrmProfil")
         Sekme(f, "XtraTabPage2")
         For Each ad In {"FrmListSirket", "FrmListSatici", "FrmBildirimlerim"}
-            Odakla(f, "GridView1", "NAME", ad)
+            Ekran.SatirOdakla(f, "GridView1", "NAME", ad)
             Ekran.Tikla(Uye(Of Control)(f, "btnEkle"))
         Next
-        Odakla(f, "GridView2", "NAME", "FrmListSatici")
+        Ekran.SatirOdakla(f, "GridView2", "NAME", "FrmListSatici")
         Ekran.Tikla(Uye(Of Control)(f, "btnMenuYukari"))
         Ekran.Tikla(Uye(Of Control)(f, "btnKategoriAsagi"))
-        Odakla(f, "GridView2", "NAME", "FrmListSirket")
+        Ekran.SatirOdakla(f, "GridView2", "NAME", "FrmListSirket")
         Ekran.Tikla(Uye(Of Control)(f, "btnKaldir"))
         Kaydet(f)
         Dim dt = Vt.Tablo("SELECT NAME FROM ERPMASTER..TKULMENU WHERE KULKOD='ADMIN' AND KONU=1 ORDER BY MENUID")
@@ -97,12 +79,12 @@ Public Class ProfilTests
     Public Sub CiftEklemeVeSecimsizEklemeUyarir()
         Dim f = Oturum.Ac("FrmProfil")
         Sekme(f, "XtraTabPage2")
-        Odakla(f, "GridView1", "NAME", "FrmListSirket")
+        Ekran.SatirOdakla(f, "GridView1", "NAME", "FrmListSirket")
         Ekran.Tikla(Uye(Of Control)(f, "btnEkle"))
         Ekran.Baslat(Sub() Uye(Of SimpleButton)(f, "btnEkle").PerformClick())
         Assert.Equal("İşlem Zaten Ekli ...", Ekran.Cevapla("OK"))
         Sekme(f, "tabAcilisEkranlari")
-        Odakla(f, "GridViewAcilisKaynak", "NAME", "FrmListSirket")
+        Ekran.SatirOdakla(f, "GridViewAcilisKaynak", "NAME", "FrmListSirket")
         Ekran.Tikla(Uye(Of Control)(f, "btnAcilisEkle"))
         Ekran.Baslat(Sub() Uye(Of SimpleButton)(f, "btnAcilisEkle").PerformClick())
         Assert.Equal("Bu ekran açılış listesinde zaten var.", Ekran.Cevapla("OK"))

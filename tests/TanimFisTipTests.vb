@@ -46,17 +46,6 @@ Public Class TanimFisTipTests
         Return Ekran.Al(Function() Enumerable.Range(0, v.DataRowCount).First(Function(i) Convert.ToString(v.GetRowCellValue(i, alan)) = Convert.ToString(deger)))
     End Function
 
-    ' Presses the button of a cell's editor as the user does: focuses the cell, opens its editor, clicks the button.
-    Private Shared Sub HucreDugmesi(v As GridView, satir As Integer, alan As String)
-        Ekran.Yap(Sub()
-                      v.FocusedRowHandle = satir
-                      v.FocusedColumn = v.Columns.ColumnByFieldName(alan)
-                      v.ShowEditor()
-                      Dim ed = CType(v.ActiveEditor, ButtonEdit)
-                      ed.PerformClick(ed.Properties.Buttons(0))
-                  End Sub)
-    End Sub
-
     Private Shared Sub Kaydet(f As Form)
         Ekran.Tikla(Ekran.Bul(f, "BarButtonItem1"))
         Assert.Equal("Kayıt yapılacaktır. Onaylıyor musunuz?", Ekran.Cevapla("Yes"))
@@ -77,7 +66,7 @@ Public Class TanimFisTipTests
         Dim v = Uye(Of GridView)(f, "GridView1")
         Dim i = Satir(v, "STKGENFTNO", 9901)
         Assert.Equal("ZQS1", Ekran.Al(Function() CStr(v.GetRowCellValue(i, "STKGENFTKOD"))))
-        HucreDugmesi(v, i, "STKFTEVRAKNO")
+        Ekran.HucreDugmesi(v, i, "STKFTEVRAKNO")
         Dim lst = Ekran.FormBekle(Of AllaRex.FrmListEvrakNo)()
         Dim lv = Uye(Of GridView)(lst, "GridView1")
         Dim onTakilar = Function() Ekran.Al(Function() Enumerable.Range(0, lv.DataRowCount).Select(Function(k) CStr(lv.GetRowCellValue(k, "EVRONTAKI"))).Where(Function(x) x.StartsWith("ZQ")).ToList())
@@ -113,13 +102,13 @@ Public Class TanimFisTipTests
         Dim f = Oturum.Ac("FrmTanimFisTip_Stok")
         Dim v = Uye(Of GridView)(f, "GridView1")
         Dim i = Satir(v, "STKGENFTNO", 9907)
-        HucreDugmesi(v, i, "STKFTFIYTIP")
+        Ekran.HucreDugmesi(v, i, "STKFTFIYTIP")
         Dim lst = Ekran.FormBekle(Of AllaRex.FrmListStkFiyatTip)()
         Dim lv = Uye(Of GridView)(lst, "GridView1")
         Assert.Equal({"ZQ Satış"}, Ekran.Al(Function() Enumerable.Range(0, lv.DataRowCount).Select(Function(k) CStr(lv.GetRowCellValue(k, "STKFTFIYADI"))).Where(Function(x) x.StartsWith("ZQ")).ToArray()))
         Ekran.Yap(Sub() lv.FocusedRowHandle = Enumerable.Range(0, lv.DataRowCount).First(Function(k) CStr(lv.GetRowCellValue(k, "STKFTFIYADI")) = "ZQ Satış"))
         Ekran.CiftTikla(Uye(Of Control)(lst, "GridControl1"))
-        HucreDugmesi(v, i, "STKFTMUHGRUP")
+        Ekran.HucreDugmesi(v, i, "STKFTMUHGRUP")
         Dim grp = Ekran.ModalBekle()
         Ekran.Yaz(Uye(Of Control)(grp, "txtAra"), "ZQG9")
         Ekran.CiftTikla(Uye(Of Control)(grp, "GridControl1"))
@@ -137,7 +126,7 @@ Public Class TanimFisTipTests
         Dim v = Uye(Of GridView)(f, "GridView11")
         Dim i = Satir(v, "BANGENFTNO", 9902)
         For Each p In {({"BANFTMUHFTNO", "ZQM1"}), ({"BANFTKASFTNO", "ZQK1"})}
-            HucreDugmesi(v, i, p(0))
+            Ekran.HucreDugmesi(v, i, p(0))
             Dim lst = Ekran.ModalBekle()
             Ekran.Yaz(Uye(Of Control)(lst, "txtAra"), p(1))
             Ekran.Tus(Uye(Of Control)(lst, "GridControl1"), Keys.Enter)
@@ -154,7 +143,7 @@ Public Class TanimFisTipTests
         Dim f = Oturum.Ac("FrmTanimFisTip_SatinAlma")
         Dim v = Uye(Of GridView)(f, "GridView13")
         Dim i = Satir(v, "SATGENFTNO", 9905)
-        HucreDugmesi(v, i, "SATFTIRSFTNO")
+        Ekran.HucreDugmesi(v, i, "SATFTIRSFTNO")
         Dim lst = Ekran.ModalBekle()
         Assert.NotNull(lst)
         Ekran.Yaz(Uye(Of Control)(lst, "txtAra"), "ZQI1")

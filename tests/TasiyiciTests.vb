@@ -18,16 +18,6 @@ Public Class TasiyiciTests
         Vt.Yap("INSERT INTO ERPMASTER..TASKART (TASKOD, TASUNVAN, TASYETKILI, TASVERDAIREKOD, TASVERDAIREADI, TASVERHESNO, TASTCKIMLIKNO, TASCALFLAG, TASEKCHAR1) VALUES (@p0, @p1, 'Y', 'V', 'Vergi', '111', '222', 1, 'EK')", kod, unvan)
     End Sub
 
-    Private Shared Sub Yaz(f As Form, ParamArray alanDeger() As String)
-        For i = 0 To alanDeger.Length - 1 Step 2
-            Ekran.Yaz(Uye(Of Control)(f, alanDeger(i)), alanDeger(i + 1))
-        Next
-    End Sub
-
-    Private Shared Function Metin(f As Form, ad As String) As String
-        Return Ekran.Al(Function() Uye(Of Control)(f, ad).Text)
-    End Function
-
     ''' <summary>Focuses the grid row of a code and double-clicks it, as a user picks it.</summary>
     Private Shared Sub Sec(l As Form, kod As String)
         Dim v = Uye(Of GridView)(l, "GridView1")
@@ -38,7 +28,7 @@ Public Class TasiyiciTests
     <Fact>
     Public Sub YeniTasiyiciKaydedilirVeListedenAcilir()
         Dim f = Oturum.Ac("FrmTanimTasiyici")
-        Yaz(f, "txtTasKod", "ZQW1A", "txtTasUnvan2", "Hızlı Nakliyat", "txtTasYetkili", "Mehmet", "txtTasVergiKod", "034",
+        Ekran.AlanlaraYaz(f, "txtTasKod", "ZQW1A", "txtTasUnvan2", "Hızlı Nakliyat", "txtTasYetkili", "Mehmet", "txtTasVergiKod", "034",
             "txtTasVergiDaireAdi", "Beşiktaş", "txtTasVergiHesNo", "1234567890", "txtTasTcNo", "11111111111", "txtTasOzKod3", "OZ")
         Ekran.Yap(Sub() Uye(Of DevExpress.XtraEditors.ComboBoxEdit)(f, "cmbTasAktif").SelectedIndex = 1)
         Ekran.Tikla(Uye(Of Object)(f, "btnKaydetYeni"))
@@ -48,15 +38,15 @@ Public Class TasiyiciTests
         Assert.Equal("Hızlı Nakliyat", r("TASUNVAN2"))
         Assert.Equal("OZ", r("TASOZKOD3"))
         Assert.Equal(1, CInt(r("TASCALFLAG")))
-        Assert.Equal("", Metin(f, "txtTasKod"))
+        Assert.Equal("", Ekran.AlanMetni(f, "txtTasKod"))
 
         Ekran.Tikla(Uye(Of Object)(f, "btnListe"))
         Sec(Ekran.FormBekle(Of FrmListTasiyici)(), "ZQW1A")
-        Assert.Equal("ZQW1A", Metin(f, "txtTasKod"))
-        Assert.Equal("Beşiktaş", Metin(f, "txtTasVergiDaireAdi"))
-        Assert.Equal("Pasif", Metin(f, "cmbTasAktif"))
+        Assert.Equal("ZQW1A", Ekran.AlanMetni(f, "txtTasKod"))
+        Assert.Equal("Beşiktaş", Ekran.AlanMetni(f, "txtTasVergiDaireAdi"))
+        Assert.Equal("Pasif", Ekran.AlanMetni(f, "cmbTasAktif"))
         ' Leaving the code box (the focus is still there) offers to open the card again.
-        Yaz(f, "txtTasAcik1", "Güncel")
+        Ekran.AlanlaraYaz(f, "txtTasAcik1", "Güncel")
         Assert.Contains("Kart Bulundu", Ekran.Cevapla("Yes"))
         Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
         Ekran.Cevapla("Yes")
@@ -68,10 +58,10 @@ Public Class TasiyiciTests
     <Fact>
     Public Sub KaydetUyarilari()
         Dim f = Oturum.Ac("FrmTanimTasiyici")
-        Yaz(f, "txtTasKod", "ZQW1B")
+        Ekran.AlanlaraYaz(f, "txtTasKod", "ZQW1B")
         For Each adim In {({"", "Ünvanı"}), ({"txtTasUnvan3", "Yetkilisini"}), ({"txtTasYetkili3", "Vergi Kodunu"}), ({"txtTasVergiKod", "Vergi Hesap No"}),
                           ({"txtTasVergiHesNo", "Vergi Dairesi Adını"}), ({"txtTasVergiDaireAdi", "TC No"})}
-            If adim(0) <> "" Then Yaz(f, adim(0), "X")
+            If adim(0) <> "" Then Ekran.AlanlaraYaz(f, adim(0), "X")
             Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
             Assert.Contains(adim(1), Ekran.Cevapla("OK"))
         Next
@@ -84,11 +74,11 @@ Public Class TasiyiciTests
         Dim l = Oturum.Ac("FrmListTasiyici")
         Sec(l, "ZQW1C")
         Dim f = Ekran.FormBekle(Of FrmTanimTasiyici)()
-        Assert.Equal("Silinecek Taşıyıcı", Metin(f, "txtTasUnvan"))
+        Assert.Equal("Silinecek Taşıyıcı", Ekran.AlanMetni(f, "txtTasUnvan"))
         Ekran.Tikla(Uye(Of Object)(f, "btnSil"))
         Ekran.Cevapla("Yes")
         Ekran.Cevapla("OK")
         Assert.Equal(0, Vt.Say("ERPMASTER..TASKART", "TASKOD='ZQW1C'"))
-        Assert.Equal("", Metin(f, "txtTasUnvan"))
+        Assert.Equal("", Ekran.AlanMetni(f, "txtTasUnvan"))
     End Sub
 End Class

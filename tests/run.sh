@@ -33,7 +33,9 @@ sed "s/127\.0\.0\.1,[0-9]*/127.0.0.1,$port/" tests/bin/Debug/net48/AllaRex.Tests
 export ALLAREX_SQL="127.0.0.1,$port"
 xml=${ALLAREX_TESTS_XML:-$work/results.xml}
 # the screens write their layouts under the working folder ($work)
-( cd "$work" && timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$work/runner/xunit.console.exe" "$root/tests/bin/Debug/net48/AllaRex.Tests.dll" -noshadow -noappdomain -xml "$xml" "$@" )
+# Mono's dialogs keep their state (the file dialog's last folder) in $HOME/.mono: each run has a home of its own
+mkdir -p "$work/home"
+( cd "$work" && HOME="$work/home" timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$work/runner/xunit.console.exe" "$root/tests/bin/Debug/net48/AllaRex.Tests.dll" -noshadow -noappdomain -xml "$xml" "$@" )
 rc=$?
 [ -s "$xml" ] || fail "the test run ended without results (rc $rc)"
 total=$(grep -o 'total="[0-9]*"' "$xml" | head -1 | tr -dc 0-9)
