@@ -361,7 +361,8 @@ Public Module Ekran
             Dim m = ModalBekle(0)
             If m Is Nothing Then Exit For
             Calistir(Sub() m.DialogResult = DialogResult.Cancel)
-            Calistir(Sub() Application.DoEvents())
+            ' its ShowDialog must have returned (the action that opened it ended) before any form is disposed
+            DonmesiniBekle(m)
         Next
         Dim formlar = Al(Function() Application.OpenForms.Cast(Of Form)().ToList())
         SyncLock Olusanlar
@@ -380,6 +381,23 @@ Public Module Ekran
         SyncLock BaslatHatalari
             BaslatHatalari.Clear()
         End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Waits (10 s at most) till a dialog told to close is hidden and its ShowDialog has returned: every action started
+    ''' with Baslat that is still running is held by another dialog still open.
+    ''' </summary>
+    Private Sub DonmesiniBekle(m As Form)
+        Dim son = DateTime.Now.AddSeconds(10)
+        Do
+            Dim dondu = Al(Function()
+                               Application.DoEvents()
+                               Dim modal = Application.OpenForms.Cast(Of Form)().Count(Function(x) x.Modal AndAlso x.Visible AndAlso Not x.IsDisposed)
+                               Return (m.IsDisposed OrElse Not m.Visible) AndAlso Volatile.Read(Suren) <= modal
+                           End Function)
+            If dondu OrElse DateTime.Now > son Then Exit Do
+            Thread.Sleep(20)
+        Loop
     End Sub
 
     ' Forms a test created (dialogs it opened): disposed by HepsiniKapat even when closed and hidden.
