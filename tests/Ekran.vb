@@ -529,6 +529,18 @@ Public Module Ekran
         Bekle()
     End Sub
 
+    ''' <summary>Answers a folder dialog (Mono's FolderBrowserDialog form): sets the folder on the dialog behind the window and presses OK.</summary>
+    Public Sub KlasorSec(klasor As String, haric As Form)
+        Dim d = ModalBekle(10, {haric})
+        Assert.NotNull(d)
+        Calistir(Sub()
+                     Dim dlg = d.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(d)
+                     dlg.GetType().GetField("selectedPath", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(dlg, klasor)
+                 End Sub)
+        DugmeyeBas(d, "OK")
+        Bekle()
+    End Sub
+
     ''' <summary>An .xlsx of the given rows (the first is the header).</summary>
     Public Function Xlsx(ParamArray satirlar()() As String) As String
         Dim yol = IO.Path.Combine(IO.Path.GetTempPath(), "zq_import_" & Guid.NewGuid.ToString("N") & ".xlsx")

@@ -108,13 +108,7 @@ Public Class ListDizaynTipTests
         Dim klasor = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "zqpdf" & Guid.NewGuid().ToString("N"))).FullName
         Dim d = Oturum.DiyalogAc(Function() New AllaRex.FrmListDizaynTip(Design.Moduller.Depolar, "", "", "", dt, "KOD"))
         Dugme(d.Form, "ZQ Etiket", 4)
-        Dim secici = Ekran.ModalBekle(10, {d.Form})
-        ' The folder dialog (Mono's): the folder is set on the dialog behind the window, then OK is pressed.
-        Ekran.Calistir(Sub()
-                           Dim dlg = secici.GetType().GetField("owner", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(secici)
-                           dlg.GetType().GetField("selectedPath", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(dlg, klasor)
-                       End Sub)
-        Ekran.DugmeyeBas(secici, "OK")
+        Ekran.KlasorSec(klasor, d.Form)
         Assert.Equal("2 adet PDF oluşturuldu.", Ekran.Cevapla("OK"))
         Assert.Equal({"ZQ Etiket - ZQ1.pdf", "ZQ Etiket - ZQ2.pdf"}, IO.Directory.GetFiles(klasor).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x).ToArray())
         IO.Directory.Delete(klasor, True)
