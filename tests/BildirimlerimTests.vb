@@ -14,11 +14,17 @@ Public Class BildirimlerimTests
         Vt.Yap("DELETE FROM TBILDIRIMAKT WHERE BILDIRIMID < 0 OR BILDIRIMID IN (SELECT ID FROM TBILDIRIM WHERE ACIKLAMA LIKE 'ZQ%')")
         Vt.Yap("DELETE FROM TBILDIRIM WHERE ACIKLAMA LIKE 'ZQ%'")
         Vt.Yap("DELETE FROM CARKART WHERE CARKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM TMACTEKFIS WHERE TEKFISCARKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM TEKAKT WHERE TEKAKTKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM STKKART WHERE STKKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM SATTALEP WHERE TALSTKKOD LIKE 'ZQ%'")
     End Sub
 
     ''' <summary>A notification from olusturan to alici; returns its ID.</summary>
-    Private Shared Function Bildirim(aciklama As String, olusturan As String, alici As String, Optional modul As Integer = 0, Optional kod As String = "", Optional okundu As Integer = 0) As Integer
-        Vt.Yap("INSERT INTO TBILDIRIM (MODUL, KONU, TIPI, ACIKLAMA, ICERIK, KYTKOD, OLUSTURAN) VALUES (@p0, 1, 1, @p1, 'İçerik', @p2, @p3)", modul, aciklama, kod, olusturan)
+    Private Shared Function Bildirim(aciklama As String, olusturan As String, alici As String, Optional modul As Integer = 0, Optional kod As String = "", Optional okundu As Integer = 0,
+                                     Optional konu As Integer = 1, Optional refNo As Integer = 0, Optional siraNo As Integer = 0) As Integer
+        Vt.Yap("INSERT INTO TBILDIRIM (MODUL, KONU, TIPI, ACIKLAMA, ICERIK, KYTKOD, OLUSTURAN, KYTREFNO, KYTSIRANO) VALUES (@p0, @p4, 1, @p1, 'İçerik', @p2, @p3, @p5, @p6)",
+               modul, aciklama, kod, olusturan, konu, refNo, siraNo)
         Dim id = CInt(Vt.Deger("SELECT MAX(ID) FROM TBILDIRIM WHERE ACIKLAMA=@p0", aciklama))
         Vt.Yap("INSERT INTO TBILDIRIMAKT (BILDIRIMID, KULKOD, OKUNDU) VALUES (@p0, @p1, @p2)", id, alici, okundu)
         Return id
@@ -87,5 +93,27 @@ Public Class BildirimlerimTests
         Odakla(gv, "BILDIRIMID", -7)
         Ekran.Tikla(Uye(Of Object)(f, "btnKaydaGit"))
         Assert.Equal("Kayıt Bulunamadı ...", Ekran.Cevapla("OK"))
+    End Sub
+
+    ' Job: "İlgili Kaydı Aç" opens the record of the other modules by the notification's module (and, for a CRM
+    ' activity, its subject): the quotation, the activity of an order or of an invoice, the stock card, the purchase request.
+    <Theory>
+    <InlineData(101, 1, "", 9901, 0, "FrmTeklif", "Teklif - Ref. No 9901")>
+    <InlineData(204, 2, "", 9902, 3, "FrmAktivite", "Aktivite - CariKart Ref. No 9902 / 3")>
+    <InlineData(204, 4, "ZQA1", 0, 4, "FrmAktivite", "Aktivite - SiparisSatinalma ZQA1 / 4")>
+    <InlineData(203, 1, "ZQS1", 0, 0, "FrmStkKart", "Stok Kartı - ZQS1")>
+    <InlineData(205, 1, "", 9904, 0, "FrmSatTalepGiris", "Satın Alma Talebi - Ref. No 9904")>
+    Public Sub IlgiliKaydiAcModuleGoreKaydiAcar(modul As Integer, konu As Integer, kod As String, refNo As Integer, siraNo As Integer, form As String, baslik As String)
+        Vt.Yap("INSERT INTO TMACTEKFIS (TEKFISCARKOD, TEKFISREFNO) VALUES ('ZQC1', 9901)")
+        Vt.Yap("INSERT INTO TEKAKT (TEKAKTKOD, TEKAKTREFNO, TEKAKTSIRANO) VALUES ('ZQA0', 9902, 3), ('ZQA1', 0, 4)")
+        Vt.Yap("INSERT INTO STKKART (STKKOD, STKCINSI) VALUES ('ZQS1', 'ZQ Vida')")
+        Vt.Yap("INSERT INTO SATTALEP (TALSTKKOD, TALREFNO) VALUES ('ZQS1', 9904)")
+        Dim id = Bildirim("ZQ kayıt", "ZQK9", "ADMIN", modul, kod, konu:=konu, refNo:=refNo, siraNo:=siraNo)
+        Dim f = Oturum.Ac("FrmBildirimlerim")
+        Odakla(Uye(Of GridView)(f, "GridViewGelenBildirimler"), "BILDIRIMID", id)
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydaGit"))
+        Assert.Null(Ekran.MesajBekle(1))
+        Dim kart = Ekran.AcikFormlar().Single(Function(x) x.GetType().Name = form)
+        Assert.Equal(baslik, Ekran.Al(Function() kart.Text))
     End Sub
 End Class

@@ -97,4 +97,20 @@ Public Class ExportTests
         End If
         Assert.Contains(If(onizleme = "FrmPdf", "1 sayfa", "ZQB"), yazi)
     End Sub
+
+    ' Job: the path's button opens the folder dialog; the chosen folder is where the export is written.
+    <Fact>
+    Public Sub KlasorDugmesiSecilenKlasoreYazdirir()
+        Oturum.FeedAyari(Oturum.FeedDosyasi())
+        Dim liste = Oturum.Ac("FrmListDovizKurlari")
+        Ekran.Tikla(Uye(Of Object)(liste, "btnDisaVer"))
+        Dim f = Ekran.FormBekle(Of AllaRex.FrmExport)()
+        Dim yol = Uye(Of DevExpress.XtraEditors.ButtonEdit)(f, "txtYol")
+        Ekran.Yap(Sub() yol.PerformClick(yol.Properties.Buttons(0)))
+        Ekran.KlasorSec(Klasor, f)
+        Ekran.Yaz(Uye(Of Control)(f, "txtDosyaAdi"), "zq secilen")
+        Ekran.Tikla(Uye(Of Object)(f, "SimpleButton5"))
+        Assert.Equal("Dosya kaydedildi. Şimdi açılsın mı?", Ekran.Cevapla("No"))
+        Assert.Contains("ZQB", IO.File.ReadAllText(IO.Path.Combine(Klasor, "zq secilen.csv")))
+    End Sub
 End Class
