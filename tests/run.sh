@@ -9,9 +9,11 @@ export MONO_IOMAP=all
 root=$(pwd)
 work=$(mktemp -d)
 server=""
+cups=""
 cleanup() {
-  # stop the stand-in this run started (its command line names this run's data folder), then drop the folder
+  # stop the stand-in and the CUPS server this run started (their command lines name this run's folders), then drop the folder
   if [ -n "$server" ] && grep -q "$work/data" "/proc/$server/cmdline" 2>/dev/null; then kill "$server"; fi
+  if [ -n "$cups" ] && grep -q "$work/cups" "/proc/$cups/cmdline" 2>/dev/null; then kill "$cups"; fi
   rm -rf "$work"
 }
 trap cleanup EXIT
@@ -31,6 +33,16 @@ server=$(ss -ltnpH "sport = :$port" 2>/dev/null | grep -o 'pid=[0-9]*' | head -1
 cp -r "$(dirname "$runner")" "$work/runner"
 sed "s/127\.0\.0\.1,[0-9]*/127.0.0.1,$port/" tests/bin/Debug/net48/AllaRex.Tests.dll.config > "$work/runner/xunit.console.exe.config"
 export ALLAREX_SQL="127.0.0.1,$port"
+# Printing: a CUPS server of this run's own (on a socket under $work/cups; Mono's printing finds it by CUPS_SERVER) with
+# one printer, ZQYazici, whose backend tests/cups/zq writes each job (document, copies) to ALLAREX_BASKI.
+c=$work/cups
+mkdir -p "$c"/{bin/backend,out,spool,cache,state,tmp} && ln -s /usr/lib/cups/* "$c/bin/" 2>/dev/null
+install -m 700 tests/cups/zq "$c/bin/backend/"
+for f in cupsd.conf cups-files.conf; do sed "s|@|$c|g" "tests/cups/$f" > "$c/$f"; done
+cupsd -f -c "$c/cupsd.conf" -s "$c/cups-files.conf" >/dev/null 2>&1 & cups=$!
+export CUPS_SERVER=$c/cups.sock
+for i in $(seq 50); do [ -S "$c/cups.sock" ] && break; sleep 0.1; done
+lpadmin -p ZQYazici -E -v "zq:$c/out" && export ALLAREX_BASKI=$c/out || echo "CUPS server did not start: the printing tests will fail"
 xml=${ALLAREX_TESTS_XML:-$work/results.xml}
 # the screens write their layouts under the working folder ($work)
 # Mono's dialogs keep their state (the file dialog's last folder) in $HOME/.mono: each run has a home of its own
