@@ -114,4 +114,47 @@ Public Class ListDizaynTipTests
         IO.Directory.Delete(klasor, True)
         Ekran.Kapat(d.Form)
     End Sub
+
+    ' The test run's printer (tests/run.sh): its CUPS backend writes each job's document and copies into ALLAREX_BASKI.
+    Private Const Yazici As String = "ZQYazici"
+
+    ' Job: a design is printed on the printer picked from the installed ones, with the copies asked for: straight from
+    ' its row (button 3: the screen's printer and number) or through the print dialog (button 1: the dialog's).
+    <Theory>
+    <InlineData(3, 2)>
+    <InlineData(1, 3)>
+    Public Sub YaziciyaYazdirilir(indeks As Integer, miktar As Integer)
+        Dim klasor = Environment.GetEnvironmentVariable("ALLAREX_BASKI")
+        Assert.False(String.IsNullOrEmpty(klasor), "the test run's CUPS server is not running (tests/run.sh)")
+        Array.ForEach(IO.Directory.GetFiles(klasor), Sub(x) IO.File.Delete(x))
+        Dim dt As New DataTable
+        dt.Columns.Add("KOD") : dt.Rows.Add("ZQ1")
+        Dim d = Oturum.DiyalogAc(Function() New AllaRex.FrmListDizaynTip(Design.Moduller.Depolar, "", "", "", dt, "KOD"))
+        Dim combo = Uye(Of ComboBoxEdit)(d.Form, "comboYazici")
+        If indeks = 3 Then
+            Ekran.Yap(Sub()
+                          combo.SelectedItem = combo.Properties.Items.Cast(Of Object)().Single(Function(x) CStr(x) = Yazici)
+                          Uye(Of SpinEdit)(d.Form, "txtMiktar").EditValue = miktar
+                      End Sub)
+        End If
+        Dugme(d.Form, "ZQ Etiket", indeks)
+        If indeks = 1 Then
+            Dim p = Ekran.ModalBekle(10, {d.Form})
+            Assert.NotNull(p)
+            Ekran.Calistir(Sub()
+                               Ekran.TumKontroller(p).OfType(Of ComboBox)().Single().SelectedItem = Yazici
+                               Ekran.TumKontroller(p).OfType(Of NumericUpDown)().Single().Value = miktar
+                           End Sub)
+            Ekran.DugmeyeBas(p, "OK")
+            Ekran.Bekle()
+        End If
+        Dim son = DateTime.Now.AddSeconds(20)
+        Do Until IO.Directory.GetFiles(klasor, "*.copies").Any() OrElse DateTime.Now > son
+            Threading.Thread.Sleep(100)
+        Loop
+        Dim kopya = Assert.Single(IO.Directory.GetFiles(klasor, "*.copies"))
+        Assert.Equal(miktar.ToString(), IO.File.ReadAllText(kopya).Trim())
+        Assert.Contains("%%Pages: 1", IO.File.ReadAllText(IO.Path.ChangeExtension(kopya, "prn")))
+        Ekran.Kapat(d.Form)
+    End Sub
 End Class
