@@ -16,12 +16,14 @@ Public Class ListDizaynTipTests
         IO.File.WriteAllText(IO.Path.Combine(Islemler.Path.DizaynPath, Dosya), "<ReportLayout Name=""zq_liste"" Caption=""ZQ Etiket""><Column Field=""KOD"" /><Column Field=""ADI"" /></ReportLayout>")
         Temizle()
         Vt.Yap("INSERT INTO OBREDEX_DESIGN (DESMODUL, DESQUERY, DESNAME, DESCAPTION) VALUES " &
-               "(15, 'SELECT @PARAM1 AS KOD, ''Deneme'' AS ADI', @p0, 'ZQ Etiket'), (15, 'SELECT 1 AS KOD', @p0, 'ZQ Yetkili'), (41, 'SELECT 1', @p0, 'ZQ Hizmet')", Dosya)
+               "(15, 'SELECT @PARAM1 AS KOD, ''Deneme'' AS ADI', @p0, 'ZQ Etiket'), (15, 'SELECT 1 AS KOD', @p0, 'ZQ Yetkili'), (41, 'SELECT @PARAM1 AS KOD, ''Deneme'' AS ADI', @p0, 'ZQ Hizmet')", Dosya)
     End Sub
 
     Protected Overrides Sub Temizle()
         Vt.Yap("DELETE FROM TDESIGNYETKI WHERE TDESYETKIDESID IN (SELECT DESID FROM OBREDEX_DESIGN WHERE DESCAPTION LIKE 'ZQ%')")
         Vt.Yap("DELETE FROM OBREDEX_DESIGN WHERE DESCAPTION LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM DEPO WHERE DEPKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM HIZMET WHERE HIZKOD LIKE 'ZQ%'")
     End Sub
 
     Private Shared Function Basliklar(f As Form) As List(Of String)
@@ -156,5 +158,26 @@ Public Class ListDizaynTipTests
         Assert.Equal(miktar.ToString(), IO.File.ReadAllText(kopya).Trim())
         Assert.Contains("%%Pages: 1", IO.File.ReadAllText(IO.Path.ChangeExtension(kopya, "prn")))
         Ekran.Kapat(d.Form)
+    End Sub
+
+    ' Job: the print button of the depot card and of the service card opens this list on its module's designs, with the
+    ' card's code (the service card: its name) as the design's first parameter.
+    <Theory>
+    <InlineData("FrmDepoKarti", "txtdepokodu", "txtdepoadi", "ZQ Etiket", "Depo Kartı Bulundu Açmak İster Misiniz ...", "ZQD9|Deneme")>
+    <InlineData("FrmHizmetKarti", "txthizkod", "txthizadi", "ZQ Hizmet", "Hizmet Kartı Bulundu Açmak İster Misiniz ...", "ZQ Bakım|Deneme")>
+    Public Sub KartinYazdirDugmesiDizaynlariAcar(ekranAdi As String, kodAlani As String, adAlani As String, dizayn As String, soru As String, veri As String)
+        Vt.Yap("INSERT INTO DEPO (DEPKOD, DEPADI) VALUES ('ZQD9', 'ZQ Bakım')")
+        Vt.Yap("INSERT INTO HIZMET (HIZKOD, HIZADI) VALUES ('ZQD9', 'ZQ Bakım')")
+        Dim kart = Oturum.Ac(ekranAdi)
+        Ekran.AlanlaraYaz(kart, kodAlani, "ZQD9")
+        Ekran.Yap(Sub() Uye(Of Control)(kart, adAlani).Focus())
+        Assert.Equal(soru, Ekran.Cevapla("Yes"))
+        Ekran.Tikla(Uye(Of Object)(kart, "btnYazdir"))
+        Dim d = Ekran.FormBekle(Of AllaRex.FrmListDizaynTip)()
+        Assert.Equal({dizayn}, Basliklar(d).Where(Function(x) x <> "ZQ Yetkili").ToArray())
+        Dugme(d, dizayn, 0)
+        Dim onizleme = Ekran.AcikFormlar().Single(Function(x) x.GetType().Name = "ReportPreviewForm")
+        Ekran.Kaydet(onizleme)
+        Assert.Equal(veri, String.Join("|", CType(CType(Ekran.Bul(onizleme, "report"), XtraReport).DataSource, DataTable).Rows(0).ItemArray))
     End Sub
 End Class

@@ -13,7 +13,7 @@ cups=""
 cleanup() {
   # stop the stand-in and the CUPS server this run started (their command lines name this run's folders), then drop the folder
   if [ -n "$server" ] && grep -q "$work/data" "/proc/$server/cmdline" 2>/dev/null; then kill "$server"; fi
-  if [ -n "$cups" ] && grep -q "$work/cups" "/proc/$cups/cmdline" 2>/dev/null; then kill "$cups"; fi
+  if [ -n "$cups" ] && grep -q "$work/cups" "/proc/$cups/cmdline" 2>/dev/null; then kill "$cups"; wait "$cups"; fi
   rm -rf "$work"
 }
 trap cleanup EXIT
