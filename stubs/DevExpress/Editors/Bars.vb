@@ -263,8 +263,16 @@ Namespace DevExpress.XtraBars
         End Sub
     End Class
 
+    ' The skins to pick from (names only: there is no theming engine); a pick applies the skin app-wide.
     Public Class SkinBarSubItem
         Inherits BarSubItem
+        Public Sub New()
+            For Each ad In {"Basic", "The Bezier", "Office 2019 Colorful", "WXI"}
+                Dim i As New BarButtonItem With {.Caption = ad}
+                AddHandler i.ItemClick, Sub() DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(ad)
+                AddItem(i)
+            Next
+        End Sub
     End Class
     Public Class SkinDropDownButtonItem
         Inherits BarButtonItem
