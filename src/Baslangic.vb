@@ -18,7 +18,8 @@ Public Module Baslangic
 
     ''' <summary>
     ''' Opens the shared connection to the company database and loads the settings' user from the
-    ''' master user table. An unreachable server or a wrong code or password throws.
+    ''' master user table, then applies the user's saved skin. An unreachable server or a wrong code
+    ''' or password throws.
     ''' </summary>
     Public Sub OturumAc()
         Dim ayar = My.Settings
@@ -47,6 +48,7 @@ Public Module Baslangic
             Islemler.KulSifre = .KULSIFRE
             Islemler.KulDepartman = .KULDEPARTMAN
             Islemler.KulSevNo = .KULSEVNO
+            If .KULTEMA <> "" Then DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(.KULTEMA)
         End With
         Islemler.DtKullanicilar = New DataTable
         Using da As New SqlDataAdapter("SELECT KULKOD, KULADI FROM " & ayar.MasterName & "..TKULDETAY ORDER BY KULKOD", baglanti)
