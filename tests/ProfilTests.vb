@@ -107,6 +107,77 @@ Public Class ProfilTests
         Assert.Null(Vt.Deger("SELECT KULBANNER FROM ERPMASTER..TKULDETAY WHERE KULKOD='ADMIN'"))
     End Sub
 
+    ''' <summary>A small PNG of the given size in the temp folder.</summary>
+    Private Shared Function Png(en As Integer, boy As Integer) As String
+        Dim yol = IO.Path.Combine(IO.Path.GetTempPath(), "zq_profil_" & Guid.NewGuid.ToString("N") & ".png")
+        Using b As New Bitmap(en, boy)
+            b.Save(yol, Imaging.ImageFormat.Png)
+        End Using
+        Return yol
+    End Function
+
+    <Fact>
+    Public Sub EklenenFotografKaydedilir()
+        Dim dosya = Png(7, 5)
+        Dim f = Oturum.Ac("FrmProfil")
+        Ekran.Cagir(Uye(Of Control)(f, "picFoto"), "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
+        Ekran.Tikla(Uye(Of Object)(f, "BarButtonItem1"))
+        Ekran.DosyaSec(dosya, f)
+        Kaydet(f)
+        Using ms As New IO.MemoryStream(CType(Vt.Deger("SELECT KULFOTO FROM ERPMASTER..TKULDETAY WHERE KULKOD='ADMIN'"), Byte()))
+            Using resim = Image.FromStream(ms)
+                Assert.Equal(Imaging.ImageFormat.Png.Guid, resim.RawFormat.Guid)
+                Assert.Equal(New Size(7, 5), resim.Size)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HariciDosyaBenimMenumeKaydedilir()
+        Dim dosya = Png(2, 2)
+        Dim f = Oturum.Ac("FrmProfil")
+        Sekme(f, "XtraTabPage2")
+        Ekran.Tikla(Uye(Of Control)(f, "btnHariciEkle"))
+        Ekran.DosyaSec(dosya, f)
+        Kaydet(f)
+        Assert.Equal(IO.Path.GetFileNameWithoutExtension(dosya),
+                     Vt.Deger("SELECT ALTMENU FROM ERPMASTER..TKULMENU WHERE KULKOD='ADMIN' AND KONU=3 AND USTMENU=@p0", dosya))
+    End Sub
+
+    <Fact>
+    Public Sub ImzaResmiSecilipKaydedilir()
+        Dim dosya = Png(2, 2)
+        Dim f = Oturum.Ac("FrmProfil")
+        Dim imza = Uye(Of ButtonEdit)(f, "txtImza")
+        Ekran.Yap(Sub() imza.PerformClick(imza.Properties.Buttons(0)))
+        Ekran.DosyaSec(dosya, f)
+        Kaydet(f)
+        Assert.Equal(dosya, Vt.Deger("SELECT KULMAILIMZA FROM ERPMASTER..TKULDETAY WHERE KULKOD='ADMIN'"))
+    End Sub
+
+    <Fact>
+    Public Sub SecilenTemaKaydedilirVeAcilistaUygulanir()
+        Dim varsayilan = DevExpress.LookAndFeel.UserLookAndFeel.Default
+        Dim tema = varsayilan.ActiveSkinName, palet = varsayilan.ActiveSvgPaletteName
+        Dim kompakt = WindowsFormsSettings.CompactUIMode
+        Try
+            Dim f = Oturum.Ac("FrmProfil")
+            Dim menu = Uye(Of DevExpress.XtraBars.SkinBarSubItem)(f, "txtTheme")
+            Ekran.Tikla(menu.ItemLinks.First(Function(l) l.Item.Caption = "WXI").Item)
+            Kaydet(f)
+            Assert.Equal("WXI", Vt.Deger("SELECT KULTEMA FROM ERPMASTER..TKULDETAY WHERE KULKOD='ADMIN'"))
+            Assert.Equal(DevExpress.Utils.DefaultBoolean.True, WindowsFormsSettings.CompactUIMode)
+            Ekran.Calistir(Sub()
+                               varsayilan.SetSkinStyle("Basic")
+                               AllaRex.Baslangic.OturumAc()
+                           End Sub)
+            Assert.Equal("WXI", varsayilan.ActiveSkinName)
+        Finally
+            Ekran.Calistir(Sub() varsayilan.SetSkinStyle(tema, palet))
+            WindowsFormsSettings.CompactUIMode = kompakt
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AnaPencereAcilisEkranlariniAcar()
         Vt.Yap("INSERT INTO ERPMASTER..TKULMENU (KULKOD, KONU, USTMENU, ALTMENU, NAME) VALUES ('ADMIN', 2, 'Listeler', 'Vergi Daireleri', 'FrmListVerdaire')")
