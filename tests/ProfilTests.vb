@@ -22,6 +22,7 @@ Public Class ProfilTests
         Dim r = Asil.Rows(0)
         Vt.Yap("UPDATE ERPMASTER..TKULDETAY SET KULSIFRE='1234', KULMAILADI=@p0, KULMAIL=@p1, KULMAILSIFRE=@p2, KULMAILHOST=@p3, KULMAILPORT=@p4, KULMAILSSL=@p5, KULMAILIMZA=@p6, KULTEMA=@p7, KULFOTO=NULL, KULBANNER=NULL WHERE KULKOD='ADMIN'",
                r(0), r(1), r(2), r(3), r(4), r(5), r(6), r(7))
+        Array.ForEach(IO.Directory.GetFiles(IO.Path.GetTempPath(), "zq_profil_*.png"), Sub(d) IO.File.Delete(d))
     End Sub
 
     ''' <summary>Selects a tab page as a user does (its buttons can be pressed only while it shows).</summary>
