@@ -73,6 +73,7 @@ Public Class FrmAnaMenu
         Ekle(liste, "Çek Senet Pozisyonları", "FrmListCekSen", Function() New FrmListCekSen)
         Ekle(liste, "Döviz Kurları", "FrmListDovizKurlari", Function() New FrmListDovizKurlari)
         Ekle(liste, "Döviz Kur Geçmişi", "FrmListDovKurGecmis", Function() New FrmListDovKurGecmis(Today))
+        Ekle(liste, "Hizmetler", "FrmListHizmet", Function() New FrmListHizmet(False))
         Ekle(liste, "İstisnalar", "FrmListIstisna", Function() New FrmListIstisna(False))
         Ekle(liste, "İşyerleri", "FrmListIsyeri", Function() New FrmListIsyeri(False))
         Ekle(liste, "Kullanıcılar", "FrmListKulKart", Function() New FrmListKulKart)
