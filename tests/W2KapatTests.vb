@@ -40,45 +40,44 @@ Public Class W2KapatTests
         Assert.Equal(51, Ekran.Al(Function() gv.DataRowCount))
     End Sub
 
-    ' The close button closes the screen (soru: the screen asks before closing though nothing was edited; Yes is answered).
+    ' The close button closes the screen (none asks first when nothing was edited).
     <Theory>
-    <InlineData("FrmAgirlikHesaplama", "SimpleButton2", False)>
-    <InlineData("FrmMateryalTanimlari", "SimpleButton2", False)>
-    <InlineData("FrmExport", "SimpleButton3", False)>
-    <InlineData("FrmBildirimlerim", "btnKapat", False)>
-    <InlineData("FrmIsletmeBilgileri", "btnKapat", False)>
-    <InlineData("FrmKayitBilgi", "btnKapat", False)>
-    <InlineData("FrmKodDegisiklik_Cari", "btnKapat", False)>
-    <InlineData("FrmListDovizKurlari", "btnKapat", False)>
-    <InlineData("FrmListHizmet_Liste", "btnKapat", False)>
-    <InlineData("FrmListIsyeri", "btnKapat", False)>
-    <InlineData("FrmListSurucu", "btnKapat", False)>
-    <InlineData("FrmListTasiyici", "btnKapat", False)>
-    <InlineData("FrmOdemeTan", "btnKapat", False)>
-    <InlineData("FrmTanDovKur", "btnKapat", False)>
-    <InlineData("FrmTanGTIP", "btnKapat", False)>
-    <InlineData("FrmTanimDizaynTip", "btnKapat", False)>
-    <InlineData("FrmTanimTasiyici", "btnKapat", False)>
-    <InlineData("FrmTanimTeslimat", "btnKapat", False)>
-    <InlineData("FrmTopluKodDegisiklik_Stok", "btnKapat", False)>
-    <InlineData("FrmTanIsyeri", "btnSubeKapat", False)>
-    <InlineData("FrmListIstisna", "btnKapat_ListSirket", False)>
-    <InlineData("FrmListAracPlaka", "BarButtonItem5", False)>
-    <InlineData("FrmListOdeme", "BarButtonItem3", False)>
-    <InlineData("FrmListTevkifat", "BarButtonItem3", False)>
-    <InlineData("FrmTanimCariFiyat", "BarButtonItem3", False)>
-    <InlineData("FrmTanPath", "BtnKapat", False)>
-    <InlineData("FrmParaDonusumBirimleri", "BtnKapat", False)>
-    <InlineData("FrmTanimCarGrup", "BarButtonItem2", False)>
-    <InlineData("FrmTanimCekSenPozisyon", "BarButtonItem2", False)>
-    <InlineData("FrmTanimDetay_Stok_1", "BarButtonItem2", False)>
-    <InlineData("FrmTanimFisTip_Stok", "BarButtonItem2", False)>
-    <InlineData("FrmTanimGenelFisTip_Stok", "BarButtonItem2", False)>
-    <InlineData("FrmTanimMasMer", "BarButtonItem2", False)>
-    Public Sub KapatDugmesiKapatir(ad As String, dugme As String, soru As Boolean)
+    <InlineData("FrmAgirlikHesaplama", "SimpleButton2")>
+    <InlineData("FrmMateryalTanimlari", "SimpleButton2")>
+    <InlineData("FrmExport", "SimpleButton3")>
+    <InlineData("FrmBildirimlerim", "btnKapat")>
+    <InlineData("FrmIsletmeBilgileri", "btnKapat")>
+    <InlineData("FrmKayitBilgi", "btnKapat")>
+    <InlineData("FrmKodDegisiklik_Cari", "btnKapat")>
+    <InlineData("FrmListDovizKurlari", "btnKapat")>
+    <InlineData("FrmListHizmet_Liste", "btnKapat")>
+    <InlineData("FrmListIsyeri", "btnKapat")>
+    <InlineData("FrmListSurucu", "btnKapat")>
+    <InlineData("FrmListTasiyici", "btnKapat")>
+    <InlineData("FrmOdemeTan", "btnKapat")>
+    <InlineData("FrmTanDovKur", "btnKapat")>
+    <InlineData("FrmTanGTIP", "btnKapat")>
+    <InlineData("FrmTanimDizaynTip", "btnKapat")>
+    <InlineData("FrmTanimTasiyici", "btnKapat")>
+    <InlineData("FrmTanimTeslimat", "btnKapat")>
+    <InlineData("FrmTopluKodDegisiklik_Stok", "btnKapat")>
+    <InlineData("FrmTanIsyeri", "btnSubeKapat")>
+    <InlineData("FrmListIstisna", "btnKapat_ListSirket")>
+    <InlineData("FrmListAracPlaka", "BarButtonItem5")>
+    <InlineData("FrmListOdeme", "BarButtonItem3")>
+    <InlineData("FrmListTevkifat", "BarButtonItem3")>
+    <InlineData("FrmTanimCariFiyat", "BarButtonItem3")>
+    <InlineData("FrmTanPath", "BtnKapat")>
+    <InlineData("FrmParaDonusumBirimleri", "BtnKapat")>
+    <InlineData("FrmTanimCarGrup", "BarButtonItem2")>
+    <InlineData("FrmTanimCekSenPozisyon", "BarButtonItem2")>
+    <InlineData("FrmTanimDetay_Stok_1", "BarButtonItem2")>
+    <InlineData("FrmTanimFisTip_Stok", "BarButtonItem2")>
+    <InlineData("FrmTanimGenelFisTip_Stok", "BarButtonItem2")>
+    <InlineData("FrmTanimMasMer", "BarButtonItem2")>
+    Public Sub KapatDugmesiKapatir(ad As String, dugme As String)
         Dim f = W2Ekran.Ac(ad)
         Ekran.Tikla(Uye(Of Object)(f, dugme))
-        If soru Then Ekran.Cevapla("Yes")
         Assert.False(Ekran.Al(Function() f.Visible))
     End Sub
 End Class

@@ -5,7 +5,8 @@ Imports Xunit
 
 ''' <summary>
 ''' How the W2 tests open a screen: a main-menu entry through the main window, the others as their callers do
-''' (pick-lists and cards as dialogs, the licence list modeless, the export screen from a list's export button).
+''' (pick-lists and cards as dialogs, the licence list modeless, the export screen from a list's export button); the
+''' exchange-rate list reads the tests' feed file.
 ''' </summary>
 Friend Module W2Ekran
     Public Function Ac(ad As String) As Form
@@ -28,6 +29,9 @@ Friend Module W2Ekran
                 Dim g = CType(Ekran.Bul(Oturum.Ac("FrmListCarGrup"), "GroupControl2"), GroupControl)
                 Ekran.Yap(Sub() g.PerformButtonClick(g.CustomHeaderButtons(0)))
                 Return Ekran.FormBekle(Of FrmExport)(5)
+            Case "FrmListDovizKurlari"
+                Oturum.FeedAyari(Oturum.FeedDosyasi())
+                Return Oturum.Ac(ad)
             Case Else : Return Oturum.Ac(ad)
         End Select
     End Function
@@ -128,9 +132,8 @@ Public Class W2OrtakTests
     ' FrmListDovizKurlari's refresh reads the feed again: a currency the feed gained since the screen opened shows.
     <Fact>
     Public Sub DovizKurlariYenileKaynagiYenidenOkur()
+        Dim f = W2Ekran.Ac("FrmListDovizKurlari")
         Dim yol = Oturum.FeedDosyasi()
-        Oturum.FeedAyari(yol)
-        Dim f = Oturum.Ac("FrmListDovizKurlari")
         IO.File.WriteAllText(yol, IO.File.ReadAllText(yol).Replace("ZQB", "ZQY"))
         Assert.DoesNotContain("ZQY", Ekran.Degerler(f, "GridViewDovKurList", "Kisaltma"))
         Ekran.Tikla(Uye(Of Object)(f, "btnYenile"))
