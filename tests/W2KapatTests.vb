@@ -1,7 +1,7 @@
 Imports DevExpress.XtraGrid.Views.Grid
 Imports Xunit
 
-''' <summary>An edited screen asks before it closes: No keeps it open, Yes closes it.</summary>
+''' <summary>The close buttons close their screen; an edited screen asks before it closes: No keeps it open, Yes closes it.</summary>
 Public Class W2KapatTests
     Inherits EkranTesti
 
@@ -38,5 +38,46 @@ Public Class W2KapatTests
         Assert.Equal("", Ekran.Al(Function() Uye(Of Control)(f, "txtGrupKodu").Text))
         Assert.Equal("", Ekran.Al(Function() gv.GetRowCellValue(0, "CARFIYTUTAR").ToString))
         Assert.Equal(51, Ekran.Al(Function() gv.DataRowCount))
+    End Sub
+
+    ' The close button closes the screen (none asks first when nothing was edited).
+    <Theory>
+    <InlineData("FrmAgirlikHesaplama", "SimpleButton2")>
+    <InlineData("FrmMateryalTanimlari", "SimpleButton2")>
+    <InlineData("FrmExport", "SimpleButton3")>
+    <InlineData("FrmBildirimlerim", "btnKapat")>
+    <InlineData("FrmIsletmeBilgileri", "btnKapat")>
+    <InlineData("FrmKayitBilgi", "btnKapat")>
+    <InlineData("FrmKodDegisiklik_Cari", "btnKapat")>
+    <InlineData("FrmListDovizKurlari", "btnKapat")>
+    <InlineData("FrmListHizmet_Liste", "btnKapat")>
+    <InlineData("FrmListIsyeri", "btnKapat")>
+    <InlineData("FrmListSurucu", "btnKapat")>
+    <InlineData("FrmListTasiyici", "btnKapat")>
+    <InlineData("FrmOdemeTan", "btnKapat")>
+    <InlineData("FrmTanDovKur", "btnKapat")>
+    <InlineData("FrmTanGTIP", "btnKapat")>
+    <InlineData("FrmTanimDizaynTip", "btnKapat")>
+    <InlineData("FrmTanimTasiyici", "btnKapat")>
+    <InlineData("FrmTanimTeslimat", "btnKapat")>
+    <InlineData("FrmTopluKodDegisiklik_Stok", "btnKapat")>
+    <InlineData("FrmTanIsyeri", "btnSubeKapat")>
+    <InlineData("FrmListIstisna", "btnKapat_ListSirket")>
+    <InlineData("FrmListAracPlaka", "BarButtonItem5")>
+    <InlineData("FrmListOdeme", "BarButtonItem3")>
+    <InlineData("FrmListTevkifat", "BarButtonItem3")>
+    <InlineData("FrmTanimCariFiyat", "BarButtonItem3")>
+    <InlineData("FrmTanPath", "BtnKapat")>
+    <InlineData("FrmParaDonusumBirimleri", "BtnKapat")>
+    <InlineData("FrmTanimCarGrup", "BarButtonItem2")>
+    <InlineData("FrmTanimCekSenPozisyon", "BarButtonItem2")>
+    <InlineData("FrmTanimDetay_Stok_1", "BarButtonItem2")>
+    <InlineData("FrmTanimFisTip_Stok", "BarButtonItem2")>
+    <InlineData("FrmTanimGenelFisTip_Stok", "BarButtonItem2")>
+    <InlineData("FrmTanimMasMer", "BarButtonItem2")>
+    Public Sub KapatDugmesiKapatir(ad As String, dugme As String)
+        Dim f = W2Ekran.Ac(ad)
+        Ekran.Tikla(Uye(Of Object)(f, dugme))
+        Assert.False(Ekran.Al(Function() f.Visible))
     End Sub
 End Class
