@@ -13,6 +13,13 @@ Public Class KodDegisiklikTests
         Vt.Yap("DELETE FROM FATHAR WHERE FATHARSTKKOD LIKE 'ZQ%'")
         Vt.Yap("DELETE FROM SIRKETLOG WHERE SIRLOGKYTKODU LIKE 'ZQ%'")
         Vt.Yap("DELETE FROM CARKART WHERE CARKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM CARHAR WHERE CARHARCARKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM STKKART WHERE STKKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM STKFIYAT WHERE STKFIYSTKKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM BANKHESAP WHERE BANHESKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM BANKAHAR WHERE BANHARHESKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM KASAKART WHERE KASKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM KASAHAR WHERE KASHARKASKOD LIKE 'ZQ%'")
         Vt.Yap("DELETE FROM ERPMASTER..TKODLOG WHERE ESKIKOD LIKE 'ZQ%'")
     End Sub
 
@@ -43,31 +50,46 @@ Public Class KodDegisiklikTests
                      {log("ESKIAD").ToString, log("YENIKOD").ToString, log("DUZENLEYEN").ToString, log("SIRKETNAME").ToString, log("KODMODUL").ToString})
     End Sub
 
-    ' Job for the customer module: Cari's own queries rename the customer card.
-    <Fact>
-    Public Sub CariKoduDegisir()
-        Vt.Yap("INSERT INTO CARKART (CARKOD, CARUNVAN) VALUES ('ZQC1', 'Deneme Ticaret')")
-        Dim f = Oturum.Ac("FrmKodDegisiklik_Cari")
+    ' Job for the other modules (customer, stock, bank account, cash register): the old code left fills the name from
+    ' the module's card table, the save runs the module's own queries (the card and a movement row are renamed) and
+    ' logs the module in TKODLOG.
+    <Theory>
+    <InlineData("Cari", "CARKART", "CARKOD", "CARUNVAN", "CARHAR", "CARHARCARKOD", 2)>
+    <InlineData("Stok", "STKKART", "STKKOD", "STKCINSI", "STKFIYAT", "STKFIYSTKKOD", 1)>
+    <InlineData("Banka", "BANKHESAP", "BANHESKOD", "BANHESADI", "BANKAHAR", "BANHARHESKOD", 39)>
+    <InlineData("Kasa", "KASAKART", "KASKOD", "KASADI", "KASAHAR", "KASHARKASKOD", 38)>
+    Public Sub ModulKoduDegisir(modul As String, kart As String, kod As String, ad As String, hareket As String, hareketKod As String, modulNo As Integer)
+        Vt.Yap("INSERT INTO " & kart & " (" & kod & ", " & ad & ") VALUES ('ZQC1', 'Deneme Ticaret')")
+        Vt.Yap("INSERT INTO " & hareket & " (" & hareketKod & ") VALUES ('ZQC1')")
+        Dim f = Oturum.Ac("FrmKodDegisiklik_" & modul)
         Ekran.Yaz(Alan(f, "txtEskiKod"), "ZQC1")
         Ekran.Ayril(Alan(f, "txtEskiKod"))
+        Assert.Equal("Deneme Ticaret", Ekran.Al(Function() Alan(f, "txtAdi").Text))
         Ekran.Yaz(Alan(f, "txtYeniKod"), "ZQC2")
         Ekran.Tikla(Ekran.Bul(f, "btnKaydet"))
         Ekran.Cevapla("Yes")
         Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
-        Assert.Equal({"ZQC2"}, Vt.Tablo("SELECT CARKOD FROM CARKART WHERE CARKOD LIKE 'ZQ%'").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
-        Assert.Equal(1, Vt.Say("ERPMASTER..TKODLOG", "ESKIKOD='ZQC1' AND YENIKOD='ZQC2' AND KODMODUL=2"))
+        Assert.Equal({"ZQC2"}, Vt.Tablo("SELECT " & kod & " FROM " & kart & " WHERE " & kod & " LIKE 'ZQ%'").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
+        Assert.Equal({"ZQC2"}, Vt.Tablo("SELECT " & hareketKod & " FROM " & hareket & " WHERE " & hareketKod & " LIKE 'ZQ%'").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
+        Assert.Equal(1, Vt.Say("ERPMASTER..TKODLOG", "ESKIKOD='ZQC1' AND YENIKOD='ZQC2' AND ESKIAD='Deneme Ticaret' AND KODMODUL=@p0", {modulNo}))
     End Sub
 
-    ' Job: the old code is picked from the service list (the field's button): code and name are filled.
-    <Fact>
-    Public Sub EskiKodListedenSecilir()
-        Vt.Yap("INSERT INTO HIZMET (HIZKOD, HIZADI) VALUES ('ZQH1', 'Nakliye Hizmeti'), ('ZQH3', 'Montaj')")
-        Dim f = Oturum.Ac("FrmKodDegisiklik_Hizmet")
+    ' Job: the old code is picked from the module's list (the field's button): code and name are filled.
+    <Theory>
+    <InlineData("Hizmet", "HIZMET", "HIZKOD", "HIZADI", "FrmListHizmet")>
+    <InlineData("Cari", "CARKART", "CARKOD", "CARUNVAN", "FrmListCarKart")>
+    <InlineData("Stok", "STKKART", "STKKOD", "STKCINSI", "FrmListStk")>
+    <InlineData("Banka", "BANKHESAP", "BANHESKOD", "BANHESADI", "FrmListBankHesap")>
+    <InlineData("Kasa", "KASAKART", "KASKOD", "KASADI", "FrmListKasaKart")>
+    Public Sub EskiKodListedenSecilir(modul As String, kart As String, kod As String, ad As String, liste As String)
+        Vt.Yap("INSERT INTO " & kart & " (" & kod & ", " & ad & ") VALUES ('ZQH1', 'Nakliye Hizmeti'), ('ZQH3', 'Montaj')")
+        Dim f = Oturum.Ac("FrmKodDegisiklik_" & modul)
         Dim eski = Uye(Of DevExpress.XtraEditors.ButtonEdit)(f, "txtEskiKod")
         Ekran.Yap(Sub() eski.PerformClick(eski.Properties.Buttons(0)))
-        Dim liste = Ekran.FormBekle(Of AllaRex.FrmListHizmet)()
-        Ekran.Yaz(Alan(liste, "txtara"), "montaj")
-        Ekran.Tus(Alan(liste, "GridControl1"), Keys.Enter)
+        Dim lst = Ekran.ModalBekle()
+        Assert.Equal(liste, lst.GetType().Name)
+        Ekran.Yaz(Alan(lst, "txtara"), "montaj")
+        Ekran.Tus(Alan(lst, "GridControl1"), Keys.Enter)
         Assert.Equal({"ZQH3", "Montaj"}, {Ekran.Al(Function() eski.Text), Ekran.Al(Function() Alan(f, "txtAdi").Text)})
     End Sub
 
