@@ -102,6 +102,7 @@ Public Class TopluKodTests
     <InlineData("Cari", "CARKART", "CARKOD", "CARUNVAN")>
     <InlineData("Banka", "BANKHESAP", "BANHESKOD", "BANHESADI")>
     <InlineData("Kasa", "KASAKART", "KASKOD", "KASADI")>
+    <InlineData("Hizmet", "HIZMET", "HIZKOD", "HIZADI")>
     Public Sub EskiKodListedenSecilir(modul As String, tablo As String, kod As String, ad As String)
         Vt.Yap("DELETE FROM " & tablo & " WHERE " & kod & " LIKE 'ZQW4%'")
         Vt.Yap("INSERT INTO " & tablo & "(" & kod & "," & ad & ") VALUES('ZQW4P1','ZQ Seçilen')")
@@ -122,7 +123,7 @@ Public Class TopluKodTests
         End Try
     End Sub
 
-    ''' <summary>The grid tools: insert a row, move a row down, copy it to the clipboard, delete it.</summary>
+    ''' <summary>The grid tools: insert a row, move a row down and up, copy it to the clipboard, delete it.</summary>
     <Fact>
     Public Sub SatirAraclariSatirlariDuzenler()
         Dim f = Oturum.Ac("FrmTopluKodDegisiklik_Stok")
@@ -138,11 +139,27 @@ Public Class TopluKodTests
         Ekran.Yap(Sub() view.FocusedRowHandle = 1)
         Ekran.Tikla(Uye(Of Object)(f, "btnSatirAsagi"))
         Assert.Equal(",B,A", Kodlar())
+        Ekran.Tikla(Uye(Of Object)(f, "btnSatirYukari"))
+        Assert.Equal(",A,B", Kodlar())
         Ekran.Yap(Sub() view.FocusedRowHandle = 2)
         Ekran.Tikla(Uye(Of Object)(f, "btnKopyala"))
-        Assert.Contains("A", Ekran.Al(Function() Clipboard.GetText()))
+        Assert.Contains("B", Ekran.Al(Function() Clipboard.GetText()))
         Ekran.Tikla(Uye(Of Object)(f, "btnSatirSil"))
-        Assert.Equal(",B,", Kodlar())
+        Assert.Equal(",A,", Kodlar())
+    End Sub
+
+    ' Job: closing the screen with an edited grid asks first: No keeps it open, Yes closes it.
+    <Fact>
+    Public Sub DegisenEkranKapatilirkenSorar()
+        Dim f = Oturum.Ac("FrmTopluKodDegisiklik_Stok")
+        Dim view = Uye(Of GridView)(f, "GridViewTopluKodDegisimi")
+        Ekran.HucreYazSatirdanCik(view, 0, "YENIKOD", "ZQSTK9")
+        Ekran.Kapat(f)
+        Assert.Equal("Kaydedilmemiş değişiklikler kaybolacak. Yine de kapatılsın mı?", Ekran.Cevapla("No"))
+        Assert.True(Ekran.Al(Function() f.Visible AndAlso Not f.IsDisposed))
+        Ekran.Kapat(f)
+        Ekran.Cevapla("Yes")
+        Assert.False(Ekran.Al(Function() f.Visible AndAlso Not f.IsDisposed))
     End Sub
 
     <Fact>
