@@ -19,6 +19,7 @@ Public Class CariFiyatTests
         Vt.Yap("DELETE FROM CARKART WHERE CARKOD LIKE 'ZQW2%'")
         Vt.Yap("DELETE FROM DEPO WHERE DEPKOD LIKE 'ZQW2%'")
         Vt.Yap("DELETE FROM ERPMASTER..DOVTAN WHERE DOVTANKOD LIKE 'ZQW2%'")
+        Vt.Yap("DELETE FROM ERPMASTER..DOVTUR WHERE DOVTURKOD LIKE 'ZQW2%'")
     End Sub
 
     ''' <summary>Opens the screen from the menu, types the list's code and name.</summary>
@@ -111,9 +112,11 @@ Public Class CariFiyatTests
     <InlineData("CARFIYSTKKOD", "ZQW2S1")>
     <InlineData("CARFIYDEPKOD", "ZQW2DEP")>
     <InlineData("CARFIYDOVKOD", "ZQW2D")>
+    <InlineData("CARFIYDOVTUR", "ZQW2T")>
     Public Sub HucreDugmesiListedenSecer(alan As String, kod As String)
         Vt.Yap("INSERT INTO DEPO (DEPKOD, DEPADI) VALUES ('ZQW2DEP', 'ZQ Depo')")
         Vt.Yap("INSERT INTO ERPMASTER..DOVTAN (DOVTANSNO, DOVTANKOD, DOVTANADI) VALUES (992, 'ZQW2D', 'ZQ Dolar')")
+        Vt.Yap("INSERT INTO ERPMASTER..DOVTUR (DOVTURSNO, DOVTURKOD, DOVTURADI) VALUES (992, 'ZQW2T', 'ZQ Efektif')")
         Dim gv As GridView = Nothing
         Dim f = Ac("ZQF6", gv)
         Dim i = BosSatir(gv, "CARFIYSTKKOD")
@@ -130,6 +133,32 @@ Public Class CariFiyatTests
         Ekran.Yap(Sub() gv.CloseEditor())
         Assert.Equal(kod, Ekran.Al(Function() gv.GetRowCellValue(i, alan).ToString))
         If alan = "CARFIYSTKKOD" Then Assert.Equal("ZQ Vida", Ekran.Al(Function() gv.GetRowCellValue(i, "CARFIYSTKCINS").ToString))
+    End Sub
+
+    ' Job: a typed stock code that is not exactly one card opens the stock list; the picked card fills the code and the name.
+    <Fact>
+    Public Sub BirdenCokEslesenStokListedenSecilir()
+        Vt.Yap("INSERT INTO STKKART (STKKOD, STKCINSI) VALUES ('ZQW2S2', 'ZQ Somun')")
+        Dim gv As GridView = Nothing
+        Dim f = Ac("ZQF8", gv)
+        Dim i = BosSatir(gv, "CARFIYSTKKOD")
+        HucreYaz(gv, i, "CARFIYSTKTIP", "1")
+        HucreYaz(gv, i, "CARFIYSTKKOD", "ZQW2S")
+        Dim l = Ekran.FormBekle(Of ObredexStokForms.FrmListStk)()
+        Assert.NotNull(l)
+        Ekran.SecVeCiftTikla(l, "GridView1", "STKKOD", "ZQW2S2")
+        Assert.Equal("ZQW2S2|ZQ Somun", Ekran.Al(Function() gv.GetRowCellValue(i, "CARFIYSTKKOD").ToString & "|" & gv.GetRowCellValue(i, "CARFIYSTKCINS").ToString))
+    End Sub
+
+    ' Job: the customer tab shows while a price list code is typed and hides when the code is cleared.
+    <Fact>
+    Public Sub CariSekmesiKodVarkenGorunur()
+        Dim gv As GridView = Nothing
+        Dim f = Ac("ZQF9", gv)
+        Dim sekme = Uye(Of DevExpress.XtraTab.XtraTabPage)(f, "XtraTabPage2")
+        Assert.True(Ekran.Al(Function() sekme.PageVisible))
+        Ekran.Yaz(Uye(Of Control)(f, "txtGrupKodu"), "")
+        Assert.False(Ekran.Al(Function() sekme.PageVisible))
     End Sub
 
     <Fact>
