@@ -135,21 +135,37 @@ Public Class TanimFisTipTests
         Assert.Equal("9903|9904", String.Join("|", Vt.Tablo("SELECT BANFTMUHFTNO, BANFTKASFTNO FROM BANFISTIP WHERE BANFTNO=9902").Rows(0).ItemArray))
     End Sub
 
-    ' Job (Satınalma): the linked voucher-type columns of the purchasing grid take the picked type and the save writes it.
-    <Fact>
-    Public Sub SatinalmaIrsaliyeFisTipiSecilir()
-        GenelTip("SAT", "SATFISTIP", 9905, "ZQT1")
-        GenelTip("IRS", Nothing, 9906, "ZQI1")
-        Dim f = Oturum.Ac("FrmTanimFisTip_SatinAlma")
-        Dim v = Uye(Of GridView)(f, "GridView13")
-        Dim i = Satir(v, "SATGENFTNO", 9905)
-        Ekran.HucreDugmesi(v, i, "SATFTIRSFTNO")
+    ' Job (each module's cell picker): a linked voucher-type column (or the number series of Muhasebe) takes the picked
+    ' row from its list and the save writes it.
+    <Theory>
+    <InlineData("SatinAlma", "SAT", "SATFISTIP", "GridView13", "SATFTIRSFTNO", "IRS")>
+    <InlineData("Cari", "CAR", "CARFISTIP", "GridView2", "CARFTMUHFTNO", "MUH")>
+    <InlineData("Fatura", "FAT", "FATFISTIP", "GridView3", "FATFTCARFTNO", "CAR")>
+    <InlineData("Muhasebe", "MUH", "MUHFISTIP", "GridView4", "MUHFTEVRAKNO", "EVR")>
+    <InlineData("CekSenet", "CSN", "CSNFISTIP", "GridView5", "CSNFTBANFT", "BAN")>
+    <InlineData("Irsaliye", "IRS", "IRSFISTIP", "GridView6", "IRSFTFATFTNO", "FAT")>
+    <InlineData("Uretim", "URT", "TURTFISTIP", "GridView7", "URTFTMUHFTNO", "MUH")>
+    <InlineData("Siparis", "SIP", "SIPFISTIP", "GridView9", "SIPFTIRSFTNO", "IRS")>
+    <InlineData("Kasa", "KAS", "KASFISTIP", "GridView10", "KASFTCARFTNO", "CAR")>
+    Public Sub BagliFisTipiSecilir(modul As String, onEk As String, sirketTablo As String, gorunum As String, kolon As String, liste As String)
+        GenelTip(onEk, sirketTablo, 9905, "ZQT1")
+        If liste = "EVR" Then
+            Vt.Yap("DELETE FROM EVRAKNO WHERE EVRONTAKI LIKE 'ZQ%'")
+            Vt.Yap("INSERT INTO EVRAKNO (EVRNOMODUL, EVRACIKLAMA, EVRONTAKI, EVRNO, EVRHANEBOY, EVRSIRANO) VALUES (4, 'Deneme Seri', 'ZQI1', 1, 6, 9906)")
+            Sil.Add("DELETE FROM EVRAKNO WHERE EVRONTAKI LIKE 'ZQ%'")
+        Else
+            GenelTip(liste, Nothing, 9906, "ZQI1")
+        End If
+        Dim f = Oturum.Ac("FrmTanimFisTip_" & modul)
+        Dim v = Uye(Of GridView)(f, gorunum)
+        Dim i = Satir(v, onEk & "GENFTNO", 9905)
+        Ekran.HucreDugmesi(v, i, kolon)
         Dim lst = Ekran.ModalBekle()
         Assert.NotNull(lst)
         Ekran.Yaz(Uye(Of Control)(lst, "txtAra"), "ZQI1")
         Ekran.Tus(Uye(Of Control)(lst, "GridControl1"), Keys.Enter)
         Kaydet(f)
-        Assert.Equal(9906, CInt(Vt.Deger("SELECT SATFTIRSFTNO FROM SATFISTIP WHERE SATFTNO=9905")))
+        Assert.Equal(9906, CInt(Vt.Deger("SELECT " & kolon & " FROM " & sirketTablo & " WHERE " & onEk & "FTNO=9905")))
     End Sub
 End Class
 
