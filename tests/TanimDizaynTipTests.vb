@@ -15,7 +15,20 @@ Public Class TanimDizaynTipTests
     Protected Overrides Sub Temizle()
         Vt.Yap("DELETE FROM TDESIGNYETKI WHERE TDESYETKIDESID IN (SELECT DESID FROM OBREDEX_DESIGN WHERE DESCAPTION LIKE 'ZQ%')")
         Vt.Yap("DELETE FROM OBREDEX_DESIGN WHERE DESCAPTION LIKE 'ZQ%'")
+        IO.File.Delete(IO.Path.Combine(ObredexCommon.Islemler.Path.DizaynPath, "zq_yeni.repx"))
     End Sub
+
+    ' A saved design of the first module (with ADMIN's permission), opened from the module's list; returns its DESID.
+    Private Shared Function KayitliAc(ByRef f As Form) As Integer
+        Vt.Yap("INSERT INTO OBREDEX_DESIGN (DESMODUL, DESQUERY, DESNAME, DESCAPTION) VALUES (15, 'SELECT 1 AS X', @p0, 'ZQ Eski Etiket')", Dosya)
+        Dim id = CInt(Vt.Deger("SELECT DESID FROM OBREDEX_DESIGN WHERE DESCAPTION='ZQ Eski Etiket'"))
+        Vt.Yap("INSERT INTO TDESIGNYETKI (TDESYETKIKULKOD, TDESYETKIDESID, TDESYETKIIZIN) VALUES ('ADMIN', @p0, 1)", id)
+        f = Ac()
+        Dim liste = Uye(Of GridView)(f, "GridView3")
+        Ekran.Yap(Sub() liste.FocusedRowHandle = Enumerable.Range(0, liste.DataRowCount).First(Function(i) CStr(liste.GetRowCellValue(i, "DESCAPTION")) = "ZQ Eski Etiket"))
+        Ekran.CiftTikla(Uye(Of Control)(f, "GridControl3"))
+        Return id
+    End Function
 
     Private Shared Function Ac() As Form
         Dim f = Oturum.Ac("FrmTanimDizaynTip")
@@ -63,6 +76,43 @@ Public Class TanimDizaynTipTests
         Assert.Equal("Dizayn kaydı ve bağlı kullanıcı yetkileri silindi.", Ekran.Cevapla("OK"))
         Assert.Equal(0, Vt.Say("OBREDEX_DESIGN", "DESID=@p0", {id}))
         Assert.Equal(0, Vt.Say("TDESIGNYETKI", "TDESYETKIDESID=@p0", {id}))
+    End Sub
+
+    ' Job: a saved design opened and saved again updates its own record (no new one) and replaces its permissions.
+    <Fact>
+    Public Sub KayitliDizaynGuncellenir()
+        Dim f As Form = Nothing
+        Dim id = KayitliAc(f)
+        Doldur(f, "ZQ Yeni Etiket", "SELECT 2 AS X", "", Nothing)
+        Ekran.Tikla(Ekran.Bul(f, "btnKaydet"))
+        Assert.Equal("Kayıt yapılacaktır. Onaylıyor musunuz?", Ekran.Cevapla("Yes"))
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
+        Dim t = Vt.Tablo("SELECT DESID, DESCAPTION, DESQUERY, DESNAME FROM OBREDEX_DESIGN WHERE DESCAPTION LIKE 'ZQ%'")
+        Assert.Equal(id & "|ZQ Yeni Etiket|SELECT 2 AS X|" & Dosya, String.Join("|", t.Rows.Cast(Of DataRow).Single().ItemArray))
+        Assert.Equal(1, Vt.Say("TDESIGNYETKI", "TDESYETKIDESID=@p0 AND TDESYETKIKULKOD='ADMIN'", {id}))
+    End Sub
+
+    ' Job: "Yeni" empties the editor of an opened design and disables its delete.
+    <Fact>
+    Public Sub YeniEditoruBosaltir()
+        Dim f As Form = Nothing
+        KayitliAc(f)
+        Assert.Equal("ZQ Eski Etiket", Ekran.Al(Function() Uye(Of Control)(f, "txtDizaynCaption").Text))
+        Ekran.Tikla(Ekran.Bul(f, "btnYeni"))
+        Assert.Equal({"", "", ""}, {"txtDizaynCaption", "txtSrg", "txtId"}.Select(Function(a) Ekran.Al(Function() Uye(Of Control)(f, a).Text)).ToArray())
+        Assert.False(Ekran.Al(Function() Uye(Of DevExpress.XtraBars.BarItem)(f, "btnSil").Enabled))
+    End Sub
+
+    ' Job: the file field's second button reads the design folder again: a layout file added since is listed.
+    <Fact>
+    Public Sub DosyaListesiYenilenir()
+        Dim f = Ac()
+        Dim ad = Uye(Of ComboBoxEdit)(f, "txtDizaynName")
+        Dim dosyalar = Function() Ekran.Al(Function() ad.Properties.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToList())
+        IO.File.WriteAllText(IO.Path.Combine(ObredexCommon.Islemler.Path.DizaynPath, "zq_yeni.repx"), "<ReportLayout Name=""zq_yeni"" />")
+        Assert.DoesNotContain("zq_yeni.repx", dosyalar())
+        Ekran.Yap(Sub() ad.PerformClick(ad.Properties.Buttons(1)))
+        Assert.Contains("zq_yeni.repx", dosyalar())
     End Sub
 
     ' "Verileri Getir" refuses an empty query, a parameter the query does not use or lacks, and a query that writes.
