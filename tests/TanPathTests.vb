@@ -42,4 +42,20 @@ Public Class TanPathTests
         Assert.Equal("Kaydedilmemiş değişiklikler kaybolacak. Yeni kayda geçilsin mi?", Ekran.Cevapla("Yes"))
         Assert.Equal("", Ekran.Al(Function() dizayn.Text))
     End Sub
+
+    ' Job: a folder editor's button opens the folder dialog; the chosen folder is written into that editor.
+    <Fact>
+    Public Sub KlasorDugmesiKlasoruYazar()
+        Dim klasor = IO.Path.Combine(IO.Path.GetTempPath(), "zq_tanpath")
+        IO.Directory.CreateDirectory(klasor)
+        Try
+            Dim f = Oturum.Ac("FrmTanPath")
+            Dim urun = Uye(Of ButtonEdit)(f, "txtPath1_1")
+            Ekran.Yap(Sub() urun.PerformClick(urun.Properties.Buttons(0)))
+            Ekran.KlasorSec(klasor, f)
+            Assert.Equal(klasor, Ekran.Al(Function() urun.Text))
+        Finally
+            IO.Directory.Delete(klasor)
+        End Try
+    End Sub
 End Class
