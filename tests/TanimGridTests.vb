@@ -165,3 +165,36 @@ Public Class TanimTablolariTests
         Assert.Equal(1, Vt.Say(tablo))
     End Sub
 End Class
+
+''' <summary>The grid keys of the definition screens: Ctrl+Insert adds a row to the grid, Ctrl+Delete removes the focused one.</summary>
+Public Class TanimGridTuslariTests
+    Inherits EkranTesti
+
+    ' Opens the screen as its caller does: the material list from the weight calculator's button, the others from the menu.
+    Private Shared Function Ac(ad As String) As Form
+        If ad <> "FrmMateryalTanimlari" Then Return Oturum.Ac(ad)
+        Ekran.Tikla(Uye(Of Object)(Oturum.Ac("FrmAgirlikHesaplama"), "SimpleButton1"))
+        Return Ekran.FormBekle(Of AllaRex.FrmMateryalTanimlari)()
+    End Function
+
+    ' Job: the key on the grid, with the first row focused, adds a row (Ctrl+Insert) or removes that row (Ctrl+Delete).
+    <Theory>
+    <InlineData("FrmMateryalTanimlari", "GridView1", Keys.Insert, 1)>
+    <InlineData("FrmTanimCarGrup", "GridViewCarGrup", Keys.Insert, 1)>
+    <InlineData("FrmTanimCekSenPozisyon", "GridView1", Keys.Insert, 1)>
+    <InlineData("FrmTanimCekSenPozisyon", "GridView1", Keys.Delete, -1)>
+    <InlineData("FrmTanimMasMer", "GridView1", Keys.Insert, 1)>
+    <InlineData("FrmTanimMasMer", "GridView1", Keys.Delete, -1)>
+    <InlineData("FrmTanimDetay_Depo_1", "GridViewDetay", Keys.Insert, 1)>
+    <InlineData("FrmTanimDetay_Depo_1", "GridViewDetay", Keys.Delete, -1)>
+    Public Sub CtrlTusuSatirEklerVeSiler(ad As String, gorunum As String, tus As Keys, fark As Integer)
+        Dim f = Ac(ad)
+        Dim v = Uye(Of GridView)(f, gorunum)
+        Ekran.Yap(Sub() v.FocusedRowHandle = 0)
+        Dim once = Ekran.Al(Function() v.DataRowCount)
+        Ekran.Tus(Uye(Of Control)(f, "GridControl1"), Keys.Control Or tus)
+        ' the user goes back to the first row: a row being added is added to the list then
+        Ekran.Yap(Sub() v.FocusedRowHandle = 0)
+        Assert.Equal(once + fark, Ekran.Al(Function() v.DataRowCount))
+    End Sub
+End Class
