@@ -19,8 +19,8 @@ Friend Module W2Ekran
             Case "FrmListStkFiyat" : Return Oturum.DiyalogAc(Function() New FrmListStkFiyat("ZQW2STK")).Form
             Case "FrmListStkFiyatTip" : Return Oturum.DiyalogAc(Function() New FrmListStkFiyatTip(FrmListStkFiyatTip.FiyTip.Satis)).Form
             Case "FrmListHizmet" : Return Oturum.DiyalogAc(Function() New FrmListHizmet(True)).Form
-            ' the list mode (toolbar shown): no caller of the program opens it so, the main window's way is taken
-            Case "FrmListHizmet_Liste" : Return Ekran.Goster(Function() Ekran.Kaydet(New FrmListHizmet(False)))
+            ' the list mode (toolbar shown), as the main window opens it
+            Case "FrmListHizmet_Liste" : Return Oturum.Ac("FrmListHizmet")
             Case "FrmListDizaynTip" : Return Oturum.DiyalogAc(Function() New FrmListDizaynTip(Design.Moduller.Depolar, "ZQ7", "", "")).Form
             Case "FrmKayitBilgi" : Return Oturum.DiyalogAc(Function() New FrmKayitBilgi(Moduller.Hizmet, 0, "ZQW2H")).Form
             Case "FrmMateryalTanimlari" : Return Oturum.DiyalogAc(Function() New FrmMateryalTanimlari(False)).Form
