@@ -69,11 +69,35 @@ Public Class ProfilTests
         Ekran.SatirOdakla(f, "GridView2", "NAME", "FrmListSatici")
         Ekran.Tikla(Uye(Of Control)(f, "btnMenuYukari"))
         Ekran.Tikla(Uye(Of Control)(f, "btnKategoriAsagi"))
+        Assert.Equal({"FrmBildirimlerim", "FrmListSatici", "FrmListSirket"}, Ekran.Degerler(f, "GridView2", "NAME"))
+        Ekran.Tikla(Uye(Of Control)(f, "btnMenuAsagi"))
+        Ekran.Tikla(Uye(Of Control)(f, "btnKategoriYukari"))
+        Assert.Equal({"FrmListSirket", "FrmListSatici", "FrmBildirimlerim"}, Ekran.Degerler(f, "GridView2", "NAME"))
         Ekran.SatirOdakla(f, "GridView2", "NAME", "FrmListSirket")
         Ekran.Tikla(Uye(Of Control)(f, "btnKaldir"))
         Kaydet(f)
         Dim dt = Vt.Tablo("SELECT NAME FROM ERPMASTER..TKULMENU WHERE KULKOD='ADMIN' AND KONU=1 ORDER BY MENUID")
-        Assert.Equal({"FrmBildirimlerim", "FrmListSatici"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
+        Assert.Equal({"FrmListSatici", "FrmBildirimlerim"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
+    End Sub
+
+    ' Job: the start-up list's up, down and remove buttons; the saved start-up screens keep the list's order.
+    <Fact>
+    Public Sub AcilisSirasiDegisirVeKaldirilanSilinir()
+        Dim f = Oturum.Ac("FrmProfil")
+        Sekme(f, "tabAcilisEkranlari")
+        For Each ad In {"FrmListVerdaire", "FrmListSirket", "FrmListSatici"}
+            Ekran.SatirOdakla(f, "GridViewAcilisKaynak", "NAME", ad)
+            Ekran.Tikla(Uye(Of Control)(f, "btnAcilisEkle"))
+        Next
+        Ekran.SatirOdakla(f, "GridViewAcilis", "NAME", "FrmListSatici")
+        Ekran.Tikla(Uye(Of Control)(f, "btnAcilisYukari"))
+        Ekran.SatirOdakla(f, "GridViewAcilis", "NAME", "FrmListVerdaire")
+        Ekran.Tikla(Uye(Of Control)(f, "btnAcilisAsagi"))
+        Ekran.SatirOdakla(f, "GridViewAcilis", "NAME", "FrmListSirket")
+        Ekran.Tikla(Uye(Of Control)(f, "btnAcilisKaldir"))
+        Kaydet(f)
+        Dim dt = Vt.Tablo("SELECT NAME FROM ERPMASTER..TKULMENU WHERE KULKOD='ADMIN' AND KONU=2 ORDER BY MENUID")
+        Assert.Equal({"FrmListSatici", "FrmListVerdaire"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
     End Sub
 
     <Fact>
@@ -117,15 +141,20 @@ Public Class ProfilTests
         Return yol
     End Function
 
-    <Fact>
-    Public Sub EklenenFotografKaydedilir()
+    ' Job: the picture popup's "add" loads the chosen file into the photo or the banner (the one under the mouse); the save
+    ' writes that picture's column only.
+    <Theory>
+    <InlineData("picFoto", "KULFOTO", "KULBANNER")>
+    <InlineData("picBanner", "KULBANNER", "KULFOTO")>
+    Public Sub EklenenResimKaydedilir(resimKutusu As String, kolon As String, digerKolon As String)
         Dim dosya = Png(7, 5)
         Dim f = Oturum.Ac("FrmProfil")
-        Ekran.Cagir(Uye(Of Control)(f, "picFoto"), "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
+        Ekran.Cagir(Uye(Of Control)(f, resimKutusu), "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
         Ekran.Tikla(Uye(Of Object)(f, "BarButtonItem1"))
         Ekran.DosyaSec(dosya, f)
         Kaydet(f)
-        Using ms As New IO.MemoryStream(CType(Vt.Deger("SELECT KULFOTO FROM ERPMASTER..TKULDETAY WHERE KULKOD='ADMIN'"), Byte()))
+        Assert.Null(Vt.Deger("SELECT " & digerKolon & " FROM ERPMASTER..TKULDETAY WHERE KULKOD='ADMIN'"))
+        Using ms As New IO.MemoryStream(CType(Vt.Deger("SELECT " & kolon & " FROM ERPMASTER..TKULDETAY WHERE KULKOD='ADMIN'"), Byte()))
             Using resim = Image.FromStream(ms)
                 Assert.Equal(Imaging.ImageFormat.Png.Guid, resim.RawFormat.Guid)
                 Assert.Equal(New Size(7, 5), resim.Size)
@@ -216,9 +245,6 @@ Public Class ProfilTests
         Try
             Threading.Thread.Sleep(1500)
             Dim f = Oturum.Ac("FrmProfil")
-            Ekran.Yaz(Uye(Of Control)(f, "txtEposta"), "")
-            Ekran.Tikla(Uye(Of Control)(f, "btnTest"))
-            Assert.Equal("Lütfen E-Posta Alanını Doldurunuz ...", Ekran.Cevapla("OK"))
             Ekran.Yaz(Uye(Of Control)(f, "txtEpostaAd"), "ZQ Deneme")
             Ekran.Yaz(Uye(Of Control)(f, "txtEposta"), "zq@deneme.local")
             Ekran.Yaz(Uye(Of Control)(f, "txtEpostaSifre"), "gizli")
@@ -235,5 +261,18 @@ Public Class ProfilTests
             sunucu.WaitForExit(5000)
             IO.File.Delete(cikti)
         End Try
+    End Sub
+
+    ' Job: the test mail asks for each of the e-mail, password, host and port fields before sending.
+    <Theory>
+    <InlineData("txtEposta", "E-Posta")>
+    <InlineData("txtEpostaSifre", "Şifre")>
+    <InlineData("txtHost", "Host")>
+    <InlineData("txtPort", "Port")>
+    Public Sub TestPostasiBosAlaniSorar(alan As String, ad As String)
+        Dim f = Oturum.Ac("FrmProfil")
+        Ekran.AlanlaraYaz(f, "txtEposta", "zq@deneme.local", "txtEpostaSifre", "gizli", "txtHost", "127.0.0.1", "txtPort", "25", alan, "")
+        Ekran.Tikla(Uye(Of Control)(f, "btnTest"))
+        Assert.Equal("Lütfen " & ad & " Alanını Doldurunuz ...", Ekran.Cevapla("OK"))
     End Sub
 End Class
