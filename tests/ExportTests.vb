@@ -11,6 +11,7 @@ Public Class ExportTests
     End Sub
 
     Protected Overrides Sub Temizle()
+        Vt.Yap("DELETE FROM ERPMASTER..TEVKIFAT WHERE TEVACIKLAMA LIKE 'ZQ%'")
         If Klasor IsNot Nothing AndAlso IO.Directory.Exists(Klasor) Then IO.Directory.Delete(Klasor, True)
         For Each d In IO.Directory.GetFiles(IO.Path.GetTempPath(), "zq *.*")
             IO.File.Delete(d)
@@ -112,5 +113,35 @@ Public Class ExportTests
         Ekran.Tikla(Uye(Of Object)(f, "SimpleButton5"))
         Assert.Equal("Dosya kaydedildi. Şimdi açılsın mı?", Ekran.Cevapla("No"))
         Assert.Contains("ZQB", IO.File.ReadAllText(IO.Path.Combine(Klasor, "zq secilen.csv")))
+    End Sub
+
+    ' Job: the Excel mode "Metin" writes the cells' displayed text, "Veri" their values. The rates list shows its rates as
+    ' text (the same either way), so the withholding list's multiplier (shown "n3") is the column that tells them apart.
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1)>
+    Public Sub ExcelModunaGoreDegerVeyaMetinYazar(mod_ As Integer)
+        Vt.Yap("INSERT INTO ERPMASTER..TEVKIFAT (TEVNO, TEVACIKLAMA, TEVKOD, TEVDETAYACK, TEVCARPAN, TEVBOLEN) VALUES (993, 'ZQ Metin', '6Z3', 'ZQ detay', 4, 10)")
+        Dim liste = Oturum.Ac("FrmListTevkifat")
+        Ekran.Yaz(Uye(Of Control)(liste, "txtAra"), "ZQ Metin")
+        Dim view = Uye(Of DevExpress.XtraGrid.Views.Grid.GridView)(liste, "GridView1")
+        Dim gosterilen = Ekran.Al(Function() view.GetRowCellDisplayText(0, "TEVCARPAN"))
+        Assert.NotEqual("4", gosterilen)
+        Ekran.Tikla(Uye(Of Object)(liste, "BarButtonItem2"))
+        Dim f = Ekran.FormBekle(Of AllaRex.FrmExport)()
+        Ekran.Yaz(Uye(Of Control)(f, "txtYol"), Klasor & "/")
+        Ekran.Yaz(Uye(Of Control)(f, "txtDosyaAdi"), "zq tevkifat")
+        Ekran.Yap(Sub() Uye(Of DevExpress.XtraEditors.ComboBoxEdit)(f, "cmbExportMode").SelectedIndex = mod_)
+        Ekran.Tikla(Uye(Of Object)(f, "SimpleButton1"))
+        Ekran.Cevapla("No")
+        Using fs = IO.File.OpenRead(IO.Path.Combine(Klasor, "zq tevkifat.xls"))
+            Dim sh = NPOI.SS.UserModel.WorkbookFactory.Create(fs).GetSheetAt(0)
+            Dim hucre = sh.GetRow(1).GetCell(sh.GetRow(0).Cells.First(Function(c) c.StringCellValue = "Çarpan").ColumnIndex)
+            If mod_ = 0 Then
+                Assert.Equal(4.0, hucre.NumericCellValue)
+            Else
+                Assert.Equal(gosterilen, hucre.StringCellValue)
+            End If
+        End Using
     End Sub
 End Class
