@@ -121,17 +121,19 @@ Public Class ListDizaynTipTests
     Private Const Yazici As String = "ZQYazici"
 
     ' Job: a design is printed on the printer picked from the installed ones, with the copies asked for: straight from
-    ' its row (button 3: the screen's printer and number) or through the print dialog (button 1: the dialog's).
+    ' its row (button 3: the screen's printer and number; with a key field the design's query per row, without one the
+    ' caller's table as the data) or through the print dialog (button 1: the dialog's).
     <Theory>
-    <InlineData(3, 2)>
-    <InlineData(1, 3)>
-    Public Sub YaziciyaYazdirilir(indeks As Integer, miktar As Integer)
+    <InlineData(3, 2, "KOD")>
+    <InlineData(3, 2, "")>
+    <InlineData(1, 3, "KOD")>
+    Public Sub YaziciyaYazdirilir(indeks As Integer, miktar As Integer, anahtar As String)
         Dim klasor = Environment.GetEnvironmentVariable("ALLAREX_BASKI")
         Assert.False(String.IsNullOrEmpty(klasor), "the test run's CUPS server is not running (tests/run.sh)")
         Array.ForEach(IO.Directory.GetFiles(klasor), Sub(x) IO.File.Delete(x))
         Dim dt As New DataTable
         dt.Columns.Add("KOD") : dt.Rows.Add("ZQ1")
-        Dim d = Oturum.DiyalogAc(Function() New AllaRex.FrmListDizaynTip(Design.Moduller.Depolar, "", "", "", dt, "KOD"))
+        Dim d = Oturum.DiyalogAc(Function() New AllaRex.FrmListDizaynTip(Design.Moduller.Depolar, "", "", "", dt, anahtar))
         Dim combo = Uye(Of ComboBoxEdit)(d.Form, "comboYazici")
         If indeks = 3 Then
             Ekran.Yap(Sub()
