@@ -82,6 +82,22 @@ Public Class ListelerTests
         Assert.Equal("SATIS", CType(f, FrmListKulKart).Result(0).Departman)
     End Sub
 
+    ' Job: with several users selected (a click, then a Ctrl+click), the double-click hands back every selected one.
+    <Fact>
+    Public Sub KullaniciListesiSecilenlerinHepsiniDondurur()
+        Vt.Yap("INSERT INTO ERPMASTER..TKULDETAY (KULKOD, KULADI, KULFLAG, KULDEPARTMAN) VALUES ('ZQK1', 'Zeki Kaya', 1, 'SATIS'), ('ZQK2', 'Ayla Er', 1, 'DEPO'), ('ZQK3', 'Cem Can', 1, 'MUHASEBE')")
+        Dim f = Oturum.Ac("FrmListKulKart")
+        Ekran.Yaz(Uye(Of Control)(f, "txtAra"), "zq")
+        Dim gv = Uye(Of GridView)(f, "GridViewListKulkart")
+        Ekran.SatirOdakla(f, "GridViewListKulkart", "KULKOD", "ZQK2")
+        Ekran.SatirOdakla(f, "GridViewListKulkart", "KULKOD", "ZQK1")
+        Dim ucuncu = Ekran.SatirBul(gv, "KULKOD", "ZQK3")
+        Ekran.Yap(Sub() gv.SelectRow(ucuncu))
+        Ekran.CiftTikla(Uye(Of Control)(f, "GridControl1"))
+        Dim r = CType(f, FrmListKulKart).Result
+        Assert.Equal({"ZQK1 SATIS", "ZQK3 MUHASEBE"}, r.Select(Function(x) x.KulKod & " " & x.Departman).OrderBy(Function(x) x).ToArray())
+    End Sub
+
     <Fact>
     Public Sub MuhasebeGrupListesiAraVeSec()
         Vt.Yap("INSERT INTO MUHSINIFGRUP (MUHSGKOD, MUHSGADI1, MUHSGADI2, MUHSGADI3) VALUES ('ZQG1', 'Ticari', 'Mallar', 'Üç'), ('ZQG2', 'Diğer', '', '')")
