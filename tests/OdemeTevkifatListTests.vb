@@ -42,8 +42,10 @@ Public Class OdemeTevkifatListTests
         Dim f = Ekran.Goster(Function() New FrmListOdeme(FrmListOdeme.Tip.Tanim))
         Dim gv = Uye(Of GridView)(f, "GridView1")
         YeniSatir(gv, "ODELISKOD", "9902", "ODELISACK", "ZQ Mahsup")
+        YeniSatir(gv, "ODELISACK", "ZQ Kodsuz")
         Assert.Equal("Kayıt başarıyla kaydedildi.", KaydetEvet(Uye(Of Object)(f, "BarButtonItem1")))
         Assert.Equal(9902, CInt(Vt.Deger("SELECT ODELISKOD FROM ERPMASTER..ODEMELIS WHERE ODELISACK='ZQ Mahsup'")))
+        Assert.Equal(0, Vt.Say("ERPMASTER..ODEMELIS", "ODELISACK='ZQ Kodsuz'"))
     End Sub
 
     <Fact>
@@ -64,12 +66,35 @@ Public Class OdemeTevkifatListTests
         Dim f = Ekran.Goster(Function() New FrmListTevkifat(FrmListTevkifat.Tip.Tanim))
         Dim gv = Uye(Of GridView)(f, "GridView1")
         YeniSatir(gv, "TEVNO", "992", "TEVACIKLAMA", "ZQ Temizlik", "TEVCARPAN", "7", "TEVBOLEN", "10", "TEVKOD", "6Z2", "TEVDETAYACK", "ZQ d")
+        YeniSatir(gv, "TEVNO", "994", "TEVACIKLAMA", "ZQ Sıfır", "TEVCARPAN", "0", "TEVBOLEN", "10", "TEVKOD", "6Z4", "TEVDETAYACK", "ZQ d")
         Assert.Equal("Kayıt başarıyla kaydedildi.", KaydetEvet(Uye(Of Object)(f, "BarButtonItem1")))
+        Assert.Equal(0, Vt.Say("ERPMASTER..TEVKIFAT", "TEVACIKLAMA='ZQ Sıfır'"))
         Dim dt = Vt.Tablo("SELECT TEVNO, TEVCARPAN, TEVBOLEN, TEVKOD FROM ERPMASTER..TEVKIFAT WHERE TEVACIKLAMA='ZQ Temizlik'")
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal(992, CInt(dt.Rows(0)(0)))
         Assert.Equal(7D, CDec(dt.Rows(0)(1)))
         Assert.Equal(10D, CDec(dt.Rows(0)(2)))
         Assert.Equal("6Z2", dt.Rows(0)(3))
+    End Sub
+
+    ' Job: the pick-list's keys: Up on the first row goes to the last, Down on the last back to the first, any other key
+    ' sends the typing to the search box.
+    <Theory>
+    <InlineData("FrmListOdeme", "INSERT INTO ERPMASTER..ODEMELIS (ODELISKOD, ODELISACK, ODELISSIRANO) VALUES (9911, 'ZQ Bir', 1), (9912, 'ZQ İki', 2), (9913, 'ZQ Üç', 3)")>
+    <InlineData("FrmListTevkifat", "INSERT INTO ERPMASTER..TEVKIFAT (TEVNO, TEVACIKLAMA, TEVKOD, TEVDETAYACK, TEVCARPAN, TEVBOLEN) VALUES (981, 'ZQ Bir', '6Y1', 'ZQ d', 1, 10), (982, 'ZQ İki', '6Y2', 'ZQ d', 2, 10), (983, 'ZQ Üç', '6Y3', 'ZQ d', 3, 10)")>
+    Public Sub ListeTuslariSatirlarArasindaDonerVeAramayaGider(ekranAdi As String, veri As String)
+        Vt.Yap(veri)
+        Dim l = Oturum.Ac(ekranAdi)
+        Ekran.Yaz(Uye(Of Control)(l, "txtAra"), "ZQ ")
+        Dim gv = Uye(Of GridView)(l, "GridView1")
+        Dim grid = Uye(Of Control)(l, "GridControl1")
+        Assert.Equal(3, Ekran.Al(Function() gv.DataRowCount))
+        Ekran.Yap(Sub() gv.FocusedRowHandle = 0)
+        Ekran.Tus(grid, Keys.Up)
+        Assert.Equal(2, Ekran.Al(Function() gv.FocusedRowHandle))
+        Ekran.Tus(grid, Keys.Down)
+        Assert.Equal(0, Ekran.Al(Function() gv.FocusedRowHandle))
+        Ekran.Tus(grid, Keys.A)
+        Assert.True(Ekran.Al(Function() Uye(Of Control)(l, "txtAra").ContainsFocus))
     End Sub
 End Class
