@@ -58,6 +58,7 @@ Public Class BildirimlerimTests
         Odakla(gv, "BILDIRIMID", gelen)
         Assert.True(Satir(Uye(Of GridView)(f, "GridViewGelenBildirimlerKullanici"), "KULKOD", "ADMIN") >= 0)
         Ekran.Yap(Sub() Uye(Of DevExpress.XtraTab.XtraTabControl)(f, "XtraTabControl1").SelectedTabPageIndex = 1)
+        Assert.False(Ekran.Al(Function() Uye(Of DevExpress.XtraBars.BarItem)(f, "btnOkunduOlarakIsaretle").Enabled))
         Odakla(Uye(Of GridView)(f, "GridViewGidenBildirimler"), "BILDIRIMID", giden)
         Dim alicilar = Uye(Of GridView)(f, "GridViewGidenBildirimKullanicilar")
         Dim i = Satir(alicilar, "KULKOD", "ZQK1")

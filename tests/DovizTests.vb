@@ -89,6 +89,7 @@ Public Class DovizTests
         Dim i = Satir(view, "Kisaltma", "ZQB")
         Assert.Equal("31,5678", Ekran.Al(Function() view.GetRowCellValue(i, "Satis").ToString))
         Assert.Equal("31,1", Ekran.Al(Function() view.GetRowCellValue(i, "Efektif Alis").ToString))
+        Assert.StartsWith("Son Güncelleme :" & Today.ToString("dd.MM.yyyy"), Ekran.Al(Function() Uye(Of DevExpress.XtraBars.BarItem)(f, "txttar").Caption))
     End Sub
 
     <Fact>
