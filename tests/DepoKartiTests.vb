@@ -15,6 +15,9 @@ Public Class DepoKartiTests
         Vt.Yap("DELETE FROM DEPO WHERE DEPKOD LIKE 'ZQ%'")
         Vt.Yap("DELETE FROM STKHAR WHERE STKHARANADEPO LIKE 'ZQ%' OR STKHARKARDEPO LIKE 'ZQ%'")
         Vt.Yap("DELETE FROM SIRKETLOG WHERE SIRLOGKYTKODU LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM STKFIYTIP WHERE STKFTFIYADI LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM OZELKOD WHERE OZKODKODU LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM BASLIKTAN WHERE BASKOD LIKE 'ZQ%'")
     End Sub
 
     Private Function Alan(ad As String) As Control
@@ -170,5 +173,86 @@ Public Class DepoKartiTests
         Ekran.Kapat(F)
         Ekran.Cevapla("Yes")
         Assert.True(Ekran.Al(Function() F.IsDisposed OrElse Not F.Visible))
+    End Sub
+
+    ' Job: the list button and the code's first button open the depot list; a pick on an unsaved card asks first, Yes loads it.
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub ListedenSecilenKartAcilir(listeDugmesi As Boolean)
+        DepoEkle("ZQL1", "Liste Deposu")
+        Yaz("txtdepoadi", "Yarım")
+        If listeDugmesi Then
+            Bas("btnList")
+        Else
+            Dim be = Uye(Of DevExpress.XtraEditors.ButtonEdit)(F, "txtdepokodu")
+            Ekran.Yap(Sub() be.PerformClick(be.Properties.Buttons(0)))
+        End If
+        Dim l = Ekran.FormBekle(Of AllaRex.FrmListDepo)()
+        Assert.NotNull(l)
+        Ekran.Yaz(Uye(Of Control)(l, "txtAra"), "ZQL1")
+        Ekran.CiftTikla(Uye(Of Control)(l, "GridControl1"))
+        Assert.Equal("Kaydedilmemiş değişiklikler kaybolacak. Başka kayıt açılsın mı?", Ekran.Cevapla("Yes"))
+        Assert.Equal({"ZQL1", "Liste Deposu", "Eski Kart"}, {Metin("txtdepokodu"), Metin("txtdepoadi"), Metin("durum")})
+    End Sub
+
+    ' Job: the code's second button writes the code last logged for the depots into an empty code box.
+    <Fact>
+    Public Sub KodunIkinciDugmesiSonKoduYazar()
+        Vt.Yap("INSERT INTO SIRKETLOG (SIRLOGMODUL, SIRLOGKONU, SIRLOGKYTTIPI, SIRLOGKYTKODU, SIRLOGILKTAR) VALUES (15, 1, 2, 'ZQSON', @p0)", New Date(2099, 1, 1))
+        Dim be = Uye(Of DevExpress.XtraEditors.ButtonEdit)(F, "txtdepokodu")
+        Ekran.Yap(Sub() be.PerformClick(be.Properties.Buttons(1)))
+        Assert.Equal("ZQSON", Metin("txtdepokodu"))
+    End Sub
+
+    ' Job: the price-number and special-code boxes' buttons open their lists; the picked row's number / code goes into the box.
+    <Theory>
+    <InlineData("txtdepofiyat", "ZQ Depo", "9951")>
+    <InlineData("txtdepoozkod1", "ZQOZ", "ZQOZ1")>
+    <InlineData("txtdepoozkod4", "ZQOZ", "ZQOZ4")>
+    Public Sub SecimListesiKutuyaYazar(kutu As String, ara As String, beklenen As String)
+        Vt.Yap("INSERT INTO STKFIYTIP (STKFTFIYNO, STKFTFIYADI, STKFTFIYACK, STKFTFIYTIPI) VALUES (9951, 'ZQ Depo Fiyatı', '', 2)")
+        Vt.Yap("INSERT INTO OZELKOD (OZKODMODUL, OZKODKONU, OZKODKODU, OZKODACIKLAMA) VALUES (15, 1, 'ZQOZ1', 'Bir'), (15, 4, 'ZQOZ4', 'Dört')")
+        Dim be = Uye(Of DevExpress.XtraEditors.ButtonEdit)(F, kutu)
+        Ekran.Yap(Sub() be.PerformClick(be.Properties.Buttons(0)))
+        Dim l = Ekran.ModalBekle()
+        Assert.NotNull(l)
+        Ekran.Yaz(Uye(Of Control)(l, "txtAra"), ara)
+        Ekran.CiftTikla(Uye(Of Control)(l, "GridControl1"))
+        Assert.Equal(beklenen, Metin(kutu))
+    End Sub
+
+    ' Job: record info of a loaded card shows who created it.
+    <Fact>
+    Public Sub KayitBilgisiOlusturaniGosterir()
+        DepoEkle("ZQD6", "Bilgi")
+        Vt.Yap("INSERT INTO SIRKETLOG (SIRLOGMODUL, SIRLOGKONU, SIRLOGKYTTIPI, SIRLOGKYTKODU, SIRLOGKYTREFNO, SIRLOGILKTAR, SIRLOGILKKULKOD, SIRLOGSONKULKOD) VALUES (15, 1, 1, 'ZQD6', 0, @p0, 'ADMIN', 'ADMIN')", New Date(2024, 3, 5))
+        KoduYazVeAc("ZQD6")
+        Bas("btnKayitBilgi")
+        Dim k = Ekran.FormBekle(Of AllaRex.FrmKayitBilgi)()
+        Assert.NotNull(k)
+        Assert.Equal("ADMIN", Ekran.AlanMetni(k, "txtOlusKulKod"))
+        Assert.Equal(New Date(2024, 3, 5), CDate(Ekran.Al(Function() Uye(Of DevExpress.XtraEditors.BaseEdit)(k, "txtOlusTar").EditValue)).Date)
+    End Sub
+
+    ' Job: on load the special-code and description captions come from the depot titles; undefined ones keep the default.
+    <Fact>
+    Public Sub BasliklarTanimlardanGelir()
+        Vt.Yap("INSERT INTO BASLIKTAN (BASMODUL, BASKONU, BASITEMNO, BASKOD) VALUES (15, 11, 1, 'ZQ Bölge'), (15, 12, 3, 'ZQ Not')")
+        Dim g = Oturum.Ac("FrmDepoKarti")
+        Assert.Equal({"ZQ Bölge", "Özel Kod 2", "ZQ Not", "Açıklama 1"},
+                     {Ekran.AlanMetni(g, "lblozkod1"), Ekran.AlanMetni(g, "lblozkod2"), Ekran.AlanMetni(g, "lblacik3"), Ekran.AlanMetni(g, "lblacik1")})
+    End Sub
+
+    ' Job: New on an unsaved card asks first: No keeps the typing, Yes clears the card.
+    <Fact>
+    Public Sub YeniKaydedilmemisKartiSorar()
+        Yaz("txtdepoadi", "Yarım")
+        Bas("btnYeni")
+        Assert.Equal("Kaydedilmemiş değişiklikler kaybolacak. Yeni kayda geçilsin mi?", Ekran.Cevapla("No"))
+        Assert.Equal("Yarım", Metin("txtdepoadi"))
+        Bas("btnYeni")
+        Ekran.Cevapla("Yes")
+        Assert.Equal({"", "Yeni Kart"}, {Metin("txtdepoadi"), Metin("durum")})
     End Sub
 End Class
