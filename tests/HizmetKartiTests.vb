@@ -17,6 +17,7 @@ Public Class HizmetKartiTests
         Vt.Yap("DELETE FROM STKBIRIM WHERE STKBIRIMKOD LIKE 'ZQW1%'")
         Vt.Yap("DELETE FROM ERPMASTER..DOVTAN WHERE DOVTANKOD LIKE 'ZQW1%'")
         Vt.Yap("DELETE FROM ERPMASTER..DOVTUR WHERE DOVTURKOD LIKE 'ZQW1%'")
+        Vt.Yap("DELETE FROM BASLIKTAN WHERE BASKOD LIKE 'ZQW1%'")
     End Sub
 
     Private Shared Sub Hizmet(kod As String, ad As String)
@@ -188,5 +189,63 @@ Public Class HizmetKartiTests
         Assert.Equal("Yönetici", Ekran.AlanMetni(k, "txtOlusKulAdi"))
         Assert.Equal("ZQYOK", Ekran.AlanMetni(k, "txtGünKulKod"))
         Assert.Equal(New Date(2024, 3, 5), CDate(Ekran.Al(Function() Uye(Of DevExpress.XtraEditors.BaseEdit)(k, "txtOlusTar").EditValue)).Date)
+    End Sub
+
+    ' Job: the code's first button opens the service list; a pick on an unsaved card asks first, Yes loads the card.
+    <Fact>
+    Public Sub KodunIlkDugmesiListedenKartAcar()
+        Hizmet("ZQW1G", "Kod Listesi")
+        Dim f = Oturum.Ac("FrmHizmetKarti")
+        Ekran.AlanlaraYaz(f, "txthizadi", "Yarım")
+        Sec(f, "txthizkod", 0, "ZQW1G")
+        Assert.Contains("Başka kayıt açılsın mı?", Ekran.Cevapla("Yes"))
+        Assert.Equal({"ZQW1G", "Kod Listesi", "Eski Kart"}, {Ekran.AlanMetni(f, "txthizkod"), Ekran.AlanMetni(f, "txthizadi"), Ekran.AlanMetni(f, "durum")})
+    End Sub
+
+    ' Job: leaving an account code box cleans the three account codes (odd characters dropped, separators one space).
+    <Fact>
+    Public Sub MuhasebeKodlariCikistaTemizlenir()
+        Dim f = Oturum.Ac("FrmHizmetKarti")
+        Ekran.AlanlaraYaz(f, "txtmuhkod", "ZQW1.600--01#", "txtmaliyetmuhkod", " ZQW1/770* ")
+        Odakla(f, "txthizadi")
+        Assert.Equal("ZQW1 600 01", Ekran.AlanMetni(f, "txtmuhkod"))
+        Assert.Equal("ZQW1 770", Ekran.AlanMetni(f, "txtmaliyetmuhkod"))
+    End Sub
+
+    ' Job: on load the detail and description captions come from the service titles; undefined ones keep the default.
+    <Fact>
+    Public Sub BasliklarTanimlardanGelir()
+        Vt.Yap("INSERT INTO BASLIKTAN (BASMODUL, BASKONU, BASITEMNO, BASKOD) VALUES (41, 13, 2, 'ZQW1 Süre'), (41, 14, 5, 'ZQW1 Grup')")
+        Dim f = Oturum.Ac("FrmHizmetKarti")
+        Assert.Equal({"ZQW1 Süre", "Detay 3", "ZQW1 Grup", "Bilgi 1"},
+                     {Ekran.AlanMetni(f, "LabelControl11"), Ekran.AlanMetni(f, "LabelControl12"), Ekran.AlanMetni(f, "LabelControl9"), Ekran.AlanMetni(f, "LabelControl8")})
+    End Sub
+
+    ' Job: the service list opened as a list (not a picker) opens the row's card on a double-click and on Düzenle.
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub ListeSatirinKartiniAcar(ciftTik As Boolean)
+        Hizmet("ZQW1H", "Listeden Açılan")
+        Dim l = Ekran.Goster(Function() New FrmListHizmet(False))
+        Ekran.Yaz(Uye(Of Control)(l, "txtara"), "ZQW1H")
+        If ciftTik Then
+            Ekran.CiftTikla(Uye(Of Control)(l, "GridControl1"))
+        Else
+            Ekran.Tikla(Uye(Of Object)(l, "btnDuzenle"))
+        End If
+        Dim f = Ekran.FormBekle(Of FrmHizmetKarti)()
+        Assert.NotNull(f)
+        Assert.Equal({"ZQW1H", "Listeden Açılan", "Eski Kart"}, {Ekran.AlanMetni(f, "txthizkod"), Ekran.AlanMetni(f, "txthizadi"), Ekran.AlanMetni(f, "durum")})
+    End Sub
+
+    ' Job: Yeni on the service list opens a blank new card.
+    <Fact>
+    Public Sub ListeYeniBosKartAcar()
+        Dim l = Ekran.Goster(Function() New FrmListHizmet(False))
+        Ekran.Tikla(Uye(Of Object)(l, "btnYeni"))
+        Dim f = Ekran.FormBekle(Of FrmHizmetKarti)()
+        Assert.NotNull(f)
+        Assert.Equal({"", "", "Yeni Kart"}, {Ekran.AlanMetni(f, "txthizkod"), Ekran.AlanMetni(f, "txthizadi"), Ekran.AlanMetni(f, "durum")})
     End Sub
 End Class
