@@ -28,4 +28,21 @@ Public Class ParaDonusumTests
         Assert.Equal(7, CInt(dt.Rows(0)(2)))
         Assert.Equal(1, CInt(dt.Rows(0)(3)))
     End Sub
+
+    ' Job: a changed cell marks the list unsaved, so closing asks: No keeps it open, Yes closes it without saving.
+    <Fact>
+    Public Sub DegisiklikVarkenKapatirkenSorar()
+        Vt.Yap("INSERT INTO ERPMASTER..DOVTAN (DOVTANSNO, DOVTANKOD, DOVTANADI) VALUES (992, 'ZQL', 'ZQ Lira')")
+        Vt.Yap("INSERT INTO ERPMASTER..TDOVBIRIMDON (DOVBRMKOD, DOVBRMDONKOD, DOVBRMDONACK, DOVBRMSIRANO) VALUES ('', 'ZQKURUS', 'ZQ Kuruş', 8)")
+        Dim f = Oturum.Ac("FrmParaDonusumBirimleri")
+        Dim gv = Uye(Of GridView)(f, "GridViewParaDonusum")
+        HucreYaz(gv, SatirBul(gv, "DOVBRMDONKOD", "ZQKURUS"), "DOVBRMKOD", "ZQL")
+        Ekran.Kapat(f)
+        Assert.Equal("Kaydedilmemiş değişiklikler kaybolacak. Yine de kapatılsın mı?", Ekran.Cevapla("No"))
+        Assert.True(Ekran.Al(Function() f.Visible))
+        Ekran.Kapat(f)
+        Ekran.Cevapla("Yes")
+        Assert.True(Ekran.Al(Function() f.IsDisposed OrElse Not f.Visible))
+        Assert.Equal("", Vt.Deger("SELECT DOVBRMKOD FROM ERPMASTER..TDOVBIRIMDON WHERE DOVBRMDONKOD='ZQKURUS'"))
+    End Sub
 End Class

@@ -81,4 +81,41 @@ Public Class TasiyiciTests
         Assert.Equal(0, Vt.Say("ERPMASTER..TASKART", "TASKOD='ZQW1C'"))
         Assert.Equal("", Ekran.AlanMetni(f, "txtTasUnvan"))
     End Sub
+
+    ' Job: Yeni on the carrier list opens a blank carrier card.
+    <Fact>
+    Public Sub ListeYeniBosKartAcar()
+        Dim l = Oturum.Ac("FrmListTasiyici")
+        Ekran.Tikla(Uye(Of Object)(l, "btnYeni"))
+        Dim f = Ekran.FormBekle(Of FrmTanimTasiyici)()
+        Assert.NotNull(f)
+        Assert.True(Ekran.Al(Function() f.Modal))
+        Assert.Equal({"", ""}, {Ekran.AlanMetni(f, "txtTasKod"), Ekran.AlanMetni(f, "txtTasUnvan")})
+    End Sub
+
+    ' Job: New on an unsaved carrier card asks first: No keeps the typing, Yes clears the card.
+    <Fact>
+    Public Sub YeniKaydedilmemisKartiSorar()
+        Dim f = Oturum.Ac("FrmTanimTasiyici")
+        Ekran.AlanlaraYaz(f, "txtTasKod", "ZQW1Y", "txtTasUnvan", "Yarım")
+        Ekran.Tikla(Uye(Of Object)(f, "btnYeni"))
+        Assert.Contains("Yeni kayda geçilsin mi?", Ekran.Cevapla("No"))
+        Assert.Equal("Yarım", Ekran.AlanMetni(f, "txtTasUnvan"))
+        Ekran.Tikla(Uye(Of Object)(f, "btnYeni"))
+        Ekran.Cevapla("Yes")
+        Assert.Equal({"", ""}, {Ekran.AlanMetni(f, "txtTasKod"), Ekran.AlanMetni(f, "txtTasUnvan")})
+    End Sub
+
+    ' Job: closing an unsaved carrier card asks first: No keeps it open, Yes closes it.
+    <Fact>
+    Public Sub KaydedilmemisKartKapatilirkenSorar()
+        Dim f = Oturum.Ac("FrmTanimTasiyici")
+        Ekran.AlanlaraYaz(f, "txtTasUnvan", "Yarım")
+        Ekran.Kapat(f)
+        Assert.Contains("Yine de kapatılsın mı?", Ekran.Cevapla("No"))
+        Assert.True(Ekran.Al(Function() f.Visible))
+        Ekran.Kapat(f)
+        Ekran.Cevapla("Yes")
+        Assert.True(Ekran.Al(Function() f.IsDisposed OrElse Not f.Visible))
+    End Sub
 End Class

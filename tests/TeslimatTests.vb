@@ -93,6 +93,23 @@ Public Class TeslimatTests
         Assert.Equal("Lütfen Ödeme Şekli Açıklaması Giriniz ...", Ekran.Cevapla("OK"))
         Assert.Equal(once, Vt.Say("TTANODEME"))
     End Sub
+
+    ' Job: New on the delivery and payment editors asks first: No keeps the loaded record, Yes clears the editor.
+    <Theory>
+    <InlineData("FrmTanimTeslimat", "GridViewTeslimatSekli", "TESLIMATKOD", "txtaciklamaKod")>
+    <InlineData("FrmOdemeTan", "GridViewOdemeSekli", "ODEMEACIKLAMA", "txtaciklama")>
+    Public Sub YeniSorupEditoruTemizler(ekranAdi As String, gorunum As String, alan As String, editor As String)
+        Vt.Yap("INSERT INTO TTANTESLIMAT (TESLIMATKOD, TESLIMATACIKLAMA) VALUES ('ZQT9', 'Açık')")
+        Vt.Yap("INSERT INTO TTANODEME (ODEMEACIKLAMA) VALUES ('ZQT9')")
+        Dim f = Oturum.Ac(ekranAdi)
+        SatirAc(f, gorunum, alan, "ZQT9")
+        Ekran.Tikla(Uye(Of Object)(f, "btnYeni"))
+        Assert.Equal("Kaydedilmemiş değişiklikler kaybolacak. Yeni kayda geçilsin mi?", Ekran.Cevapla("No"))
+        Assert.Equal("ZQT9", Ekran.AlanMetni(f, editor))
+        Ekran.Tikla(Uye(Of Object)(f, "btnYeni"))
+        Ekran.Cevapla("Yes")
+        Assert.Equal({"", ""}, {Ekran.AlanMetni(f, editor), Ekran.AlanMetni(f, "txtId")})
+    End Sub
 End Class
 
 Public Class TeslimatTipTests
@@ -140,5 +157,19 @@ Public Class TeslimatTipTests
         Ekran.Tikla(Uye(Of Object)(f, "SimpleButton1"))
         Assert.Equal("Lütfen Alış / Satış Tipi Seçiniz ...", Ekran.Cevapla("OK"))
         Assert.Equal(0, Vt.Say("OBREDEX_TESLIMAT", "TESACIKLAMA='ZQ Tipsiz'"))
+    End Sub
+
+    ' Job: Yeni clears a record brought into the editor (its id, its text) and sets the type back to Alış.
+    <Fact>
+    Public Sub YeniEditoruTemizler()
+        Vt.Yap("INSERT INTO OBREDEX_TESLIMAT (TESGCFLAG, TESACIKLAMA) VALUES (2, 'ZQ Yüklenen')")
+        Dim f = Oturum.Ac("FrmTanimTeslimatTip")
+        Dim gv = Uye(Of GridView)(f, "GridView1")
+        Dim i = SatirBul(gv, "TESACIKLAMA", "ZQ Yüklenen")
+        Ekran.Calistir(Sub() gv.FocusedRowHandle = i)
+        Ekran.CiftTikla(Uye(Of Control)(f, "GridControl1"))
+        Assert.Equal("Satış", Ekran.AlanMetni(f, "txtGcFlag"))
+        Ekran.Tikla(Uye(Of Object)(f, "SimpleButton2"))
+        Assert.Equal({"", "", "Alış"}, {Ekran.AlanMetni(f, "txtId"), Ekran.AlanMetni(f, "txtAciklama"), Ekran.AlanMetni(f, "txtGcFlag")})
     End Sub
 End Class
