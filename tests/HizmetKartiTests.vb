@@ -221,13 +221,13 @@ Public Class HizmetKartiTests
                      {Ekran.AlanMetni(f, "LabelControl11"), Ekran.AlanMetni(f, "LabelControl12"), Ekran.AlanMetni(f, "LabelControl9"), Ekran.AlanMetni(f, "LabelControl8")})
     End Sub
 
-    ' Job: the service list opened as a list (not a picker) opens the row's card on a double-click and on Düzenle.
+    ' Job: the service list opened from the main window (a list, not a picker) opens the row's card on a double-click and on Düzenle.
     <Theory>
     <InlineData(True)>
     <InlineData(False)>
     Public Sub ListeSatirinKartiniAcar(ciftTik As Boolean)
         Hizmet("ZQW1H", "Listeden Açılan")
-        Dim l = Ekran.Goster(Function() New FrmListHizmet(False))
+        Dim l = Oturum.Ac("FrmListHizmet")
         Ekran.Yaz(Uye(Of Control)(l, "txtara"), "ZQW1H")
         If ciftTik Then
             Ekran.CiftTikla(Uye(Of Control)(l, "GridControl1"))
@@ -242,7 +242,7 @@ Public Class HizmetKartiTests
     ' Job: Yeni on the service list opens a blank new card.
     <Fact>
     Public Sub ListeYeniBosKartAcar()
-        Dim l = Ekran.Goster(Function() New FrmListHizmet(False))
+        Dim l = Oturum.Ac("FrmListHizmet")
         Ekran.Tikla(Uye(Of Object)(l, "btnYeni"))
         Dim f = Ekran.FormBekle(Of FrmHizmetKarti)()
         Assert.NotNull(f)
