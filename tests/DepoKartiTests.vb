@@ -163,18 +163,6 @@ Public Class DepoKartiTests
         Assert.Equal(Vt.Deger("SELECT MIN(DEPKOD) FROM DEPO"), Metin("txtdepokodu"))
     End Sub
 
-    ' Closing with unsaved typing asks first: No keeps the screen, Yes closes it.
-    <Fact>
-    Public Sub KaydedilmemisKartKapatirkenSorar()
-        Yaz("txtdepoadi", "Yarım")
-        Ekran.Kapat(F)
-        Assert.Equal("Kaydedilmemiş değişiklikler kaybolacak. Yine de kapatılsın mı?", Ekran.Cevapla("No"))
-        Assert.False(Ekran.Al(Function() F.IsDisposed))
-        Ekran.Kapat(F)
-        Ekran.Cevapla("Yes")
-        Assert.True(Ekran.Al(Function() F.IsDisposed OrElse Not F.Visible))
-    End Sub
-
     ' Job: the list button and the code's first button open the depot list; a pick on an unsaved card asks first, Yes loads it.
     <Theory>
     <InlineData(True)>

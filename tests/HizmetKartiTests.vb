@@ -164,18 +164,6 @@ Public Class HizmetKartiTests
     End Sub
 
     <Fact>
-    Public Sub KaydedilmemisKartKapatilirkenSorar()
-        Dim f = Oturum.Ac("FrmHizmetKarti")
-        Ekran.AlanlaraYaz(f, "txthizadi", "Yarım")
-        Ekran.Kapat(f)
-        Assert.Contains("Kaydedilmemiş", Ekran.Cevapla("No"))
-        Assert.True(Ekran.Al(Function() f.Visible))
-        Ekran.Kapat(f)
-        Ekran.Cevapla("Yes")
-        Assert.True(Ekran.Al(Function() f.IsDisposed OrElse Not f.Visible))
-    End Sub
-
-    <Fact>
     Public Sub KayitBilgisiKaydedenKullaniciyiGosterir()
         Hizmet("ZQW1F", "Log")
         Vt.Yap("INSERT INTO SIRKETLOG (SIRLOGMODUL, SIRLOGKONU, SIRLOGKYTTIPI, SIRLOGKYTKODU, SIRLOGKYTREFNO, SIRLOGILKTAR, SIRLOGILKKULKOD, SIRLOGSONTAR, SIRLOGSONKULKOD) VALUES (41, 1, 1, 'ZQW1F', 0, @p0, 'ADMIN', @p1, 'ZQYOK')",

@@ -102,17 +102,4 @@ Public Class IsyeriTests
         Assert.NotSame(f, y)
         Assert.Equal("Yeni Kart", Ekran.AlanMetni(y, "txtDurum"))
     End Sub
-
-    ' Job: closing an unsaved workplace card asks first: No keeps it open, Yes closes it.
-    <Fact>
-    Public Sub KaydedilmemisKartKapatilirkenSorar()
-        Dim f = Oturum.Ac("FrmTanIsyeri")
-        Ekran.AlanlaraYaz(f, "txtIsyeriUnvani", "Yarım")
-        Ekran.Kapat(f)
-        Assert.Contains("Yine de kapatılsın mı?", Ekran.Cevapla("No"))
-        Assert.True(Ekran.Al(Function() f.Visible))
-        Ekran.Kapat(f)
-        Ekran.Cevapla("Yes")
-        Assert.True(Ekran.Al(Function() f.IsDisposed OrElse Not f.Visible))
-    End Sub
 End Class

@@ -105,17 +105,4 @@ Public Class TasiyiciTests
         Ekran.Cevapla("Yes")
         Assert.Equal({"", ""}, {Ekran.AlanMetni(f, "txtTasKod"), Ekran.AlanMetni(f, "txtTasUnvan")})
     End Sub
-
-    ' Job: closing an unsaved carrier card asks first: No keeps it open, Yes closes it.
-    <Fact>
-    Public Sub KaydedilmemisKartKapatilirkenSorar()
-        Dim f = Oturum.Ac("FrmTanimTasiyici")
-        Ekran.AlanlaraYaz(f, "txtTasUnvan", "Yarım")
-        Ekran.Kapat(f)
-        Assert.Contains("Yine de kapatılsın mı?", Ekran.Cevapla("No"))
-        Assert.True(Ekran.Al(Function() f.Visible))
-        Ekran.Kapat(f)
-        Ekran.Cevapla("Yes")
-        Assert.True(Ekran.Al(Function() f.IsDisposed OrElse Not f.Visible))
-    End Sub
 End Class

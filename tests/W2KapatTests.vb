@@ -11,6 +11,10 @@ Public Class W2KapatTests
     <InlineData("FrmTanimCariFiyat", "GridViewCarFiyat", "CARFIYTUTAR")>
     <InlineData("FrmOdemeTan", "txtaciklama", "")>
     <InlineData("FrmTanimTeslimat", "txtaciklamaKod", "")>
+    <InlineData("FrmDepoKarti", "txtdepoadi", "")>
+    <InlineData("FrmHizmetKarti", "txthizadi", "")>
+    <InlineData("FrmTanIsyeri", "txtIsyeriUnvani", "")>
+    <InlineData("FrmTanimTasiyici", "txtTasUnvan", "")>
     Public Sub DegisenEkranKapanmadanSorar(ad As String, kontrol As String, alan As String)
         Dim f = Oturum.Ac(ad)
         If alan = "" Then
