@@ -72,16 +72,6 @@ Public Class ListelerTests
         Assert.Equal("11/1-a", d.Form.IResult(0).IstisnaMaddeNo)
     End Sub
 
-    <Fact>
-    Public Sub KullaniciListesiAktifleriSecer()
-        Vt.Yap("INSERT INTO ERPMASTER..TKULDETAY (KULKOD, KULADI, KULFLAG, KULDEPARTMAN) VALUES ('ZQK1', 'Zeki Kaya', 1, 'SATIS'), ('ZQK2', 'Pasif', 0, '')")
-        Dim f = Oturum.Ac("FrmListKulKart")
-        Ekran.Yaz(Uye(Of Control)(f, "txtAra"), "zq")
-        Assert.Equal({"ZQK1"}, Ekran.Degerler(f, "GridViewListKulkart", "KULKOD"))
-        Ekran.SecVeCiftTikla(f, "GridViewListKulkart", "KULKOD", "ZQK1")
-        Assert.Equal("SATIS", CType(f, FrmListKulKart).Result(0).Departman)
-    End Sub
-
     ' Job: with several users selected (a click, then a Ctrl+click), the double-click hands back every selected one.
     <Fact>
     Public Sub KullaniciListesiSecilenlerinHepsiniDondurur()
@@ -98,34 +88,26 @@ Public Class ListelerTests
         Assert.Equal({"ZQK1 SATIS", "ZQK3 MUHASEBE"}, r.Select(Function(x) x.KulKod & " " & x.Departman).OrderBy(Function(x) x).ToArray())
     End Sub
 
-    <Fact>
-    Public Sub MuhasebeGrupListesiAraVeSec()
-        Vt.Yap("INSERT INTO MUHSINIFGRUP (MUHSGKOD, MUHSGADI1, MUHSGADI2, MUHSGADI3) VALUES ('ZQG1', 'Ticari', 'Mallar', 'Üç'), ('ZQG2', 'Diğer', '', '')")
-        Dim f = Oturum.Ac("FrmListMuhSinifGrup")
-        Ekran.Yaz(Uye(Of Control)(f, "txtAra"), "ZQ*mal")
-        Assert.Equal({"ZQG1"}, Ekran.Degerler(f, "GridView1", "MUHSGKOD"))
-        Ekran.SecVeCiftTikla(f, "GridView1", "MUHSGKOD", "ZQG1")
-        Assert.Equal("Üç", CType(f, FrmListMuhSınıfGrup).Result(0).GrupAd3)
-    End Sub
-
-    <Fact>
-    Public Sub OperatorListesiAktifleriSecer()
-        Vt.Yap("INSERT INTO TOPERATOR (OPRKOD, OPRADISOYADI, OPRPKNO, OPRDURUM) VALUES ('ZQO1', 'Ali Veli', 'PK7', 1), ('ZQO2', 'Pasif', '', 0)")
-        Dim f = Oturum.Ac("FrmListOperator")
-        Ekran.Yaz(Uye(Of Control)(f, "txtAra"), "zq")
-        Assert.Equal({"ZQO1"}, Ekran.Degerler(f, "GridViewListOperator", "OPRKOD"))
-        Ekran.SecVeCiftTikla(f, "GridViewListOperator", "OPRKOD", "ZQO1")
-        Assert.Equal("PK7", CType(f, FrmListOperator).Result(0).OPRPKKOD)
-    End Sub
-
-    <Fact>
-    Public Sub SaticiListesiAraVeSec()
-        Vt.Yap("INSERT INTO SATPLSKART (SATPLSKOD, SATPLSUNVAN, SATPLSUNVAN2, SATPLSPRMGRUP, SATPLSCALFLAG) VALUES ('ZQS1', 'Ayşe', 'Yılmaz', 'GRP', 1), ('ZQS2', 'Mehmet', '', '', 1)")
-        Dim f = Oturum.Ac("FrmListSatici")
-        Ekran.Yaz(Uye(Of Control)(f, "txtAra"), "zq*yılmaz")
-        Assert.Equal({"ZQS1"}, Ekran.Degerler(f, "GridView1", "SATPLSKOD"))
-        Ekran.SecVeCiftTikla(f, "GridView1", "SATPLSKOD", "ZQS1")
-        Assert.Equal("GRP", CType(f, FrmListSatici).Result(0).SatGrup)
+    ' Job: a pick-list of the main window lists the rows the search box matches (only the active ones where the table has a
+    ' flag) and a double-click hands the row back in its Result.
+    <Theory>
+    <InlineData("INSERT INTO ERPMASTER..TKULDETAY (KULKOD, KULADI, KULFLAG, KULDEPARTMAN) VALUES ('ZQK1', 'Zeki Kaya', 1, 'SATIS'), ('ZQK2', 'Pasif', 0, '')",
+                "FrmListKulKart", "zq", "GridViewListKulkart", "KULKOD", "ZQK1", "Departman", "SATIS")>
+    <InlineData("INSERT INTO MUHSINIFGRUP (MUHSGKOD, MUHSGADI1, MUHSGADI2, MUHSGADI3) VALUES ('ZQG1', 'Ticari', 'Mallar', 'Üç'), ('ZQG2', 'Diğer', '', '')",
+                "FrmListMuhSinifGrup", "ZQ*mal", "GridView1", "MUHSGKOD", "ZQG1", "GrupAd3", "Üç")>
+    <InlineData("INSERT INTO TOPERATOR (OPRKOD, OPRADISOYADI, OPRPKNO, OPRDURUM) VALUES ('ZQO1', 'Ali Veli', 'PK7', 1), ('ZQO2', 'Pasif', '', 0)",
+                "FrmListOperator", "zq", "GridViewListOperator", "OPRKOD", "ZQO1", "OPRPKKOD", "PK7")>
+    <InlineData("INSERT INTO SATPLSKART (SATPLSKOD, SATPLSUNVAN, SATPLSUNVAN2, SATPLSPRMGRUP, SATPLSCALFLAG) VALUES ('ZQS1', 'Ayşe', 'Yılmaz', 'GRP', 1), ('ZQS2', 'Mehmet', '', '', 1)",
+                "FrmListSatici", "zq*yılmaz", "GridView1", "SATPLSKOD", "ZQS1", "SatGrup", "GRP")>
+    <InlineData("INSERT INTO ERPMASTER..TVERDAIRE (VERKOD, VERIL, VERDAIRE) VALUES ('ZQV1', 'ZQİZMİR', 'Konak'), ('ZQV2', 'ZQİZMİR', 'Bornova')",
+                "FrmListVerdaire", "ZQİZMİR*bornova", "VergiDaireGridView1", "VERKOD", "ZQV2", "VergiDairesi", "Bornova")>
+    Public Sub ListeAraVeSec(satirlar As String, ekranAdi As String, ara As String, gorunum As String, alan As String, kod As String, sonucAlani As String, beklenen As String)
+        Vt.Yap(satirlar)
+        Dim f As Object = Oturum.Ac(ekranAdi)
+        Ekran.Yaz(Uye(Of Control)(f, "txtAra"), ara)
+        Assert.Equal({kod}, Ekran.Degerler(f, gorunum, alan))
+        Ekran.SecVeCiftTikla(f, gorunum, alan, kod)
+        Assert.Equal(beklenen, CStr(CallByName(f.Result(0), sonucAlani, CallType.Get)))
     End Sub
 
     <Fact>
@@ -151,16 +133,6 @@ Public Class ListelerTests
         Ekran.SecVeCiftTikla(d.Form, "GridViewSurucuList", "EFATSURKOD", "ZQD1")
         Assert.Equal(DialogResult.OK, d.Sonuc)
         Assert.Equal("ZQ34ABC", d.Form.Result(0).SurucuAracPlaka)
-    End Sub
-
-    <Fact>
-    Public Sub VergiDairesiListesiAraVeSec()
-        Vt.Yap("INSERT INTO ERPMASTER..TVERDAIRE (VERKOD, VERIL, VERDAIRE) VALUES ('ZQV1', 'ZQİZMİR', 'Konak'), ('ZQV2', 'ZQİZMİR', 'Bornova')")
-        Dim f = Oturum.Ac("FrmListVerdaire")
-        Ekran.Yaz(Uye(Of Control)(f, "txtAra"), "ZQİZMİR*bornova")
-        Assert.Equal({"ZQV2"}, Ekran.Degerler(f, "VergiDaireGridView1", "VERKOD"))
-        Ekran.SecVeCiftTikla(f, "VergiDaireGridView1", "VERKOD", "ZQV2")
-        Assert.Equal("Bornova", CType(f, FrmListVerdaire).Result(0).VergiDairesi)
     End Sub
 
     <Fact>
