@@ -97,9 +97,9 @@ Public Class FrmImports
     End Sub
 
     ''' <summary>
-    ''' Copies the rows into the caller's grid: into its blank rows first (every imported field
-    ''' empty), then into new rows at the end. Values go straight into the grid's table, so the
-    ''' caller's cell handlers do not run for each row.
+    ''' Copies the rows into the caller's grid as the caller's own paste does: each value is set on the focused row,
+    ''' so the caller's cell handlers run for it (and fill what follows from it, such as a code's name). The grid's
+    ''' blank rows (every imported field empty) are filled first, then new rows are added at the end.
     ''' </summary>
     Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
         Try
@@ -107,34 +107,21 @@ Public Class FrmImports
                 Msg.Mesaj("Aktarılacak Satır Yok ...", True)
                 Exit Sub
             End If
-            Dim kaynak As Object = Grid.GridControl.DataSource
-            Dim hedef As DataTable = If(TypeOf kaynak Is DataView, DirectCast(kaynak, DataView).Table, TryCast(kaynak, DataTable))
-            If hedef Is Nothing Then
-                For Each dr As DataRow In Aktarilacak.Rows
+            Dim sira As Integer = 0
+            For Each dr As DataRow In Aktarilacak.Rows
+                Do While sira < Grid.DataRowCount AndAlso Aktarilacak.Columns.Cast(Of DataColumn).Any(Function(dc) If(Grid.GetRowCellValue(sira, dc.ColumnName), "").ToString.Trim <> "")
+                    sira += 1
+                Loop
+                If sira < Grid.DataRowCount Then
+                    Grid.FocusedRowHandle = sira
+                Else
                     Grid.AddNewRow()
-                    For Each dc As DataColumn In Aktarilacak.Columns
-                        Grid.SetFocusedRowCellValue(dc.ColumnName, dr(dc))
-                    Next
-                    Grid.UpdateCurrentRow()
+                End If
+                For Each dc As DataColumn In Aktarilacak.Columns
+                    Grid.SetFocusedRowCellValue(dc.ColumnName, dr(dc))
                 Next
-            Else
-                Dim sira As Integer = 0
-                For Each dr As DataRow In Aktarilacak.Rows
-                    Dim satir As DataRow = Nothing
-                    Do While sira < hedef.Rows.Count
-                        Dim aday As DataRow = hedef.Rows(sira)
-                        sira += 1
-                        If aday.RowState <> DataRowState.Deleted AndAlso Aktarilacak.Columns.Cast(Of DataColumn).All(Function(dc) aday(dc.ColumnName).ToString.Trim = "") Then satir = aday : Exit Do
-                    Loop
-                    If satir Is Nothing Then satir = hedef.NewRow : hedef.Rows.Add(satir) : sira = hedef.Rows.Count
-                    For Each dc As DataColumn In Aktarilacak.Columns
-                        Dim deger As String = dr(dc).ToString
-                        Dim tip As Type = hedef.Columns(dc.ColumnName).DataType
-                        satir(dc.ColumnName) = If(deger = "", DBNull.Value, If(tip Is GetType(String), deger, System.Convert.ChangeType(deger, tip)))
-                    Next
-                Next
-                Grid.RefreshData()
-            End If
+                Grid.UpdateCurrentRow()
+            Next
             DialogResult = DialogResult.OK
         Catch ex As Exception
             Msg.Hata(ex)

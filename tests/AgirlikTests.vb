@@ -39,6 +39,29 @@ Public Class AgirlikTests
         Assert.Equal(CDec(birim) * 3, Ekran.Al(Function() CDec(Uye(Of Control)(f, "agirlik").Text)))
     End Sub
 
+    ' Job: the material and the shape are picked from their drop-downs with the mouse, and the keyboard goes on working
+    ' after it (the quantity is typed).
+    <Fact>
+    Public Sub MalzemeVeSekilFareIleSecilir()
+        Dim f = Oturum.Ac("FrmAgirlikHesaplama")
+        Dim materyal = Uye(Of DevExpress.XtraEditors.LookUpEdit)(f, "txtmateryal")
+        Ekran.Yap(Sub() materyal.ShowPopup())
+        Dim lv = CType(Ekran.Bul(materyal, "list"), ListView)
+        Dim satir = Ekran.Al(Function() lv.Items.Cast(Of ListViewItem).First(Function(x) x.Text = "Bakır").Bounds)
+        Ekran.FareIleTikla(lv, New Point(satir.X + 10, satir.Y + satir.Height \ 2))
+        Assert.Equal(8.9D, Ekran.Al(Function() CDec(Uye(Of Control)(f, "txtOzkutle").Text)))
+        Dim sekil = Uye(Of DevExpress.XtraEditors.ComboBoxEdit)(f, "txtSekil")
+        Ekran.Yap(Sub() sekil.ShowPopup())
+        Dim lb = CType(Ekran.Bul(sekil, "list"), ListBox)
+        satir = Ekran.Al(Function() lb.GetItemRectangle(lb.Items.IndexOf("Altı Köşe")))
+        Ekran.FareIleTikla(lb, New Point(satir.X + 10, satir.Y + satir.Height \ 2))
+        Assert.Equal("Altı Köşe", Ekran.Al(Function() sekil.Text))
+        Dim miktar = Uye(Of Control)(f, "txtmiktar")
+        Ekran.FareIleTikla(miktar, New Point(5, 5))
+        Ekran.KlavyeIleYaz("7")
+        Assert.Contains("7", Ekran.Al(Function() miktar.Text))
+    End Sub
+
     <Fact>
     Public Sub CtrlDeleteIleSilinenMateryalKaydedilinceKalkar()
         Vt.Yap("INSERT INTO ERPMASTER..alloys(alloy,density,sira) VALUES('ZQ Silinecek',3,99)")
@@ -63,7 +86,7 @@ Public Class AgirlikTests
         Dim view = Uye(Of GridView)(m, "GridView1")
         Dim bos = Ekran.Al(Function() Enumerable.Range(0, view.DataRowCount).First(Function(r) view.GetRowCellValue(r, "alloy").ToString = ""))
         Ekran.HucreYazSatirdanCik(view, bos, "alloy", "ZQ Titanyum")
-        Ekran.HucreYazSatirdanCik(view, bos, "density", "4.5")
+        Ekran.HucreYazSatirdanCik(view, bos, "density", "4,5")
         Ekran.Tikla(Uye(Of Object)(m, "SimpleButton1"))
         Assert.Equal("Kayıt yapılacaktır. Onaylıyor musunuz?", Ekran.Cevapla("Yes"))
         Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))

@@ -322,6 +322,31 @@ Public Module Ekran
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Clicks with the real mouse (xdotool, on the tests' X display) at a point of a control: the X server hands the click
+    ''' to the window under it and Mono's message loop runs it through, as in the program.
+    ''' </summary>
+    Public Sub FareIleTikla(kontrol As Control, nokta As Point)
+        Dim p = Al(Function() kontrol.PointToScreen(nokta))
+        Xdotool("mousemove --sync " & p.X & " " & p.Y & " click 1")
+    End Sub
+
+    ''' <summary>Types with the real keyboard (xdotool) into the window that has the focus.</summary>
+    Public Sub KlavyeIleYaz(metin As String)
+        Xdotool("type --delay 30 " & metin)
+    End Sub
+
+    Private Sub Xdotool(args As String)
+        Using p = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+        ' the X events reach the UI thread's message loop: let it handle them (an error there is thrown here)
+        For i = 1 To 5
+            Thread.Sleep(60)
+            Bekle()
+        Next
+    End Sub
+
     ''' <summary>Double-clicks a control.</summary>
     Public Sub CiftTikla(kontrol As Control)
         Yap(Sub() Korumali(kontrol, "OnDoubleClick", EventArgs.Empty))

@@ -69,8 +69,12 @@ Public Class TopluKodTests
         Ekran.DosyaSec(dosya, imp)
         Ekran.Tikla(Uye(Of Object)(imp, "SimpleButton2"))
         IO.File.Delete(dosya)
+        ' the screen's own cell handler names each imported old code, as on a paste
+        Dim view = Uye(Of GridView)(f, "GridViewTopluKodDegisimi")
+        Assert.Equal({"ZQ Somun", "ZQ Pul"}, Ekran.Al(Function() {view.GetRowCellValue(0, "ESKIAD").ToString, view.GetRowCellValue(1, "ESKIAD").ToString}))
         Assert.Equal("Kayıt başarıyla kaydedildi.", Kaydet(f))
         Assert.Equal(2, Vt.Say("STKKART", "STKKOD IN ('ZQSTK8','ZQSTK9')"))
+        Assert.Equal("ZQ Somun", Vt.Deger("SELECT ESKIAD FROM ERPMASTER..TKODLOG WHERE ESKIKOD='ZQSTK2'"))
         Assert.Equal(1, Vt.Say("STKKART", "STKKOD='ZQSTK1'"))
     End Sub
 

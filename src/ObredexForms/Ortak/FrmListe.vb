@@ -102,7 +102,7 @@ Namespace ObredexForms
                     If GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 Then GridView1.FocusedRowHandle = 0 : e.Handled = True
                 ElseIf e.KeyCode = Keys.Prior Then
                     If GridView1.FocusedRowHandle = 0 Then txtAra.Focus()
-                ElseIf Char.IsLetterOrDigit(ChrW(e.KeyValue)) Then
+                Else
                     txtAra.Focus()
                 End If
             Catch ex As Exception

@@ -805,6 +805,15 @@ Namespace DevExpress.XtraBars.Docking2010
             If _init > 0 OrElse MdiParent Is Nothing OrElse View Is Nothing Then Return
             Dim target As Control = MdiParent
             If MdiParent.IsMdiContainer Then target = If(MdiParent.Controls.OfType(Of MdiClient)().FirstOrDefault(), CType(MdiParent, Control))
+            ' the documents' area lies behind the form's own controls, as on .NET: Mono stacks its window above some of them,
+            ' so once the form shows they are raised again in their order, the last first
+            If TypeOf target Is MdiClient Then
+                AddHandler MdiParent.Shown, Sub()
+                                                For Each c In MdiParent.Controls.Cast(Of Control).Where(Function(x) x IsNot target).Reverse().ToList()
+                                                    c.BringToFront()
+                                                Next
+                                            End Sub
+            End If
             If View.Appearance.Options.UseBackColor Then target.BackColor = View.Appearance.BackColor
             If View.BackgroundImage IsNot Nothing Then
                 target.BackgroundImage = View.BackgroundImage

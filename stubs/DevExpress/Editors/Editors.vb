@@ -1,4 +1,4 @@
-' Stands for DevExpress (XtraEditors): the data editors (BaseEdit, TextEdit, ButtonEdit, MemoEdit, CalcEdit, SpinEdit, DateEdit, ComboBoxEdit, LookUpEdit ...).
+﻿' Stands for DevExpress (XtraEditors): the data editors (BaseEdit, TextEdit, ButtonEdit, MemoEdit, CalcEdit, SpinEdit, DateEdit, ComboBoxEdit, LookUpEdit ...).
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
@@ -847,6 +847,10 @@ Namespace DevExpress.XtraEditors
                 Dim d = _drop
                 _drop = Nothing
                 d.Close()
+                ' Mono (not .NET) keeps a closed drop-down as its keyboard capture (Application.KeyboardCapture): every later key
+                ' and click would go to the disposed drop-down and end the program.
+                Dim kc = GetType(Application).GetProperty("KeyboardCapture", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+                If kc IsNot Nothing AndAlso kc.GetValue(Nothing) Is d Then kc.SetValue(Nothing, Nothing)
                 d.Dispose()
                 If Box.CanFocus Then Box.Focus()
             End If
@@ -1178,7 +1182,8 @@ Namespace DevExpress.XtraEditors
             If sel >= 0 AndAlso sel < lv.Items.Count Then lv.Items(sel).Selected = True : lv.Items(sel).Focused = True : lv.EnsureVisible(sel)
             AddHandler lv.MouseDown, Sub(s, me2)
                                          Dim it = lv.GetItemAt(me2.X, me2.Y)
-                                         If me2.Button = MouseButtons.Left AndAlso it IsNot Nothing Then PickFromPopup(it.Index)
+                                         ' picked after the click: the ListView still reads the item once its MouseDown handlers return
+                                         If me2.Button = MouseButtons.Left AndAlso it IsNot Nothing Then BeginInvoke(New Action(Sub() PickFromPopup(it.Index)))
                                      End Sub
             AddHandler lv.KeyDown, Sub(s, ke)
                                        If ke.KeyCode = Keys.Enter AndAlso lv.SelectedIndices.Count > 0 Then
