@@ -40,7 +40,7 @@ Public Class FrmAnaMenu
 
         Dim tanim = Grup("Tanımlar")
         Ekle(tanim, "Cari Grup Tanımları", "FrmTanimCarGrup", Function() New FrmTanimCarGrup)
-        Ekle(tanim, "Cari Fiyat Tanımları", "FrmTanimCariFiyat", Function() New FrmTanimCariFiyat)
+        Ekle(tanim, "Cari Fiyat Tanımları", "FrmTanimCariFiyat", AddressOf CariFiyatAc)
         Ekle(tanim, "Çek Senet Pozisyonları", "FrmTanimCekSenPozisyon", Function() New FrmTanimCekSenPozisyon)
         Ekle(tanim, "Masraf Merkezleri", "FrmTanimMasMer", Function() New FrmTanimMasMer)
         Ekle(tanim, "Teslimat Tanımları", "FrmTanimTeslimat", Function() New FrmTanimTeslimat)
@@ -67,7 +67,7 @@ Public Class FrmAnaMenu
 
         Dim liste = Grup("Listeler")
         Ekle(liste, "Araç Plakaları", "FrmListAracPlaka", Function() New FrmListAracPlaka(False))
-        Ekle(liste, "Bölge Adresleri", "FrmListBolgeAdres", Function() New FrmListBolgeAdres)
+        Ekle(liste, "Bölge Adresleri", "FrmListBolgeAdres", AddressOf BolgeAc)
         Ekle(liste, "Cari Fiyatları", "FrmListCarFiyat", Function() New FrmListCarFiyat)
         Ekle(liste, "Cari Grupları", "FrmListCarGrup", Function() New FrmListCarGrup)
         Ekle(liste, "Çek Senet Pozisyonları", "FrmListCekSen", Function() New FrmListCekSen)
@@ -110,9 +110,40 @@ Public Class FrmAnaMenu
         Return frm
     End Function
 
+    ''' <summary>
+    ''' A saved price list picked from the list opens with its rows and its code, name and description in the header,
+    ''' so a save keeps them; with no pick a blank new list opens.
+    ''' </summary>
+    Private Function CariFiyatAc() As Form
+        Using lst As New FrmListCarFiyat
+            If lst.ShowDialog() = DialogResult.OK Then
+                Dim frm As New FrmTanimCariFiyat(lst.Result(0).FiyKod)
+                frm.txtGrupKodu.Text = lst.Result(0).FiyKod
+                frm.txtGrupAdi.Text = lst.Result(0).FiyAd
+                frm.txtGrupAciklamasi.Text = lst.Result(0).FiyAciklama
+                Return frm
+            End If
+        End Using
+        Dim yeni As New FrmTanimCariFiyat
+        AddHandler yeni.Load, Sub() yeni.Yeni()
+        Return yeni
+    End Function
+
+    ''' <summary>The region lists: picking a country opens its provinces, picking a province its districts.</summary>
+    Private Function BolgeAc() As Form
+        Using ulke As New FrmListBolgeAdres
+            If ulke.ShowDialog() <> DialogResult.OK Then Return Nothing
+            Using il As New FrmListBolgeAdres(ulke.Result(0).BolgeUlke, FrmListBolgeAdres.Bolge.Il)
+                If il.ShowDialog() <> DialogResult.OK Then Return Nothing
+                Return New FrmListBolgeAdres(il.Result(0).BolgeIl, FrmListBolgeAdres.Bolge.Ilce)
+            End Using
+        End Using
+    End Function
+
     Public Function EkranAc(ad As String) As Form
         Try
             Dim frm As Form = Ekranlar(ad)()
+            If frm Is Nothing Then Return Nothing
             frm.Show()
             Return frm
         Catch ex As Exception

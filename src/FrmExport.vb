@@ -220,7 +220,7 @@ Public Class FrmExport
                 If Format = Obredex.Editors.Exports.ExcelFormat.xls Then
                     ' The preview path joins directly onto temp, which relies on GetTempPath
                     ' ending with a separator.
-                    grid.ExportToXls(temp & TempFileName)
+                    grid.ExportToXls(temp & TempFileName, xls)
                 Else
                     grid.ExportToXlsx(temp & TempFileName, xlsx)
                 End If

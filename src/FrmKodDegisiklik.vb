@@ -238,6 +238,7 @@ Public Class FrmKodDegisiklik
                         fLst.txtAra.Text = txtEskiKod.Text.Trim
                         If fLst.ShowDialog = DialogResult.OK Then
                             txtEskiKod.Text = fLst.Result(0).CarKod
+                            txtAdi.Text = fLst.Result(0).Unvan1
                         End If
                     End If
 
@@ -271,6 +272,7 @@ Public Class FrmKodDegisiklik
                         fLst.txtAra.Text = txtEskiKod.Text.Trim
                         If fLst.ShowDialog = DialogResult.OK Then
                             txtEskiKod.Text = fLst.Result(0).StkKod
+                            txtAdi.Text = fLst.Result(0).StkCinsi1
                         End If
                     End If
                 ElseIf Modul = Moduller.Hizmet Then
@@ -303,6 +305,7 @@ Public Class FrmKodDegisiklik
                         fLst.txtara.Text = txtEskiKod.Text.Trim
                         If fLst.ShowDialog = DialogResult.OK Then
                             txtEskiKod.Text = fLst.Result(0).HizKod
+                            txtAdi.Text = fLst.Result(0).HizAdi
                         End If
                     End If
                 ElseIf Modul = Moduller.Banka Then
@@ -335,6 +338,7 @@ Public Class FrmKodDegisiklik
                         fLst.txtAra.Text = txtEskiKod.Text.Trim
                         If fLst.ShowDialog = DialogResult.OK Then
                             txtEskiKod.Text = fLst.Result(0).BanKod
+                            txtAdi.Text = fLst.Result(0).BanAdi
                         End If
                     End If
                 ElseIf Modul = Moduller.Kasa Then
@@ -367,6 +371,7 @@ Public Class FrmKodDegisiklik
                         fLst.txtarama.Text = txtEskiKod.Text.Trim
                         If fLst.ShowDialog = DialogResult.OK Then
                             txtEskiKod.Text = fLst.Result(0).KasKod
+                            txtAdi.Text = fLst.Result(0).KasAdi
                         End If
                     End If
                 End If

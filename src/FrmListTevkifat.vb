@@ -171,7 +171,7 @@ VALUES(@TEVNO,@TEVACIKLAMA,@TEVCARPAN,@TEVBOLEN,@TEVKOD,@TEVDETAYACK)"
                     Dim drw As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
                     ' Fills Result for the caller. Setting DialogResult closes the modal form, so
                     ' only one row is returned.
-                    Result.Add(New IResult With {.No = drw("TEVNO").ToString, .Aciklama = drw("TEVACIKLAMA").ToString, .TevKod = drw("TEVKOD").ToString, .Bolen = convert.DecimalToSting(drw("TEVBOLEN").ToString), .Carpan = convert.DecimalToSting(drw("TEVCARPAN").ToString), .DetayAciklama = drw("TEVDETAYACK").ToString})
+                    Result.Add(New IResult With {.No = drw("TEVNO").ToString, .Aciklama = drw("TEVACIKLAMA").ToString, .TevKod = drw("TEVKOD").ToString, .Bolen = convert.StringToDecimal(drw("TEVBOLEN").ToString), .Carpan = convert.StringToDecimal(drw("TEVCARPAN").ToString), .DetayAciklama = drw("TEVDETAYACK").ToString})
                     Me.DialogResult = DialogResult.OK
                 End If
             End If

@@ -22,11 +22,24 @@ Public Class CariFiyatTests
         Vt.Yap("DELETE FROM ERPMASTER..DOVTUR WHERE DOVTURKOD LIKE 'ZQW2%'")
     End Sub
 
-    ''' <summary>Opens the screen from the menu, types the list's code and name.</summary>
+    ''' <summary>
+    ''' Opens the screen from the menu, which first lists the saved price lists: a saved list's code is picked there;
+    ''' otherwise the list is closed with no pick and the blank new list's code and name are typed.
+    ''' </summary>
     Private Shared Function Ac(kod As String, ByRef gv As GridView) As Form
-        Dim f = Oturum.Ac("FrmTanimCariFiyat")
-        Ekran.Yaz(Uye(Of Control)(f, "txtGrupKodu"), kod)
-        Ekran.Yaz(Uye(Of Control)(f, "txtGrupAdi"), "ZQ Bayi")
+        Dim acilan = Oturum.AcBaslat("FrmTanimCariFiyat")
+        Dim l = Ekran.FormBekle(Of FrmListCarFiyat)()
+        If Vt.Say("CARFIYAT", "CARFIYKOD=@p0", {kod}) > 0 Then
+            Ekran.Yaz(Uye(Of Control)(l, "txtAra"), kod)
+            Ekran.Tus(Uye(Of Control)(l, "GridControl1"), Keys.Enter)
+        Else
+            Ekran.Kapat(l)
+        End If
+        Dim f = acilan()
+        If Vt.Say("CARFIYAT", "CARFIYKOD=@p0", {kod}) = 0 Then
+            Ekran.Yaz(Uye(Of Control)(f, "txtGrupKodu"), kod)
+            Ekran.Yaz(Uye(Of Control)(f, "txtGrupAdi"), "ZQ Bayi")
+        End If
         gv = Uye(Of GridView)(f, "GridViewCarFiyat")
         Return f
     End Function
@@ -56,10 +69,19 @@ Public Class CariFiyatTests
         Assert.Equal("ZQW2S1", dt.Rows(0)(3))
         Assert.Equal({12D, 5D}, {CDec(dt.Rows(0)(4)), CDec(dt.Rows(0)(5))})
 
-        Dim g = Oturum.Ac("FrmTanimCariFiyat")
-        Dim gv2 = Uye(Of GridView)(g, "GridViewCarFiyat")
+        ' opened again, the saved list picked from the price lists comes with its header and only its own rows, and a save
+        ' keeps them
+        Vt.Yap("INSERT INTO CARFIYAT (CARFIYKOD, CARFIYADI, CARFIYITEMNO, CARFIYSTKTIP, CARFIYSTKKOD) VALUES ('ZQF0', 'ZQ Başka', 1, 1, 'ZQW2S1')")
+        Dim gv2 As GridView = Nothing
+        Dim g = Ac("ZQF1", gv2)
+        Assert.Equal({"ZQF1", "ZQ Bayi"}, {AlanMetni(g, "txtGrupKodu"), AlanMetni(g, "txtGrupAdi")})
+        Assert.Equal(1, Ekran.Al(Function() Enumerable.Range(0, gv2.DataRowCount).Count(Function(x) gv2.GetRowCellValue(x, "CARFIYSTKKOD").ToString <> "")))
         Dim j = SatirBul(gv2, "CARFIYSTKKOD", "ZQW2S1")
         Assert.Equal("ZQ Vida", Ekran.Al(Function() gv2.GetRowCellValue(j, "CARFIYSTKCINS").ToString))
+        Kaydet(g)
+        Ekran.Cevapla("Yes")
+        Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
+        Assert.Equal("ZQ Bayi|1", String.Join(";", Vt.Tablo("SELECT CARFIYADI, COUNT(*) FROM CARFIYAT WHERE CARFIYKOD='ZQF1' GROUP BY CARFIYADI").Rows.Cast(Of DataRow).Select(Function(x) x(0).ToString & "|" & x(1).ToString)))
 
         ' the list of customer prices finds the row and hands it back
         Dim l = Oturum.Ac("FrmListCarFiyat")

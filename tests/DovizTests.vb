@@ -43,7 +43,7 @@ Public Class DovizTests
     Public Sub KurGirisiKaydedilirVeYenidenAcilincaGorunur()
         Dim f = KurEkrani()
         Dim view = Uye(Of GridView)(f, "GridViewDovKur")
-        Ekran.HucreYazSatirdanCik(view, Satir(view, "DOVTANESLKOD", "ZQA"), "MBNKALS", "12.5")
+        Ekran.HucreYazSatirdanCik(view, Satir(view, "DOVTANESLKOD", "ZQA"), "MBNKALS", "12,5")
         Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
         Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
         Assert.Equal(12.5D, CDec(Kur("MBNKALS")))

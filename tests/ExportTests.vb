@@ -115,12 +115,14 @@ Public Class ExportTests
         Assert.Contains("ZQB", IO.File.ReadAllText(IO.Path.Combine(Klasor, "zq secilen.csv")))
     End Sub
 
-    ' Job: the Excel mode "Metin" writes the cells' displayed text, "Veri" their values. The rates list shows its rates as
-    ' text (the same either way), so the withholding list's multiplier (shown "n3") is the column that tells them apart.
+    ' Job: the Excel mode "Metin" writes the cells' displayed text, "Veri" their values, to the folder and for the preview
+    ' (in the temp folder). The rates list shows its rates as text (the same either way), so the withholding list's
+    ' multiplier (shown "n3") is the column that tells them apart.
     <Theory>
-    <InlineData(0)>
-    <InlineData(1)>
-    Public Sub ExcelModunaGoreDegerVeyaMetinYazar(mod_ As Integer)
+    <InlineData(0, 0)>
+    <InlineData(1, 0)>
+    <InlineData(1, 1)>
+    Public Sub ExcelModunaGoreDegerVeyaMetinYazar(mod_ As Integer, hedef As Integer)
         Vt.Yap("INSERT INTO ERPMASTER..TEVKIFAT (TEVNO, TEVACIKLAMA, TEVKOD, TEVDETAYACK, TEVCARPAN, TEVBOLEN) VALUES (993, 'ZQ Metin', '6Z3', 'ZQ detay', 4, 10)")
         Dim liste = Oturum.Ac("FrmListTevkifat")
         Ekran.Yaz(Uye(Of Control)(liste, "txtAra"), "ZQ Metin")
@@ -129,12 +131,15 @@ Public Class ExportTests
         Assert.NotEqual("4", gosterilen)
         Ekran.Tikla(Uye(Of Object)(liste, "BarButtonItem2"))
         Dim f = Ekran.FormBekle(Of AllaRex.FrmExport)()
-        Ekran.Yaz(Uye(Of Control)(f, "txtYol"), Klasor & "/")
+        Ekran.Yaz(Uye(Of Control)(f, "txtYol"), If(hedef = 0, Klasor & "/", ""))
         Ekran.Yaz(Uye(Of Control)(f, "txtDosyaAdi"), "zq tevkifat")
-        Ekran.Yap(Sub() Uye(Of DevExpress.XtraEditors.ComboBoxEdit)(f, "cmbExportMode").SelectedIndex = mod_)
+        Ekran.Yap(Sub()
+                      Uye(Of DevExpress.XtraEditors.ComboBoxEdit)(f, "cmbExportMode").SelectedIndex = mod_
+                      Uye(Of DevExpress.XtraEditors.RadioGroup)(f, "RadioGroup1").SelectedIndex = hedef
+                  End Sub)
         Ekran.Tikla(Uye(Of Object)(f, "SimpleButton1"))
-        Ekran.Cevapla("No")
-        Using fs = IO.File.OpenRead(IO.Path.Combine(Klasor, "zq tevkifat.xls"))
+        If hedef = 0 Then Ekran.Cevapla("No")
+        Using fs = IO.File.OpenRead(IO.Path.Combine(If(hedef = 0, Klasor, IO.Path.GetTempPath()), "zq tevkifat.xls"))
             Dim sh = NPOI.SS.UserModel.WorkbookFactory.Create(fs).GetSheetAt(0)
             Dim hucre = sh.GetRow(1).GetCell(sh.GetRow(0).Cells.First(Function(c) c.StringCellValue = "Çarpan").ColumnIndex)
             If mod_ = 0 Then

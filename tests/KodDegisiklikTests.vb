@@ -88,9 +88,22 @@ Public Class KodDegisiklikTests
         Ekran.Yap(Sub() eski.PerformClick(eski.Properties.Buttons(0)))
         Dim lst = Ekran.ModalBekle()
         Assert.Equal(liste, lst.GetType().Name)
+        ' any key on the list's grid other than its own (Backspace, Ctrl+A) sends the typing to the search box
+        For Each basilan In {Keys.Back, Keys.Control Or Keys.A}
+            Ekran.Tus(Alan(lst, "GridControl1"), basilan)
+            Assert.True(Ekran.Al(Function() Alan(lst, "txtara").ContainsFocus))
+        Next
+        Assert.Null(Ekran.MesajBekle(0))
         Ekran.Yaz(Alan(lst, "txtara"), "montaj")
         Ekran.Tus(Alan(lst, "GridControl1"), Keys.Enter)
         Assert.Equal({"ZQH3", "Montaj"}, {Ekran.Al(Function() eski.Text), Ekran.Al(Function() Alan(f, "txtAdi").Text)})
+        ' leaving an old code that several cards match opens the same list: its pick sets the code and the name
+        Ekran.Yaz(eski, "ZQH")
+        Ekran.Ayril(eski)
+        lst = Ekran.ModalBekle()
+        Ekran.Yaz(Alan(lst, "txtara"), "nakliye")
+        Ekran.Tus(Alan(lst, "GridControl1"), Keys.Enter)
+        Assert.Equal({"ZQH1", "Nakliye Hizmeti"}, {Ekran.Al(Function() eski.Text), Ekran.Al(Function() Alan(f, "txtAdi").Text)})
     End Sub
 
     ' The rename refuses with its message and changes nothing: only the new code, only the old code, an old code that

@@ -45,17 +45,21 @@ Public Class ListelerTests
         Assert.Equal("ZQS1", d.Form.Result(0).AracSurucuKodu)
     End Sub
 
+    ' Job: the main window's region entry lists the countries; picking one lists its provinces, picking a province its
+    ' districts.
     <Fact>
     Public Sub BolgeListesiUlkeIlIlceSecer()
-        Vt.Yap("INSERT INTO ERPMASTER..BOLGE (BOLGEULKE, BOLGEIL, BOLGEADI) VALUES ('ZQÜLKE', 'ZQİL', 'ZQİLÇE')")
-        Dim f = Oturum.Ac("FrmListBolgeAdres")
-        Ekran.SecVeCiftTikla(f, "GridView1", "BOLGEULKE", "ZQÜLKE")
-        Assert.Equal("ZQÜLKE", CType(f, FrmListBolgeAdres).Result(0).BolgeUlke)
-        Dim il = Oturum.DiyalogAc(Function() New FrmListBolgeAdres("ZQÜLKE", FrmListBolgeAdres.Bolge.Il))
-        Assert.Equal({"ZQİL"}, Ekran.Degerler(il.Form, "GridView1", "BOLGEIL"))
-        Dim ilce = Oturum.DiyalogAc(Function() New FrmListBolgeAdres("ZQİL", FrmListBolgeAdres.Bolge.Ilce))
-        Ekran.SecVeCiftTikla(ilce.Form, "GridView1", "BOLGEADI", "ZQİLÇE")
-        Assert.Equal("ZQİLÇE", ilce.Form.Result(0).BolgeIlce)
+        Vt.Yap("INSERT INTO ERPMASTER..BOLGE (BOLGEULKE, BOLGEIL, BOLGEADI) VALUES ('ZQÜLKE', 'ZQİL', 'ZQİLÇE'), ('ZQDİĞER', 'ZQİL2', 'ZQİLÇE2')")
+        Dim acilan = Oturum.AcBaslat("FrmListBolgeAdres")
+        Dim ulke = Ekran.FormBekle(Of FrmListBolgeAdres)()
+        Ekran.SecVeCiftTikla(ulke, "GridView1", "BOLGEULKE", "ZQÜLKE")
+        Dim il = Ekran.FormBekle(Of FrmListBolgeAdres)()
+        Assert.Equal({"ZQİL"}, Ekran.Degerler(il, "GridView1", "BOLGEIL").Where(Function(x) x.StartsWith("ZQ")).ToArray())
+        Ekran.SecVeCiftTikla(il, "GridView1", "BOLGEIL", "ZQİL")
+        Dim ilce = CType(acilan(), FrmListBolgeAdres)
+        Assert.Equal({"ZQİLÇE"}, Ekran.Degerler(ilce, "GridView1", "BOLGEADI").ToArray())
+        Ekran.SecVeCiftTikla(ilce, "GridView1", "BOLGEADI", "ZQİLÇE")
+        Assert.Equal("ZQİLÇE", ilce.Result(0).BolgeIlce)
     End Sub
 
     <Fact>
@@ -65,7 +69,7 @@ Public Class ListelerTests
         Assert.Contains("ZQ302", Ekran.Degerler(f, "GridViewIstisna", "ISTKOD"))
         Dim d = Oturum.DiyalogAc(Function() New FrmListIstisna(True))
         Dim ara = Uye(Of Control)(d.Form, "txtAra")
-        Ekran.Yaz(ara, "zq3*mal")
+        Ekran.Yaz(ara, "zq3*ihracat")
         Ekran.Tus(ara, Keys.Enter)
         Assert.Equal({"ZQ301"}, Ekran.Degerler(d.Form, "GridViewIstisna", "ISTKOD"))
         Ekran.SecVeCiftTikla(d.Form, "GridViewIstisna", "ISTKOD", "ZQ301")
@@ -89,14 +93,14 @@ Public Class ListelerTests
     End Sub
 
     ' Job: a pick-list of the main window lists the rows the search box matches (only the active ones where the table has a
-    ' flag) and a double-click hands the row back in its Result.
+    ' flag; typed in lower case, "i" finds "İ" as a Turkish user means it) and a double-click hands the row back in its Result.
     <Theory>
     <InlineData("INSERT INTO ERPMASTER..TKULDETAY (KULKOD, KULADI, KULFLAG, KULDEPARTMAN) VALUES ('ZQK1', 'Zeki Kaya', 1, 'SATIS'), ('ZQK2', 'Pasif', 0, '')",
-                "FrmListKulKart", "zq", "GridViewListKulkart", "KULKOD", "ZQK1", "Departman", "SATIS")>
+                "FrmListKulKart", "zq*zeki", "GridViewListKulkart", "KULKOD", "ZQK1", "Departman", "SATIS")>
     <InlineData("INSERT INTO MUHSINIFGRUP (MUHSGKOD, MUHSGADI1, MUHSGADI2, MUHSGADI3) VALUES ('ZQG1', 'Ticari', 'Mallar', 'Üç'), ('ZQG2', 'Diğer', '', '')",
                 "FrmListMuhSinifGrup", "ZQ*mal", "GridView1", "MUHSGKOD", "ZQG1", "GrupAd3", "Üç")>
     <InlineData("INSERT INTO TOPERATOR (OPRKOD, OPRADISOYADI, OPRPKNO, OPRDURUM) VALUES ('ZQO1', 'Ali Veli', 'PK7', 1), ('ZQO2', 'Pasif', '', 0)",
-                "FrmListOperator", "zq", "GridViewListOperator", "OPRKOD", "ZQO1", "OPRPKKOD", "PK7")>
+                "FrmListOperator", "zq*veli", "GridViewListOperator", "OPRKOD", "ZQO1", "OPRPKKOD", "PK7")>
     <InlineData("INSERT INTO SATPLSKART (SATPLSKOD, SATPLSUNVAN, SATPLSUNVAN2, SATPLSPRMGRUP, SATPLSCALFLAG) VALUES ('ZQS1', 'Ayşe', 'Yılmaz', 'GRP', 1), ('ZQS2', 'Mehmet', '', '', 1)",
                 "FrmListSatici", "zq*yılmaz", "GridView1", "SATPLSKOD", "ZQS1", "SatGrup", "GRP")>
     <InlineData("INSERT INTO ERPMASTER..TVERDAIRE (VERKOD, VERIL, VERDAIRE) VALUES ('ZQV1', 'ZQİZMİR', 'Konak'), ('ZQV2', 'ZQİZMİR', 'Bornova')",

@@ -30,6 +30,21 @@ Public Module Oturum
         Return f
     End Function
 
+    ''' <summary>
+    ''' Starts a menu entry that asks first with a dialog (a pick-list), without waiting: the test answers the dialog,
+    ''' then the returned function gives the screen the entry opened (Nothing when it opened none).
+    ''' </summary>
+    Public Function AcBaslat(ad As String) As Func(Of Form)
+        Hazirla()
+        Dim f As Form = Nothing
+        Ekran.Baslat(Sub() f = _menu.EkranAc(ad))
+        Ekran.Bekle()
+        Return Function()
+                   Ekran.Bekle()
+                   Return f
+               End Function
+    End Function
+
     ''' <summary>Opens a dialog as its caller does (ShowDialog) without blocking; the result lands in Sonuc.</summary>
     Public Function DiyalogAc(Of T As Form)(olustur As Func(Of T)) As Diyalog(Of T)
         Hazirla()

@@ -12,7 +12,7 @@ Public Class TanimCarGrupTests
 
     Public Sub New()
         Vt.Yap("DELETE FROM CARGRUP")
-        Vt.Yap("INSERT INTO CARGRUP (CARGRPKOD, CARGRPADI, CARGRPUSTKOD) VALUES ('ZQA', 'Ana Grup', ''), ('ZQB', 'Alt Grup', 'ZQA')")
+        Vt.Yap("INSERT INTO CARGRUP (CARGRPKOD, CARGRPADI, CARGRPUSTKOD, CARGRPMUHKOD) VALUES ('ZQA', 'Ana Grup', '', '120.01'), ('ZQB', 'Alt Grup', 'ZQA', '')")
         F = Oturum.Ac("FrmTanimCarGrup")
         V = Uye(Of GridView)(F, "GridViewCarGrup")
     End Sub
@@ -44,7 +44,8 @@ Public Class TanimCarGrupTests
                            Select(Function(r) r(0).ToString & "|" & r(1).ToString & "|" & r(2).ToString))
     End Function
 
-    ' Job: the table is listed with blank rows to type in; a group typed into a blank row is saved with the others.
+    ' Job: the table is listed with blank rows to type in; a group typed into a blank row is saved with the others (which
+    ' keep their accounting codes).
     <Fact>
     Public Sub GrupEklenirVeKaydedilir()
         Assert.Equal("ZQA", Ekran.Al(Function() CStr(V.GetRowCellValue(0, "CARGRPKOD"))))
@@ -58,6 +59,7 @@ Public Class TanimCarGrupTests
         Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
         Assert.Equal("ZQA|Ana Grup|;ZQB|Alt Grup|ZQA;ZQC|Yeni Grup|ZQA", Gruplar())
         Assert.Equal("O1", Vt.Deger("SELECT CARGRPOZKOD1 FROM CARGRUP WHERE CARGRPKOD='ZQC'"))
+        Assert.Equal("120.01", Vt.Deger("SELECT CARGRPMUHKOD FROM CARGRUP WHERE CARGRPKOD='ZQA'"))
     End Sub
 
     ' Job: Ctrl+Delete removes the focused group from the grid; the save removes it from the table.

@@ -16,7 +16,7 @@ Public Class W2KapatTests
     <InlineData("FrmTanIsyeri", "txtIsyeriUnvani", "")>
     <InlineData("FrmTanimTasiyici", "txtTasUnvan", "")>
     Public Sub DegisenEkranKapanmadanSorar(ad As String, kontrol As String, alan As String)
-        Dim f = Oturum.Ac(ad)
+        Dim f = W2Ekran.Ac(ad)
         If alan = "" Then
             Ekran.Yaz(Uye(Of Control)(f, kontrol), "ZQ")
         Else
@@ -33,7 +33,7 @@ Public Class W2KapatTests
 
     <Fact>
     Public Sub CariFiyatYeniSorupTemizler()
-        Dim f = Oturum.Ac("FrmTanimCariFiyat")
+        Dim f = W2Ekran.Ac("FrmTanimCariFiyat")
         Dim gv = Uye(Of GridView)(f, "GridViewCarFiyat")
         Ekran.Yaz(Uye(Of Control)(f, "txtGrupKodu"), "ZQF9")
         HucreYaz(gv, 0, "CARFIYTUTAR", "7")

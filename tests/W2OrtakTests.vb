@@ -32,6 +32,14 @@ Friend Module W2Ekran
             Case "FrmListDovizKurlari"
                 Oturum.FeedAyari(Oturum.FeedDosyasi())
                 Return Oturum.Ac(ad)
+            ' the main window's entries that ask first: the countries' list itself; the saved price lists, closed for a blank list
+            Case "FrmListBolgeAdres"
+                Oturum.AcBaslat(ad)
+                Return Ekran.FormBekle(Of FrmListBolgeAdres)()
+            Case "FrmTanimCariFiyat"
+                Dim acilan = Oturum.AcBaslat(ad)
+                Ekran.Kapat(Ekran.FormBekle(Of FrmListCarFiyat)())
+                Return acilan()
             Case Else : Return Oturum.Ac(ad)
         End Select
     End Function

@@ -47,7 +47,8 @@ xml=${ALLAREX_TESTS_XML:-$work/results.xml}
 # the screens write their layouts under the working folder ($work)
 # Mono's dialogs keep their state (the file dialog's last folder) in $HOME/.mono: each run has a home of its own
 mkdir -p "$work/home"
-( cd "$work" && HOME="$work/home" timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$work/runner/xunit.console.exe" "$root/tests/bin/Debug/net48/AllaRex.Tests.dll" -noshadow -noappdomain -xml "$xml" "$@" )
+# the program's culture, as the README starts it (Mono reads LANG; LC_ALL would come first)
+( cd "$work" && unset LC_ALL && HOME="$work/home" LANG=tr_TR.UTF-8 timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$work/runner/xunit.console.exe" "$root/tests/bin/Debug/net48/AllaRex.Tests.dll" -noshadow -noappdomain -xml "$xml" "$@" )
 rc=$?
 [ -s "$xml" ] || fail "the test run ended without results (rc $rc)"
 total=$(grep -o 'total="[0-9]*"' "$xml" | head -1 | tr -dc 0-9)
