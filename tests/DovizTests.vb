@@ -133,6 +133,24 @@ Public Class DovizTests
         Assert.Null(Ekran.MesajBekle(0))
         Assert.True(Ekran.Al(Function() f.IsDisposed))
     End Sub
+    ' Job: the date is picked from the calendar with the mouse, in its last column too.
+    <Fact>
+    Public Sub TarihTakvimdenFareIleSecilir()
+        Dim f = KurEkrani()
+        Dim tarih = Uye(Of DevExpress.XtraEditors.DateEdit)(f, "txtTarih")
+        Ekran.Yap(Sub() tarih.ShowPopup())
+        Dim acilan = CType(Ekran.Bul(tarih, "drop"), ToolStripDropDown)
+        Dim takvim = Ekran.Al(Function() CType(CType(acilan.Items(0), ToolStripControlHost).Control, MonthCalendar))
+        ' the day shown rightmost in the month, and the middle of its cell
+        Dim isabetler = Ekran.Al(Function() (From x In Enumerable.Range(0, takvim.Width \ 2) From y In Enumerable.Range(0, takvim.Height \ 2)
+                                            Let h = takvim.HitTest(2 * x, 2 * y) Where h.HitArea = MonthCalendar.HitArea.Date AndAlso h.Time.Month = Gun.Month
+                                            Select Nokta = New Point(2 * x, 2 * y), h.Time).ToList())
+        Dim secilen = isabetler.OrderByDescending(Function(i) i.Nokta.X).First().Time.Date
+        Dim hucre = isabetler.Where(Function(i) i.Time.Date = secilen).Select(Function(i) i.Nokta).ToList()
+        Ekran.FareIleTikla(takvim, New Point(CInt(hucre.Average(Function(p) p.X)), CInt(hucre.Average(Function(p) p.Y))))
+        Assert.Equal(secilen, Ekran.Al(Function() tarih.DateTime.Date))
+    End Sub
+
     <Fact>
     Public Sub TarihsizKayitUyarir()
         Dim f = KurEkrani()

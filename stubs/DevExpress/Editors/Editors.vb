@@ -839,6 +839,8 @@ Namespace DevExpress.XtraEditors
                                          Properties.RaiseClosed(Me)
                                      End Sub
             _drop.Show(Me, New Point(0, Height))
+            ' shown, the control has the drop-down's font (Mono): a calendar grows with it
+            host.Size = c.Size
             RaiseEvent Popup(Me, EventArgs.Empty)
         End Sub
         Public Overridable Sub ClosePopup()
