@@ -1,4 +1,4 @@
-﻿' Stands for DevExpress (XtraEditors): the data editors (BaseEdit, TextEdit, ButtonEdit, MemoEdit, CalcEdit, SpinEdit, DateEdit, ComboBoxEdit, LookUpEdit ...).
+' Stands for DevExpress (XtraEditors): the data editors (BaseEdit, TextEdit, ButtonEdit, MemoEdit, CalcEdit, SpinEdit, DateEdit, ComboBoxEdit, LookUpEdit ...).
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
