@@ -27,16 +27,17 @@ Public Class CariFiyatTests
     ''' otherwise the list is closed with no pick and the blank new list's code and name are typed.
     ''' </summary>
     Private Shared Function Ac(kod As String, ByRef gv As GridView) As Form
+        Dim kayitli = Vt.Say("CARFIYAT", "CARFIYKOD=@p0", {kod}) > 0
         Dim acilan = Oturum.AcBaslat("FrmTanimCariFiyat")
         Dim l = Ekran.FormBekle(Of FrmListCarFiyat)()
-        If Vt.Say("CARFIYAT", "CARFIYKOD=@p0", {kod}) > 0 Then
+        If kayitli Then
             Ekran.Yaz(Uye(Of Control)(l, "txtAra"), kod)
             Ekran.Tus(Uye(Of Control)(l, "GridControl1"), Keys.Enter)
         Else
             Ekran.Kapat(l)
         End If
         Dim f = acilan()
-        If Vt.Say("CARFIYAT", "CARFIYKOD=@p0", {kod}) = 0 Then
+        If Not kayitli Then
             Ekran.Yaz(Uye(Of Control)(f, "txtGrupKodu"), kod)
             Ekran.Yaz(Uye(Of Control)(f, "txtGrupAdi"), "ZQ Bayi")
         End If
