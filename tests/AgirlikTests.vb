@@ -62,6 +62,19 @@ Public Class AgirlikTests
         Assert.Contains("7", Ekran.Al(Function() miktar.Text))
     End Sub
 
+    ' Job: in the open drop-down the keyboard moves the highlight and Enter picks the row.
+    <Fact>
+    Public Sub MalzemeKlavyeIleSecilir()
+        Dim f = Oturum.Ac("FrmAgirlikHesaplama")
+        Dim materyal = Uye(Of DevExpress.XtraEditors.LookUpEdit)(f, "txtmateryal")
+        Ekran.FareIleTikla(materyal, New Point(5, 5))
+        Dim lv = CType(Ekran.Bul(materyal, "list"), ListView)
+        Dim ikinci = Ekran.Al(Function() lv.Items(1).Text)
+        Ekran.KlavyeIleBas("Down Down Return")
+        Assert.Equal(ikinci, Ekran.Al(Function() materyal.Text))
+        Assert.False(Ekran.Al(Function() materyal.IsPopupOpen))
+    End Sub
+
     <Fact>
     Public Sub CtrlDeleteIleSilinenMateryalKaydedilinceKalkar()
         Vt.Yap("INSERT INTO ERPMASTER..alloys(alloy,density,sira) VALUES('ZQ Silinecek',3,99)")

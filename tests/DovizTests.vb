@@ -133,12 +133,13 @@ Public Class DovizTests
         Assert.Null(Ekran.MesajBekle(0))
         Assert.True(Ekran.Al(Function() f.IsDisposed))
     End Sub
-    ' Job: the date is picked from the calendar with the mouse, in its last column too.
+    ' Job: the date box's button (of kind Glyph) opens the calendar, and the date is picked from it with the mouse, in its
+    ' last column too.
     <Fact>
     Public Sub TarihTakvimdenFareIleSecilir()
         Dim f = KurEkrani()
         Dim tarih = Uye(Of DevExpress.XtraEditors.DateEdit)(f, "txtTarih")
-        Ekran.Yap(Sub() tarih.ShowPopup())
+        Ekran.FareIleTikla(tarih, Ekran.Al(Function() New Point(tarih.Width - 6, tarih.Height \ 2)))
         Dim acilan = CType(Ekran.Bul(tarih, "drop"), ToolStripDropDown)
         Dim takvim = Ekran.Al(Function() CType(CType(acilan.Items(0), ToolStripControlHost).Control, MonthCalendar))
         ' the day shown rightmost in the month, and the middle of its cell

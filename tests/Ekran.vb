@@ -336,6 +336,11 @@ Public Module Ekran
         Xdotool("type --delay 30 " & metin)
     End Sub
 
+    ''' <summary>Presses keys with the real keyboard (xdotool key names: "F4", "Down", "Return").</summary>
+    Public Sub KlavyeIleBas(tuslar As String)
+        Xdotool("key --delay 30 " & tuslar)
+    End Sub
+
     Private Sub Xdotool(args As String)
         Using p = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False})
             p.WaitForExit()

@@ -29,6 +29,29 @@ Public Class ParaDonusumTests
         Assert.Equal(1, CInt(dt.Rows(0)(3)))
     End Sub
 
+    ' Job: a letter typed on a lookup cell that was reached without opening its editor picks the lookup's row, as it does
+    ' in the open editor.
+    <Fact>
+    Public Sub KlavyeIleUlasilanHucredeHarfBirimSecer()
+        Vt.Yap("INSERT INTO ERPMASTER..DOVTAN (DOVTANSNO, DOVTANKOD, DOVTANADI) VALUES (993, 'ZQY', 'ZQ Yen')")
+        Vt.Yap("INSERT INTO ERPMASTER..TDOVBIRIMDON (DOVBRMKOD, DOVBRMDONKOD, DOVBRMDONACK, DOVBRMSIRANO) VALUES ('', 'ZQSEN', 'ZQ Sen', 9)")
+        Dim f = Oturum.Ac("FrmParaDonusumBirimleri")
+        Dim gv = Uye(Of GridView)(f, "GridViewParaDonusum")
+        Dim grid = Uye(Of Control)(f, "GridControlParaDonusum")
+        Dim satir = SatirBul(gv, "DOVBRMDONKOD", "ZQSEN")
+        Ekran.Yap(Sub()
+                      gv.FocusedRowHandle = satir
+                      gv.FocusedColumn = gv.Columns("DOVBRMKOD")
+                  End Sub)
+        ' a click below the rows: the keyboard comes to the grid, the focused cell stays and no editor opens
+        Ekran.FareIleTikla(grid, Ekran.Al(Function() New Point(grid.Width \ 2, grid.Height \ 2)))
+        Assert.Null(Ekran.Al(Function() gv.ActiveEditor))
+        Ekran.KlavyeIleYaz("Z")
+        Ekran.KlavyeIleBas("Return")
+        Assert.Equal("Kayıt başarıyla kaydedildi.", KaydetEvet(Uye(Of Object)(f, "BtnKaydet")))
+        Assert.Equal("ZQY", Vt.Deger("SELECT DOVBRMKOD FROM ERPMASTER..TDOVBIRIMDON WHERE DOVBRMDONKOD='ZQSEN'"))
+    End Sub
+
     ' Job: a changed cell marks the list unsaved, so closing asks: No keeps it open, Yes closes it without saving.
     <Fact>
     Public Sub DegisiklikVarkenKapatirkenSorar()

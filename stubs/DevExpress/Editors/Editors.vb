@@ -235,6 +235,10 @@ Namespace DevExpress.XtraEditors
             MyBase.OnKeyPress(e)
             If Not e.Handled Then _props.RaiseKeyPress(Me, e)
         End Sub
+        ' A key typed before the editor opened (the grid opens it with that key): handled as if typed into it.
+        Public Sub SendKey(e As KeyPressEventArgs)
+            OnKeyPress(e)
+        End Sub
         Protected Overrides Sub OnEnter(e As EventArgs)
             MyBase.OnEnter(e)
             _props.RaiseEnter(Me, e)
@@ -815,8 +819,9 @@ Namespace DevExpress.XtraEditors
                 Return _drop IsNot Nothing AndAlso _drop.Visible
             End Get
         End Property
+        ' The first button opens and closes the drop-down, whatever its kind.
         Public Overrides Sub PerformClick(button As EditorButton)
-            If button IsNot Nothing AndAlso (button.Kind = ButtonPredefines.Combo OrElse button.Kind = ButtonPredefines.DropDown) AndAlso Not Properties.ReadOnly Then
+            If button IsNot Nothing AndAlso Properties.Buttons.IndexOf(button) = 0 AndAlso Not Properties.ReadOnly Then
                 If IsPopupOpen Then ClosePopup() Else ShowPopup()
             End If
             MyBase.PerformClick(button)
@@ -832,7 +837,7 @@ Namespace DevExpress.XtraEditors
             Dim c = CreatePopupControl()
             If c Is Nothing Then Return
             Dim host As New ToolStripControlHost(c) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = c.Size}
-            _drop = New ToolStripDropDown With {.Padding = Padding.Empty, .AutoClose = True}
+            _drop = New PopupWindow With {.Padding = Padding.Empty, .AutoClose = True, .Editor = Me}
             _drop.Items.Add(host)
             AddHandler _drop.Closed, Sub()
                                          RaiseEvent Closed(Me, EventArgs.Empty)
@@ -897,6 +902,9 @@ Namespace DevExpress.XtraEditors
             If pick IsNot Nothing AndAlso i >= 0 Then pick(i)
         End Sub
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+            Return ProcessPopupKey(keyData) OrElse MyBase.ProcessCmdKey(msg, keyData)
+        End Function
+        Private Function ProcessPopupKey(keyData As Keys) As Boolean
             If IsPopupOpen Then
                 Select Case keyData
                     Case Keys.Escape
@@ -912,8 +920,16 @@ Namespace DevExpress.XtraEditors
                         End If
                 End Select
             End If
-            Return MyBase.ProcessCmdKey(msg, keyData)
+            Return False
         End Function
+        ' The drop-down window. Mono gives a shown drop-down the keyboard (Application.KeyboardCapture): its keys go on to the editor.
+        Private Class PopupWindow
+            Inherits ToolStripDropDown
+            Public Editor As PopupBaseEdit
+            Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+                Return Editor.ProcessPopupKey(keyData) OrElse MyBase.ProcessCmdKey(msg, keyData)
+            End Function
+        End Class
         ' A list for the drop-down: a click or Enter picks the row (onPick gets its index), Esc closes.
         Protected Function MakePopupList(lines As IList(Of String), selected As Integer, onPick As Action(Of Integer)) As ListBox
             Dim lb As New ListBox With {.IntegralHeight = False, .BorderStyle = Windows.Forms.BorderStyle.FixedSingle, .Font = Font}

@@ -719,6 +719,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If _editor Is Nothing OrElse IsReadOnlyCell(_editorColumn) Then Return
             Dim tb = FindTextBox(_editor)
             If tb Is Nothing Then Return
+            ' an editor that takes no typed text (a lookup) handles the key itself
+            If tb.ReadOnly Then _editor.SendKey(New KeyPressEventArgs(ch)) : Return
             tb.Text = ch.ToString()
             tb.SelectionStart = tb.Text.Length
         End Sub
