@@ -307,7 +307,11 @@ Public Class FrmBildirimlerim
 
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
+        Finally
+            If Baglan.State = ConnectionState.Open Then
+                Baglan.Close()
+            End If
         End Try
     End Sub
 
@@ -334,7 +338,11 @@ Public Class FrmBildirimlerim
             cmd.Connection = Baglan
 
             Dim num As Integer
-            num = CInt(GridViewGelenBildirimler.GetFocusedRowCellValue("BILDIRIMID"))
+            If XtraTabControl1.SelectedTabPageIndex = 1 Then
+                num = CInt(GridViewGidenBildirimler.GetFocusedRowCellValue("BILDIRIMID"))
+            Else
+                num = CInt(GridViewGelenBildirimler.GetFocusedRowCellValue("BILDIRIMID"))
+            End If
             cmd.CommandText = "SELECT * FROM " & SirketName & "..TBILDIRIM WHERE ID=@ID"
             cmd.Parameters.AddWithValue("@ID", num)
 
@@ -377,7 +385,11 @@ Public Class FrmBildirimlerim
             End If
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
+        Finally
+            If Baglan.State = ConnectionState.Open Then
+                Baglan.Close()
+            End If
         End Try
     End Sub
 
