@@ -286,7 +286,7 @@ Public Class FrmDepoKarti
                     Exit Sub
                 Else
                     drr.Close()
-                    If Me.txtdepofiyat.Text.Trim = "" Then
+                    If Me.txtdepofiyat.Text.Trim = "" OrElse Me.txtdepofiyat.Text.Trim = "YAO" Then
                     Else
                         sqll.CommandText = "select TOP 1 STKFTFIYNO FROM " + SirketName + "..STKFIYTIP WHERE STKFTFIYNO=@FIYNO"
                         Dim drp As SqlClient.SqlDataReader = sqll.ExecuteReader
@@ -303,8 +303,8 @@ Public Class FrmDepoKarti
                 Baglan.Close()
             End If
 
-            ' All writes below share one transaction. Any exception rolls every step back and
-            ' leaves the form as it was.
+            ' All DEPO and LOCKTABLE writes below share one transaction; the change log is written
+            ' after commit. An exception before commit rolls every step back and leaves the form as it was.
             If Msg.Sor(Msg.AskSave, False) = Windows.Forms.DialogResult.OK Then
                 If Baglan.State = 1 Then Baglan.Close()
                 Baglan.Open()
@@ -340,6 +340,16 @@ Public Class FrmDepoKarti
                     sql.CommandText = "DELETE FROM " + SirketName + "..LOCKTABLE WHERE LOCKMODUL=15"
                     sql.ExecuteNonQuery()
 
+                    If Me.durum.Text = "Yeni Kart" Then
+                        sql.CommandText = "SELECT TOP 1 DEPKOD FROM " + SirketName + "..DEPO WITH(UPDLOCK,HOLDLOCK) WHERE DEPKOD=@DEPKOD"
+                        If sql.ExecuteScalar IsNot Nothing Then
+                            trans.Rollback()
+                            Baglan.Close()
+                            Msg.Mesaj("Belirtmiş Olduğunuz Depo Kodu Daha Önce Tanımlanmış." + ControlChars.NewLine + "Lütfen Geçerli Bir Kod Belirtiniz ...", True)
+                            Exit Sub
+                        End If
+                    End If
+
                     ' Saving always deletes the DEPO row and inserts it again, so new and existing
                     ' cards take the same path. Any DEPO column missing from the INSERT list gets
                     ' its database default on every edit.
@@ -361,12 +371,12 @@ Public Class FrmDepoKarti
                                             "@DEPACIKLAMA5,@DEPOZKOD1,@DEPOZKOD2,@DEPOZKOD3,@DEPOZKOD4,@DEPOZKOD5,@DEPOFIYATNO)"
                     sql.ExecuteNonQuery()
 
-                    Genel.SetSirketLog(Obredex.Enums.Moduller.Depolar, ObredexCommon.Islemler.KulKod, 0, Me.txtdepokodu.Text.Trim, Obredex.Enums.Eta.SirlogKytTipi.Degisiklik, Obredex.Enums.Eta.SirlogKonu.Hareket)
-
                     sql.CommandText = "INSERT INTO " + SirketName + "..LOCKTABLE(LOCKMODUL,LOCKDEGER) VALUES(15,0)"
                     sql.ExecuteNonQuery()
                     trans.Commit()
                     Baglan.Close()
+
+                    Genel.SetSirketLog(Obredex.Enums.Moduller.Depolar, ObredexCommon.Islemler.KulKod, 0, Me.txtdepokodu.Text.Trim, Obredex.Enums.Eta.SirlogKytTipi.Degisiklik, Obredex.Enums.Eta.SirlogKonu.Hareket)
                     ' Switching to "Eski Kart" enables delete, navigation, record info and print
                     ' through durum_EditValueChanged.
                     Me.durum.Text = "Eski Kart"
@@ -383,7 +393,7 @@ Public Class FrmDepoKarti
 
                     End If
                 Catch ex As Exception
-                    trans.Rollback()
+                    If trans.Connection IsNot Nothing Then trans.Rollback()
                     If Baglan.State = 1 Then Baglan.Close()
                     Msg.Hata(ex)
                 End Try
@@ -605,6 +615,8 @@ Public Class FrmDepoKarti
                 If Msg.Sor("Depo Kartı Bulundu Açmak İster Misiniz ...", False) = System.Windows.Forms.DialogResult.OK Then
                     eski_depo(bufferkod)
                 Else
+                    dr.Close()
+                    Baglan.Close()
                     Me.txtdepokodu.Focus()
                     Exit Sub
                 End If
