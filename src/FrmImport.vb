@@ -39,7 +39,7 @@ Public Class FrmImports
                 Oku()
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
