@@ -12,6 +12,7 @@ Partial Public Class FrmIsletmeBilgileri
     Inherits XtraForm
 
     Private Sub btnKaydet_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnKaydet.ItemClick
+        Dim Trn As SqlClient.SqlTransaction = Nothing
         Try
             ' A result of 0 from the confirmation abandons the save before the connection is
             ' touched or any row is deleted.
@@ -30,6 +31,8 @@ Partial Public Class FrmIsletmeBilgileri
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             CMD.Connection = Baglan
+            Trn = Baglan.BeginTransaction()
+            CMD.Transaction = Trn
 
             ' Manage is built on the same command, so the delete above and the rows written by
             ' Create use the same connection.
@@ -127,12 +130,19 @@ Partial Public Class FrmIsletmeBilgileri
             ' Create receives 60 rows, one per key from 100 to 159. A key added above must also
             ' get a matching branch in eski, or it is saved but never loaded back.
             Manage.Create(Lst)
+            Trn.Commit()
 
             ' This is reached only when the delete and Create both finish without an exception.
             Msg.Mesaj(Msg.Saved, False)
         Catch ex As Exception
             ' Failures from opening the connection, the delete or Create all end here, and the
             ' saved message is not shown.
+            If Trn IsNot Nothing AndAlso Trn.Connection IsNot Nothing Then
+                Try
+                    Trn.Rollback()
+                Catch
+                End Try
+            End If
             Msg.Hata(ex)
         End Try
     End Sub
