@@ -97,6 +97,8 @@ Public Class FrmKayitBilgi
 
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            Baglan.Close()
         End Try
     End Sub
 
