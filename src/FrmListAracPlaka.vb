@@ -58,6 +58,8 @@ Public Class FrmListAracPlaka
 
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
 
