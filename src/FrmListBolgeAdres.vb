@@ -84,7 +84,7 @@ Public Class FrmListBolgeAdres
             GridColumn1.SummaryItem.FieldName = GridColumn1.FieldName
             Me.Text = Me.Text & " Listesi"
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Sub ListUlke()
@@ -93,7 +93,7 @@ Public Class FrmListBolgeAdres
             komut.CommandText = "select BOLGEULKE from " & MasterName & "..BOLGE with(nolock) GROUP BY BOLGEULKE"
             DataFill.View(Command, GridControl1)
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -107,7 +107,8 @@ Public Class FrmListBolgeAdres
             ' Parameters are cleared afterwards so that later queries on komut do not carry @Ulke.
             komut.Parameters.Clear()
         Catch ex As Exception
-
+            komut.Parameters.Clear()
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -120,7 +121,7 @@ Public Class FrmListBolgeAdres
             DataFill.View(Command, GridControl1)
             komut.Parameters.Clear()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -129,7 +130,7 @@ Public Class FrmListBolgeAdres
             Dim Export As New FrmExport(GridView1, Name)
             Export.ShowDialog()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
