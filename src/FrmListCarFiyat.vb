@@ -99,8 +99,9 @@ Public Class FrmListCarFiyat
 
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim frm As New FrmExport(GridViewCarFiyList, Name)
-            frm.ShowDialog()
+            Using frm As New FrmExport(GridViewCarFiyList, Name)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -130,6 +131,7 @@ Public Class FrmListCarFiyat
                 ' Up on the first row wraps to the last row.
                 If GridViewCarFiyList.FocusedRowHandle = 0 Then
                     GridViewCarFiyList.FocusedRowHandle = GridViewCarFiyList.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.Prior Then
                 ' Page Up on the first row goes back to the search box.
@@ -138,6 +140,7 @@ Public Class FrmListCarFiyat
                 End If
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Next) And GridViewCarFiyList.FocusedRowHandle = GridViewCarFiyList.DataRowCount - 1 Then
                 GridViewCarFiyList.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 GridControl1_DoubleClick(sender, e)
             ElseIf e.KeyCode = Keys.Escape Then
