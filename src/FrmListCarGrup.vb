@@ -48,6 +48,7 @@ Public Class FrmListCarGrup
                                   "where CARGRPKOD + ' ' + CARGRPADI LIKE '%" & txtAra.Text.Trim.Replace("'", "''").Replace("*", "%") & "%'"
             ObredexCommon.Obredex.Data.DataFill.View(Command, GridControl1)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
@@ -66,22 +67,22 @@ Public Class FrmListCarGrup
                 Dim selectedRow As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
                 ' Each double-click or Enter appends a row, so Result can hold more than one
                 ' entry. CARGRPMUHKOD is shown in the grid but is not copied here.
-                Result.Add(New IResult With {.GrpKod = selectedRow("CARGRPKOD"),
-                                            .GrpAdı = selectedRow("CARGRPADI"),
-                                            .GrpAdı2 = selectedRow("CARGRPADI2"),
-                                            .GrpAdı3 = selectedRow("CARGRPADI3"),
-                                            .GrpOzkod = selectedRow("CARGRPOZKOD1"),
-                                            .GrpOzkod2 = selectedRow("CARGRPOZKOD2"),
-                                            .GrpOzkod3 = selectedRow("CARGRPOZKOD3"),
-                                            .GrpOzkod4 = selectedRow("CARGRPOZKOD4"),
-                                            .GrpOzkod5 = selectedRow("CARGRPOZKOD5"),
-                                            .GrpAcikla = selectedRow("CARGRPACIK1"),
-                                            .GrpAcikla2 = selectedRow("CARGRPACIK2"),
-                                            .GrpAcikla3 = selectedRow("CARGRPACIK3"),
-                                            .GrpAcikla4 = selectedRow("CARGRPACIK4"),
-                                            .GrpAcikla5 = selectedRow("CARGRPACIK5"),
-                                            .GrpUstKod = selectedRow("CARGRPUSTKOD"),
-                                            .GrpFlag = selectedRow("CARGRPCALFLAG")})
+                Result.Add(New IResult With {.GrpKod = selectedRow("CARGRPKOD").ToString(),
+                                            .GrpAdı = selectedRow("CARGRPADI").ToString(),
+                                            .GrpAdı2 = selectedRow("CARGRPADI2").ToString(),
+                                            .GrpAdı3 = selectedRow("CARGRPADI3").ToString(),
+                                            .GrpOzkod = selectedRow("CARGRPOZKOD1").ToString(),
+                                            .GrpOzkod2 = selectedRow("CARGRPOZKOD2").ToString(),
+                                            .GrpOzkod3 = selectedRow("CARGRPOZKOD3").ToString(),
+                                            .GrpOzkod4 = selectedRow("CARGRPOZKOD4").ToString(),
+                                            .GrpOzkod5 = selectedRow("CARGRPOZKOD5").ToString(),
+                                            .GrpAcikla = selectedRow("CARGRPACIK1").ToString(),
+                                            .GrpAcikla2 = selectedRow("CARGRPACIK2").ToString(),
+                                            .GrpAcikla3 = selectedRow("CARGRPACIK3").ToString(),
+                                            .GrpAcikla4 = selectedRow("CARGRPACIK4").ToString(),
+                                            .GrpAcikla5 = selectedRow("CARGRPACIK5").ToString(),
+                                            .GrpUstKod = selectedRow("CARGRPUSTKOD").ToString(),
+                                            .GrpFlag = If(IsDBNull(selectedRow("CARGRPCALFLAG")), 0, CInt(selectedRow("CARGRPCALFLAG")))})
                 ' Setting DialogResult closes the form when it is shown modally, and the caller
                 ' then reads Result.
                 DialogResult = System.Windows.Forms.DialogResult.OK
