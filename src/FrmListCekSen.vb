@@ -74,9 +74,10 @@ Public Class FrmListCekSen
             ' doubled. It is matched anywhere in code, description and özkod joined by spaces, so
             ' "ab*12" becomes LIKE '%ab%12%'. Empty text returns every row.
             Command.CommandText = "select * from " & SirketName & "..CSNPOZTIP with(nolock) where " &
-                "CSNPOZKOD + ' ' + CSNPOZACIKLAMA + ' ' + CSNPOZOZKOD LIKE '%' + '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "'+'%' "
+                "ISNULL(CSNPOZKOD,'') + ' ' + ISNULL(CSNPOZACIKLAMA,'') + ' ' + ISNULL(CSNPOZOZKOD,'') LIKE '%' + '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "'+'%' "
             ObredexCommon.Obredex.Data.DataFill.View(Command, GridControl1)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -93,9 +94,8 @@ Public Class FrmListCekSen
             ' Only data rows are picked, since negative handles are not data rows.
             If GridView1.FocusedRowHandle >= 0 Then
                 Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
-                ' A DBNull in any field fails the conversion. The catch swallows it, so nothing is
-                ' added and the dialog stays open.
-                Result.Add(New IResult With {.CsnPozKod = dr("CSNPOZKOD"), .CsnAcikla = dr("CSNPOZACIKLAMA"), .CsnOzkod = dr("CSNPOZOZKOD"), .CsnPozTip = dr("CSNPOZGCTIP"), .CsnMuhKod = dr("CSNPOZMUHKODU"), .CsnGrpKod = dr("CSNPOZGRUPKOD"), .CsnTip = dr("CSNPOZCSTIP"), .CsnMfTip = dr("CSNPOZMFTIP")})
+                ' A DBNull field is read as empty text or zero.
+                Result.Add(New IResult With {.CsnPozKod = Convert.ToString(dr("CSNPOZKOD")), .CsnAcikla = Convert.ToString(dr("CSNPOZACIKLAMA")), .CsnOzkod = Convert.ToString(dr("CSNPOZOZKOD")), .CsnPozTip = If(IsDBNull(dr("CSNPOZGCTIP")), 0, dr("CSNPOZGCTIP")), .CsnMuhKod = Convert.ToString(dr("CSNPOZMUHKODU")), .CsnGrpKod = Convert.ToString(dr("CSNPOZGRUPKOD")), .CsnTip = If(IsDBNull(dr("CSNPOZCSTIP")), 0, dr("CSNPOZCSTIP")), .CsnMfTip = If(IsDBNull(dr("CSNPOZMFTIP")), 0, dr("CSNPOZMFTIP"))})
                 ' Setting DialogResult closes the modal form. Each pick appends to Result, which
                 ' the caller reads.
                 Me.DialogResult = DialogResult.OK
