@@ -313,7 +313,7 @@ Public Class FrmListDizaynTip
                     Dim rowDt As DataTable = ExecuteQuery(Srg, rowVal)
                     If rowDt Is Nothing OrElse rowDt.Rows.Count = 0 Then Continue For  ' Boş tabloyu atla
 
-                    Dim tekilReport = New XtraReport()
+                    Using tekilReport As New XtraReport()
                     tekilReport.LoadLayoutFromXml(Path.DizaynPath + "\" + DizName)
                     tekilReport.DataSource = rowDt
                     tekilReport.CreateDocument()
@@ -322,6 +322,7 @@ Public Class FrmListDizaynTip
                         tekilReport.ExportToPdf(PdfDosyaYoluOlustur(klasorDialog.SelectedPath, raporBaslik))
                         Başarılı += 1
                     End If
+                    End Using
                 Next
 
                 ' The count covers only the files written. Skipped rows and rows with no pages are
@@ -361,6 +362,7 @@ Public Class FrmListDizaynTip
             ' reading rows.
             Return Nothing
         Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Function
 
@@ -430,6 +432,9 @@ Public Class FrmListDizaynTip
         Finally
 
         End Try
+    End Sub
+    Private Sub FrmListDizaynTip_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
+        Baglan.Dispose()
     End Sub
     Private Sub btnKapat_Click(sender As System.Object, e As System.EventArgs)
         Try
