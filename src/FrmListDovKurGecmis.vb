@@ -8,11 +8,16 @@ Public Class FrmListDovKurGecmis
         Try
             Dim LayoutXML As New ObredexCommon.Obredex.Editors.SaveRestore(Islemler.LayoutPath, Islemler.KulKod)
             LayoutXML.EventObject(GridViewDovGecmis, Me.Name)
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+        Try
             If IsNothing(_Tarih) Then _Tarih = Now
             ' Assigning EditValue raises EditValueChanged, which fills the grid for the opening
             ' date.
             Me.DateNavigator1.EditValue = _Tarih
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
         GridViewDovGecmis.Appearance.HeaderPanel.BackColor = DateNavigator1.Appearance.BackColor
     End Sub
@@ -36,6 +41,10 @@ Public Class FrmListDovKurGecmis
             GridControl1.DataSource = Dt
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            GridControl1.DataSource = Nothing
+            Msg.Hata(ex)
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
     Private Sub DateNavigator1_EditValueChanged(sender As Object, e As EventArgs) Handles DateNavigator1.EditValueChanged
