@@ -34,7 +34,7 @@ Public Class FrmListDovizKod
             Command.CommandText = "select * from " & MasterName & "..DOVTAN with(nolock) WHERE DOVTANKOD + ' ' + DOVTANADI LIKE '%' + '" & txtAra.Text.Trim().Replace("*", "%").Replace("'", "''") & "'+'%'"
             Obredex.Data.DataFill.View(Command, GridControl1)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -53,9 +53,9 @@ Public Class FrmListDovizKod
             ' A negative handle means no data row is focused.
             If GridViewDovList.FocusedRowHandle < 0 Then Exit Sub
             Dim dr As DataRow = GridViewDovList.GetDataRow(GridViewDovList.FocusedRowHandle)
-            ' A DBNull in any field fails its conversion; the catch swallows it and the dialog
-            ' stays open. Each pick appends to the public Result list.
-            Result.Add(New IResult With {.DovKodSiraNo = dr("DOVTANSNO"), .DovKod = dr("DOVTANKOD"), .DovKodAd = dr("DOVTANADI"), .DovKodCarpan = dr("DOVTANCARPAN"), .DovKodBolen = dr("DOVTANBOLEN"), .DovKodIntKod = dr("DOVTANESLKOD")})
+            ' A DBNull in a text field becomes an empty string; a DBNull in a numeric field fails
+            ' its conversion. Each pick appends to the public Result list.
+            Result.Add(New IResult With {.DovKodSiraNo = dr("DOVTANSNO"), .DovKod = dr("DOVTANKOD").ToString(), .DovKodAd = dr("DOVTANADI").ToString(), .DovKodCarpan = dr("DOVTANCARPAN"), .DovKodBolen = dr("DOVTANBOLEN"), .DovKodIntKod = dr("DOVTANESLKOD").ToString()})
             DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
 
