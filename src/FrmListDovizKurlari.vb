@@ -11,7 +11,9 @@ Public Class FrmListDovizKurlari
     
     Private Sub frm_dovizkurlari_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            GridControl2.DataSource = KURLAR()
+            Dim dtKur As DataTable = KURLAR()
+            If dtKur Is Nothing Then Exit Sub
+            GridControl2.DataSource = dtKur
             ' The time shown is the local clock at load, not a date read from the feed.
             txttar.Caption = "Son Güncelleme :" & Now.ToString("dd.MM.yyyy - HH:mm:ss")
         Catch ex As Exception
@@ -21,7 +23,9 @@ Public Class FrmListDovizKurlari
 
     Private Sub btnYenile_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYenile.ItemClick
         Try
-            GridControl2.DataSource = KURLAR()
+            Dim dtKur As DataTable = KURLAR()
+            If dtKur Is Nothing Then Exit Sub
+            GridControl2.DataSource = dtKur
             txttar.Caption = "Son Güncelleme :" & Now.ToString("dd.MM.yyyy - HH:mm:ss")
         Catch ex As Exception
             Msg.Hata(ex)
