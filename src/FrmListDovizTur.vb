@@ -28,7 +28,7 @@ Public Class FrmListDovizTur
             & txtAra.Text.Trim().Replace("*", "%").Replace("'", "''") & "'+'%'"
             ObredexCommon.Obredex.Data.DataFill.View(ObredexCommon.Islemler.Command, GridControl1)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
