@@ -40,7 +40,7 @@ Public Class FrmListEvrakNo
             Obredex.Data.DataFill.View(Islemler.Command, GridControl1)
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
