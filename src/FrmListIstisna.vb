@@ -56,6 +56,8 @@ Public Class FrmListIstisna
 
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            Baglan.Close()
         End Try
 
     End Sub
@@ -113,6 +115,7 @@ Public Class FrmListIstisna
                 Bar2.Visible = True
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
