@@ -37,10 +37,10 @@ Public Class FrmListIsyeri
         ' Failures here are not reported; the grid keeps whatever it showed before.
         Try
             ' The filter runs against code, a space and title joined together, so one search can
-            ' span both, e.g. "001 Mer". Under SQL Server's default NULL handling, a row with a
-            ' NULL title never matches.
+            ' span both, e.g. "001 Mer". A NULL title is treated as empty, so such a row still
+            ' matches.
             Command.CommandText = "select * from " & SirketName & "..ISYKART WITH(NOLOCK) " _
-                   & "WHERE ISYKOD + ' ' + ISYUNVAN LIKE '%' + @Ara + '%' " _
+                   & "WHERE ISYKOD + ' ' + ISNULL(ISYUNVAN, '') LIKE '%' + @Ara + '%' " _
                    & "ORDER BY ISYKOD"
             ' Command is shared, so parameters are cleared before and after use to keep other
             ' queries from picking up @Ara.
@@ -93,7 +93,7 @@ Public Class FrmListIsyeri
                 If FormDialog = True Then
 
                     ' A NULL in any of these columns makes the String conversion throw. The catch
-                    ' below ignores it, so nothing is added and the dialog stays open.
+                    ' below reports it; nothing is added and the dialog stays open.
                     Dim DRow = GridViewIsyeriList.GetDataRow(GridViewIsyeriList.FocusedRowHandle)
                     Result.Add(New IResult With {
                         .ISYKOD = DRow.Item("ISYKOD"),
@@ -122,6 +122,7 @@ Public Class FrmListIsyeri
             End If
 
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub GridControl1_EditorKeyDown(sender As Object, e As KeyEventArgs) Handles GridControl1.KeyDown, GridControl1.EditorKeyDown
