@@ -43,6 +43,7 @@ Public Class FrmListMasMer
             Islemler.Command.CommandText = "select * from " & Islemler.SirketName & "..MASRAFMER WITH(NOLOCK) WHERE MASMERKOD + ' ' + MASMERADI1 + ' ' + MASMERADI2 LIKE '%' + '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "'+'%' ORDER BY MASMERKOD"
             DataFill.View(Islemler.Command, GridControl1)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
