@@ -34,7 +34,7 @@ Public Class FrmListMuhSınıfGrup
             ' Typed text is trimmed, * becomes the SQL % wildcard and each quote is doubled to
             ' stay inside the literal; only the code and names 1 and 2 are searched, and empty
             ' text matches every row.
-            Islemler.Command.CommandText = "select * from " & Islemler.SirketName & "..MUHSINIFGRUP with(nolock) WHERE MUHSGKOD + ' ' + MUHSGADI1 + ' ' + MUHSGADI2 LIKE '%' + '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "'+'%' order by MUHSGKOD "
+            Islemler.Command.CommandText = "select * from " & Islemler.SirketName & "..MUHSINIFGRUP with(nolock) WHERE MUHSGKOD + ' ' + ISNULL(MUHSGADI1,'') + ' ' + ISNULL(MUHSGADI2,'') LIKE '%' + '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "'+'%' order by MUHSGKOD "
 
             Data.DataFill.View(Islemler.Command, GridControl1)
         Catch ex As Exception
@@ -57,9 +57,9 @@ Public Class FrmListMuhSınıfGrup
             If GridView1.FocusedRowHandle >= 0 Then
                 Dim Row As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
 
-                ' Each pick is appended, so the caller reads Result after OK; a null column fails
-                ' the string conversion, the catch swallows it and the form stays open.
-                Result.Add(New IResult() With {.GrupKod = Row.Item("MUHSGKOD"), .GrupAd1 = Row.Item("MUHSGADI1"), .GrupAd2 = Row.Item("MUHSGADI2"), .GrupAd3 = Row.Item("MUHSGADI3")})
+                ' Each pick is appended, so the caller reads Result after OK; a null column
+                ' becomes an empty string.
+                Result.Add(New IResult() With {.GrupKod = Row.Item("MUHSGKOD").ToString(), .GrupAd1 = Row.Item("MUHSGADI1").ToString(), .GrupAd2 = Row.Item("MUHSGADI2").ToString(), .GrupAd3 = Row.Item("MUHSGADI3").ToString()})
                 Me.DialogResult = DialogResult.OK
             End If
         Catch ex As Exception
