@@ -58,7 +58,10 @@ Public Class FrmListOdeme
             ' description is not null.
             Cmb.Parameters.AddWithValue("@ARA", txtAra.Text.Trim.Replace("*", "%"))
             GridControl1.DataSource = DataFill.Datatable(Cmb)
+            BarButtonItem1.Enabled = True
         Catch ex As Exception
+            BarButtonItem1.Enabled = False
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -95,10 +98,12 @@ Public Class FrmListOdeme
                     ' A timeout of 0 lets the delete and inserts run without a time limit.
                     Cmb.CommandTimeout = 0
                     Try
-                        ' Saving replaces the whole table: every row is deleted, then the grid
-                        ' rows are inserted again, all in one transaction. If any step fails, the
-                        ' rollback keeps the previous list.
-                        Cmb.CommandText = "DELETE FROM  " & ObredexCommon.Islemler.MasterName & ".." & "ODEMELIS"
+                        ' Saving replaces the rows the grid was loaded with: every row matching the
+                        ' search text is deleted, then the grid rows are inserted again, all in one
+                        ' transaction. If any step fails, the rollback keeps the previous list.
+                        Cmb.CommandText = "DELETE FROM  " & ObredexCommon.Islemler.MasterName & ".." & "ODEMELIS" & vbNewLine &
+                                          "WHERE ODELISACK  LIKE '%' + @ARA + '%'"
+                        Cmb.Parameters.AddWithValue("@ARA", txtAra.Text.Trim.Replace("*", "%"))
                         Cmb.ExecuteNonQuery()
                         Dim sirano As Integer
                         For ix As Integer = 0 To GridView1.DataRowCount - 1
