@@ -41,6 +41,7 @@ Public Class FrmListOperator
             Obredex.Data.DataFill.View(Islemler.Command, GridControl1)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
