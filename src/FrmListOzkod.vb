@@ -71,6 +71,7 @@ Public Class FrmListOzkod
             Dim Setting As New ObredexCommon.Obredex.Editors.SaveRestore(ObredexCommon.Islemler.LayoutPath, ObredexCommon.Islemler.KulKod)
             Setting.EventObject(GridView1, Me.Name)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -82,14 +83,16 @@ Public Class FrmListOzkod
             ObredexCommon.Islemler.Command.CommandText = "select * from " & ObredexCommon.Islemler.SirketName & "..OZELKOD WITH(NOLOCK) WHERE OZKODMODUL='" & CInt(Mdl) & "' AND OZKODKONU='" & Konu & "' AND OZKODKODU + ' ' + OZKODACIKLAMA LIKE '%' + '" & txtAra.Text.Trim().Replace("*", "%").Replace("'", "''") & "'+'%'"
             ObredexCommon.Obredex.Data.DataFill.View(ObredexCommon.Islemler.Command, GridControl1)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
 
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim Frm As New FrmExport(GridView1, Me.Name)
-            Frm.ShowDialog()
+            Using Frm As New FrmExport(GridView1, Me.Name)
+                Frm.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
