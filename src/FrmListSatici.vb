@@ -27,10 +27,10 @@ Public Class FrmListSatici
     Sub List()
         Try
             ' Stars become SQL wildcards and quotes are doubled so typed text stays inside the
-            ' literal. An empty box lists every row. A NULL in any joined column makes the whole
-            ' string NULL by default, so that row never matches.
+            ' literal. An empty box lists every row. A NULL in any joined column counts as empty
+            ' text, so that row can still match.
             Islemler.Command.CommandText = "select * from " + Islemler.SirketName + "..SATPLSKART WITH(NOLOCK) " &
-                                            vbCrLf + "WHERE SATPLSKOD + ' ' + SATPLSUNVAN + ' ' + SATPLSUNVAN2 LIKE '%' + '" + txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") + "'+'%'"
+                                            vbCrLf + "WHERE ISNULL(SATPLSKOD,'') + ' ' + ISNULL(SATPLSUNVAN,'') + ' ' + ISNULL(SATPLSUNVAN2,'') LIKE '%' + '" + txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") + "'+'%'"
             ObredexCommon.Obredex.Data.DataFill.View(Islemler.Command, GridControl1)
         Catch ex As Exception
         End Try
@@ -47,14 +47,13 @@ Public Class FrmListSatici
             ' Negative handles mean no data row is focused, so nothing is returned.
             If GridView1.FocusedRowHandle >= 0 Then
                 Dim dr = GridView1.GetDataRow(GridView1.FocusedRowHandle)
-                ' A DBNull flag makes CInt throw; the catch then adds nothing and the dialog stays
-                ' open.
-                Result.Add(New IResult With {.SatKod = dr("SATPLSKOD").ToString.Trim, .SatUnvan1 = dr("SATPLSUNVAN"), .SatUnvan2 = dr("SATPLSUNVAN2"),
-                                                .SatUnvan3 = dr("SATPLSUNVAN3"), .SatOzkod1 = dr("SATPLSOZKOD1"), .SatOzkod2 = dr("SATPLSOZKOD2"),
-                                                .SatOzkod3 = dr("SATPLSOZKOD3"), .SatOzkod4 = dr("SATPLSOZKOD4"), .SatOzkod5 = dr("SATPLSOZKOD5"),
-                                                .SatAcik1 = dr("SATPLSACIK1"), .SatAcik2 = dr("SATPLSACIK2"), .SatAcik3 = dr("SATPLSACIK3"),
-                                                .SatAcik4 = dr("SATPLSACIK4"), .SatAcik5 = dr("SATPLSACIK5"), .SatFlag = CInt(dr("SATPLSCALFLAG")),
-                                                .SatBolum = dr("SATPLSBOLUM"), .SatPozisyon = dr("SATPLSPOZISYON"), .SatGrup = dr("SATPLSPRMGRUP")})
+                ' A DBNull value is read as empty text, or as the default zero for the flag.
+                Result.Add(New IResult With {.SatKod = dr("SATPLSKOD").ToString.Trim, .SatUnvan1 = dr("SATPLSUNVAN").ToString, .SatUnvan2 = dr("SATPLSUNVAN2").ToString,
+                                                .SatUnvan3 = dr("SATPLSUNVAN3").ToString, .SatOzkod1 = dr("SATPLSOZKOD1").ToString, .SatOzkod2 = dr("SATPLSOZKOD2").ToString,
+                                                .SatOzkod3 = dr("SATPLSOZKOD3").ToString, .SatOzkod4 = dr("SATPLSOZKOD4").ToString, .SatOzkod5 = dr("SATPLSOZKOD5").ToString,
+                                                .SatAcik1 = dr("SATPLSACIK1").ToString, .SatAcik2 = dr("SATPLSACIK2").ToString, .SatAcik3 = dr("SATPLSACIK3").ToString,
+                                                .SatAcik4 = dr("SATPLSACIK4").ToString, .SatAcik5 = dr("SATPLSACIK5").ToString, .SatFlag = If(IsDBNull(dr("SATPLSCALFLAG")), 0, CInt(dr("SATPLSCALFLAG"))),
+                                                .SatBolum = dr("SATPLSBOLUM").ToString, .SatPozisyon = dr("SATPLSPOZISYON").ToString, .SatGrup = dr("SATPLSPRMGRUP").ToString})
                 ' Closes the modal dialog; the caller reads the chosen row from Result.
                 Me.DialogResult = DialogResult.OK
             End If
