@@ -38,13 +38,14 @@ Public Class FrmListSirket
                                   "WHERE SIRKOD + ' ' + SIRKISAADI + ' ' + SIRDBNAME LIKE '%' + '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "'+'%'"
             DataFill.View(Command, GridControl1)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim Frm As New FrmExport(GridView1, MyBase.Name)
-            Frm.ShowDialog()
+            Using Frm As New FrmExport(GridView1, MyBase.Name)
+                Frm.ShowDialog()
+            End Using
         Catch ex As Exception
 
         End Try
@@ -99,9 +100,9 @@ Public Class FrmListSirket
     Private Sub txtAra_TextChanged(sender As Object, e As EventArgs) Handles txtAra.TextChanged
         Try
             If txtAra.Text.Trim = "" Then
-                txtAra.Properties.Buttons(0).Kind = ButtonPredefines.Delete
-            Else
                 txtAra.Properties.Buttons(0).Kind = ButtonPredefines.Glyph
+            Else
+                txtAra.Properties.Buttons(0).Kind = ButtonPredefines.Delete
             End If
             ' Every text change runs the query again.
             List()
