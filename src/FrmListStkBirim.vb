@@ -32,6 +32,7 @@ Public Class FrmListStkBirim
             Islemler.Command.CommandText = "select * from " & Islemler.SirketName & "..STKBIRIM with(nolock) WHERE STKBIRIMKOD + ' ' + STKBIRIMAD LIKE '%' + '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "'+'%' order by STKBIRIMKOD asc"
             Obredex.Data.DataFill.View(Islemler.Command, GridControl1)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -66,7 +67,7 @@ Public Class FrmListStkBirim
             If e.KeyCode = Keys.Up Then
                 ' Up on the first row wraps to the last. Down or PageDown on the last row wraps to
                 ' the first.
-                If GridView1.FocusedRowHandle = 0 Then GridView1.FocusedRowHandle = GridView1.DataRowCount - 1
+                If GridView1.FocusedRowHandle = 0 Then GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 : e.Handled = True
                 Exit Sub
             End If
             If e.KeyCode = Keys.Prior Then
@@ -74,7 +75,7 @@ Public Class FrmListStkBirim
                 Exit Sub
             End If
             If (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Next) Then
-                If GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 Then GridView1.FocusedRowHandle = 0
+                If GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 Then GridView1.FocusedRowHandle = 0 : e.Handled = True
                 Exit Sub
             End If
             If e.KeyCode = Keys.Enter Then
