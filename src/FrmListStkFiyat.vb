@@ -37,7 +37,7 @@ Public Class FrmListStkFiyat
 WHERE STKFIYSTKKOD='" + StkKod.Replace("'", "''") + "' AND STKFIYDEPKOD + ' ' + STKFIYNO LIKE '%' + '" + txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") + "'+'%'"
             Obredex.Data.DataFill.View(Islemler.Command, GridControl1)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -61,7 +61,7 @@ WHERE STKFIYSTKKOD='" + StkKod.Replace("'", "''") + "' AND STKFIYDEPKOD + ' ' + 
                 Row = GridView1StkFiyat.GetDataRow(GridView1StkFiyat.FocusedRowHandle)
 
                 ' Each cell is an Object converted to the typed property. A DBNull cell throws
-                ' here, the Catch swallows it, and the dialog stays open with nothing added.
+                ' here, the Catch reports it, and the dialog stays open with nothing added.
                 Result.Add(New IResult With {
                     .StkFiyDepKod = Row("STKFIYDEPKOD"),
                     .StkFiyNo = Row("STKFIYNO"),
@@ -83,6 +83,7 @@ WHERE STKFIYSTKKOD='" + StkKod.Replace("'", "''") + "' AND STKFIYDEPKOD + ' ' + 
                 DialogResult = DialogResult.OK
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Class IResult
