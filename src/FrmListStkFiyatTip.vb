@@ -57,6 +57,7 @@ Public Class FrmListStkFiyatTip
                                            "and STKFTFIYTIPI=" & If(Me._FiyTip = FiyTip.Tumu, "STKFTFIYTIPI", Me._FiyTip) & ""
             ObredexCommon.Obredex.Data.DataFill.View(ObredexCommon.Islemler.Command, Me.GridControl1)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
