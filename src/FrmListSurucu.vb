@@ -24,8 +24,8 @@ Public Class FrmListSurucu
     Public Result As New List(Of IResult)
     Sub SurucuListe()
         Try
-            ' The connection stays open after each fill, so a later refresh closes it before
-            ' opening it again.
+            ' The connection is closed after each fill; a refresh still closes it first if it
+            ' was left open.
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
             Baglan.Open()
@@ -42,7 +42,8 @@ Public Class FrmListSurucu
 
         Catch ex As Exception
             Msg.Hata(ex)
-
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
     Private Sub FrmSurucuListe_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -60,7 +61,9 @@ Public Class FrmListSurucu
                 Bar2.Visible = True
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
+            SurucuListe()
+            Bar2.Visible = Not formdialog
         End Try
     End Sub
     ''' <summary>
@@ -141,11 +144,13 @@ Public Class FrmListSurucu
                 ' 10 rows, row 0 goes to row 9.
                 If GridViewSurucuList.FocusedRowHandle = 0 Then
                     GridViewSurucuList.FocusedRowHandle = GridViewSurucuList.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown) And GridViewSurucuList.FocusedRowHandle = GridViewSurucuList.DataRowCount - 1 Then 'aşağı tuşu basıldığında ilgili işlem yapılacak
 
                 ' Down or PageDown on the last row wraps back to row 0.
                 GridViewSurucuList.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then 'herhangi bir satırda ENTER tuşu basıldığında ilgili işlem yapılacak
 
                 ' Enter follows the same path as a double-click.
