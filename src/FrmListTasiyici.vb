@@ -35,8 +35,8 @@ Public Class FrmListTasiyici
 
     Public Sub TasiyiciListe()
         Try
-            ' Adapter.Fill leaves a connection it did not open still open, so it has to be closed
-            ' here before Open on a refresh.
+            ' Finally closes the connection after each fill; this only guards against one left
+            ' open.
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim listeKomut As New SqlCommand
@@ -51,6 +51,8 @@ Public Class FrmListTasiyici
             GridControl1.DataSource = tblGrid
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            Baglan.Close()
         End Try
     End Sub
 
@@ -109,7 +111,7 @@ Public Class FrmListTasiyici
             TasiyiciListe()
             Exit Sub
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
