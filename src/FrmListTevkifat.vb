@@ -70,7 +70,7 @@ WHERE TEVACIKLAMA + '' + TEVDETAYACK + '' + TEVKOD + '' + cast(TEVNO as varchar)
             Command.Parameters.AddWithValue("@Ara", txtAra.Text.Trim.Replace("*", "%"))
             GridControl1.DataSource = DataFill.Datatable(Command)
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub GridControl1_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown, GroupControl1.KeyDown, GridControl1.KeyDown, GridControl1.EditorKeyDown
@@ -108,11 +108,15 @@ WHERE TEVACIKLAMA + '' + TEVDETAYACK + '' + TEVKOD + '' + cast(TEVNO as varchar)
                     ' Zero means no timeout for the delete and inserts.
                     Command.CommandTimeout = 0
                     Try
-                        ' Saving replaces the whole table. Every row is deleted, and only the grid
-                        ' rows that pass the check below are inserted again. The delete and
+                        ' Saving replaces the listed rows. Every row matching the current search is
+                        ' deleted, and only the grid rows that pass the check below are inserted again. The delete and
                         ' inserts share one transaction, so any failure rolls back to the old
                         ' contents.
                         Command.CommandText = "DELETE FROM  " & Islemler.MasterName & "..TEVKIFAT"
+                        If txtAra.Text.Trim <> "" Then
+                            Command.CommandText &= " WHERE TEVACIKLAMA + '' + TEVDETAYACK + '' + TEVKOD + '' + cast(TEVNO as varchar) LIKE '%' + @Ara + '%'"
+                            Command.Parameters.AddWithValue("@Ara", txtAra.Text.Trim.Replace("*", "%"))
+                        End If
                         Command.ExecuteNonQuery()
                         For k = 0 To GridView1.DataRowCount - 1
                             Dim No As String = GridView1.GetRowCellValue(k, "TEVNO").ToString.Trim
@@ -189,6 +193,7 @@ VALUES(@TEVNO,@TEVACIKLAMA,@TEVCARPAN,@TEVBOLEN,@TEVKOD,@TEVDETAYACK)"
             If e.KeyCode = Keys.Up Then
                 If GridView1.FocusedRowHandle = 0 Then
                     GridView1.FocusedRowHandle = GridView1.DataRowCount() - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.Prior Then
                 If GridView1.FocusedRowHandle = 0 Then
@@ -196,6 +201,7 @@ VALUES(@TEVNO,@TEVACIKLAMA,@TEVCARPAN,@TEVBOLEN,@TEVKOD,@TEVDETAYACK)"
                 End If
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Next) And GridView1.FocusedRowHandle = GridView1.DataRowCount() - 1 Then
                 GridView1.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Return Then
                 ' Enter acts like a double-click, so in list mode it returns the focused row.
                 GridControl1_DoubleClick(sender, e)
