@@ -29,6 +29,7 @@ Public Class FrmListVerdaire
             Command.Parameters.AddWithValue("@Ara", txtAra.Text.Trim.Replace("*", "%"))
             DataFill.View(Command, GridControl1)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
