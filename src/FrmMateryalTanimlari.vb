@@ -78,6 +78,8 @@ END"
             Next
             GridView1.FocusedRowHandle = 0
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -91,6 +93,8 @@ END"
             Baglan.Open()
             Dim Cmd As New SqlCommand
             Cmd.Connection = Baglan
+            Dim Tr As SqlTransaction = Baglan.BeginTransaction()
+            Cmd.Transaction = Tr
 
             Dim sira As Integer = 1
 
@@ -121,6 +125,7 @@ VALUES(@alloy,@density,@sira)"
                 End If
             Next
 
+            Tr.Commit()
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Mesaj(Msg.Saved, False)
             ' Only in dialog mode does setting DialogResult close the form and report a save to
@@ -128,6 +133,7 @@ VALUES(@alloy,@density,@sira)"
             If FormDialog Then DialogResult = DialogResult.OK
         Catch ex As Exception
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -141,7 +147,7 @@ VALUES(@alloy,@density,@sira)"
                 e.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
             End If
         Catch ex As Exception
-            Msg.Mesaj(ex.Message, True)
+            Msg.Hata(ex)
         End Try
     End Sub
 
