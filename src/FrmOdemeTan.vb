@@ -127,7 +127,7 @@ Public Class FrmOdemeTan
             Dim RCount As Integer = 0 : If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim komut1 As New SqlCommand : komut1.Connection = Baglan
-            If Msg.Sor(Msg.AskDelete, True) = DialogResult.OK Then Else Exit Sub
+            If Msg.Sor(Msg.AskDelete, True) = DialogResult.OK Then Else Baglan.Close() : Exit Sub
             ' ------------------------------------------------------------------------ ' 
             komut1.CommandText = "Delete from " + SirketName + "..TTANODEME Where ODEMEID =@id" : komut1.Parameters.AddWithValue("@id", txtId.Text.Trim) : komut1.ExecuteNonQuery()
             ' ------------------------------------------------------------------------ ' 
