@@ -25,8 +25,8 @@ Public Class FrmParaDonusumBirimleri
 
     Sub Getir()
         Try
-            ' The connection is one shared field that Getir leaves open, and Open throws on an
-            ' already open connection, so it is closed first.
+            ' The connection is one shared field, and Open throws on an already open
+            ' connection, so it is closed first.
             If baglan.State = ConnectionState.Open Then baglan.Close()
             baglan.Open()
             Dim komut1 As New SqlClient.SqlCommand
@@ -40,6 +40,8 @@ DOVBRMKOD,DOVBRMDONACK,DOVBRMSIRANO from " & Islemler.MasterName & "..TDOVBIRIMD
             GridControlParaDonusum.DataSource = DtBirimDonusum
         Catch ex As Exception
             msg.Hata(ex)
+        Finally
+            baglan.Close()
         End Try
     End Sub
 
@@ -70,6 +72,8 @@ DOVBRMKOD,DOVBRMDONACK,DOVBRMSIRANO from " & Islemler.MasterName & "..TDOVBIRIMD
             secBirimKodu.DisplayMember = "DOVTANKOD"
         Catch ex As Exception
             msg.Hata(ex)
+        Finally
+            baglan.Close()
         End Try
     End Sub
 
@@ -87,6 +91,8 @@ DOVBRMKOD,DOVBRMDONACK,DOVBRMSIRANO from " & Islemler.MasterName & "..TDOVBIRIMD
                 baglan.Open()
                 Dim komut As New SqlCommand
                 komut.Connection = baglan
+                Dim tran As SqlTransaction = baglan.BeginTransaction()
+                komut.Transaction = tran
                 ' Saving replaces the whole table: every stored row is deleted, then each grid row
                 ' is inserted again in grid order.
                 komut.CommandText = "DELETE FROM " & Islemler.MasterName & "..TDOVBIRIMDON"
@@ -107,6 +113,8 @@ DOVBRMKOD,DOVBRMDONACK,DOVBRMSIRANO from " & Islemler.MasterName & "..TDOVBIRIMD
                     komut.Parameters.AddWithValue("@DOVBRMSIRANO", Convert.ToString(GridViewParaDonusum.GetRowCellValue(i, "DOVBRMSIRANO")))
                     komut.ExecuteNonQuery()
                 Next i
+                tran.Commit()
+                bekle = False
                 msg.Mesaj(msg.Saved, False)
                 baglan.Close()
 
@@ -115,6 +123,8 @@ DOVBRMKOD,DOVBRMDONACK,DOVBRMSIRANO from " & Islemler.MasterName & "..TDOVBIRIMD
             End If
         Catch ex As Exception
             msg.Hata(ex)
+        Finally
+            baglan.Close()
         End Try
     End Sub
 
@@ -141,6 +151,10 @@ DOVBRMKOD,DOVBRMDONACK,DOVBRMSIRANO from " & Islemler.MasterName & "..TDOVBIRIMD
         Catch ex As Exception
             msg.Hata(ex)
         End Try
+    End Sub
+
+    Private Sub FrmParaDonusumBirimleri_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        baglan.Dispose()
     End Sub
 
     Private Sub GridViewParaDonusum_CellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles GridViewParaDonusum.CellValueChanged
