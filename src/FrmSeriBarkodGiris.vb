@@ -30,12 +30,12 @@ Public Class FrmSeriBarkodGiris
             SatirBirlestir = chkSatir.Checked
             If e.KeyCode = Keys.Enter Then
                 If txtBarKod.Text <> "" Then
-                    ' The shared connection is left open after each read, so it is closed here
-                    ' before being opened again.
+                    ' The shared connection is closed after each read; if it is still open, it is
+                    ' closed here before being opened again.
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Baglan.Open()
 
-                    Dim Command As New SqlCommand
+                    Using Command As New SqlCommand
                     Command.Connection = Baglan
                     ' The company name is joined in as the database name, while the barcode goes
                     ' in as a parameter. With no ORDER BY, a barcode on several rows matches any
@@ -44,13 +44,12 @@ Public Class FrmSeriBarkodGiris
                                           "WHERE STKBARKOD=@BarKod"
                     Command.Parameters.AddWithValue("@BarKod", txtBarKod.Text.Trim)
 
-                    Dim Oku As SqlDataReader
-                    Oku = Command.ExecuteReader
+                    Using Oku As SqlDataReader = Command.ExecuteReader
 
                     If Oku.Read Then
                         StkKod = Oku("STKBARSTKKOD").ToString.Trim
                         BarKod = Oku("STKBARKOD").ToString.Trim
-                        Miktar = txtMiktar.EditValue
+                        Miktar = If(String.IsNullOrWhiteSpace(Convert.ToString(txtMiktar.EditValue)), 0D, CDec(txtMiktar.EditValue))
                         Dim ClsType As Type
                         ClsType = Grid.GetType
                         Select Case ClsType
@@ -71,6 +70,8 @@ Public Class FrmSeriBarkodGiris
                         BarKod = ""
                         txtBarKod.Focus()
                     End If
+                    End Using
+                    End Using
                 Else
                     txtBarKod.Focus()
                 End If
@@ -78,6 +79,8 @@ Public Class FrmSeriBarkodGiris
         Catch ex As Exception
             Beep()
             Msg.Hata(ex)
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
 
