@@ -51,10 +51,13 @@ Public Class FrmTanGTIP
         Catch ex As Exception
             Msg.Hata(ex)
 
+        Finally
+            Baglan.Close()
         End Try
     End Sub
 
     Private Sub btnKaydet_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnKaydet.ItemClick
+        Dim TRN As SqlTransaction = Nothing
         Try
             ' Anything but OK leaves the stored list untouched.
             If Msg.Sor(Msg.AskSave, False) = DialogResult.OK Then
@@ -71,6 +74,8 @@ Public Class FrmTanGTIP
 
                 Dim KOMUT As SqlCommand = New SqlCommand
                 KOMUT.Connection = Baglan
+                TRN = Baglan.BeginTransaction()
+                KOMUT.Transaction = TRN
                 ' The whole table is emptied and rebuilt from the grid, so rows removed in the
                 ' grid vanish from storage.
                 KOMUT.CommandText = "DELETE FROM " & Islemler.MasterName & "..TGTIPKOD"
@@ -89,6 +94,7 @@ Public Class FrmTanGTIP
                     KOMUT.Parameters.AddWithValue("@BIRIM", GridViewGTIPTanim.GetRowCellValue(i, "BIRIM").ToString.Trim)
                     KOMUT.ExecuteNonQuery()
                 Next
+                TRN.Commit()
 
                 Msg.Mesaj(Msg.Saved, False)
                 Baglan.Close()
@@ -96,6 +102,7 @@ Public Class FrmTanGTIP
                 Exit Sub
             End If
         Catch ex As Exception
+            If TRN IsNot Nothing AndAlso TRN.Connection IsNot Nothing Then TRN.Rollback()
             Msg.Hata(ex)
         End Try
     End Sub
