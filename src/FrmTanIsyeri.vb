@@ -176,9 +176,9 @@ Public Class FrmTanIsyeri
                 Exit Sub
             End If
 
-            ' Only exactly empty text is rejected. Text of spaces passes here and is trimmed
-            ' before it is written.
-            If txtIsyeriKodu.Text = "" Then
+            ' Empty text and text of spaces are both rejected. The code is trimmed before it is
+            ' written.
+            If txtIsyeriKodu.Text.Trim = "" Then
                 Msg.Mesaj("Lütfen İş Yeri Kodu Giriniz ...", True)
                 txtIsyeriKodu.Focus()
                 Exit Sub
@@ -352,15 +352,18 @@ WHERE ISYKOD=@ISYKOD"
 
                     Catch ex As Exception
                         Try
-                            ' Only a failure of the rollback itself produces a message here.
+                            ' A failure of the rollback itself is reported separately.
                             strans.Rollback()
                         Catch exx As Exception
                             Msg.Mesaj(exx.Message, True)
                         End Try
+                        If Baglan.State = ConnectionState.Open Then Baglan.Close()
+                        Msg.Hata(ex)
                     End Try
                 End If
 
             Catch ex As Exception
+                Msg.Hata(ex)
             End Try
 
         Catch ex As Exception
@@ -419,6 +422,14 @@ WHERE ISYKOD=@ISYKOD"
             Else
                 e.Cancel = False
             End If
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub FrmTanIsyeri_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Try
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
