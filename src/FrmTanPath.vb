@@ -26,6 +26,10 @@ Public Class FrmTanPath
     ''' While true, editor text changes come from code, so they do not set bekle.
     ''' </summary>
     Dim yukleniyor As Boolean = False
+    ''' <summary>
+    ''' True only after the selected company's paths were read completely.
+    ''' </summary>
+    Dim yuklendi As Boolean = False
     Private WithEvents secSirket As DevExpress.XtraBars.BarEditItem
     Private ReadOnly PathEditors As New Dictionary(Of String, ButtonEdit)()
     ''' <summary>
@@ -234,8 +238,8 @@ Public Class FrmTanPath
 
     Private Sub BarButtonItem1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
         Try
-            ' SirketName is set only by PathGetir, so a save needs a company to have been picked.
-            If String.IsNullOrWhiteSpace(Islemler.SirketName) Then
+            ' A save needs a company picked and its paths read whole (yuklendi).
+            If String.IsNullOrWhiteSpace(Islemler.SirketName) OrElse Not yuklendi Then
                 Throw New Exception("Lütfen şirket seçimi yapınız ...")
             End If
 
@@ -325,8 +329,9 @@ Public Class FrmTanPath
 
     Sub PathGetir(sirket As String)
         Try
-            ' The company is recorded before the read, so a later save targets it even if loading
-            ' fails.
+            ' The company is recorded before the read, but a save is refused until the read
+            ' completes.
+            yuklendi = False
             Islemler.SirketName = sirket
             Yeni()
             ' This is set after Yeni, because Yeni's Finally resets it to False.
@@ -348,6 +353,7 @@ Public Class FrmTanPath
                 End If
             End While
             dr.Close()
+            yuklendi = True
             bekle = False
         Catch ex As Exception
             Msg.Hata(ex)
