@@ -29,7 +29,7 @@ Public Class FrmTanimCarGrup
         Try
             If e.KeyCode = Keys.Escape Then Me.Close()
             If e.Control AndAlso e.KeyCode = Keys.Insert Then Obredex.Views.Grid.ArayaSatir(GridViewCarGrup)
-            If e.Control AndAlso e.KeyCode = Keys.Delete Then GridViewCarGrup.DeleteRow(GridViewCarGrup.FocusedRowHandle)
+            If e.Control AndAlso e.KeyCode = Keys.Delete Then GridViewCarGrup.DeleteRow(GridViewCarGrup.FocusedRowHandle) : Bekle = True
         Catch ex As Exception
         End Try
     End Sub
@@ -171,6 +171,7 @@ VALUES(@CARGRPKOD,@CARGRPADI,@CARGRPADI2,
                     End If
                 Next
                 Transaksiyon.Commit()
+                Bekle = False
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Msg.Mesaj(Msg.Saved, False)
                 GridViewCarGrup.FocusedRowHandle = 0
@@ -188,7 +189,7 @@ VALUES(@CARGRPKOD,@CARGRPADI,@CARGRPADI2,
 
     Private Sub GridView1_CellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles GridViewCarGrup.CellValueChanged
         Try
-            ' Set on any cell edit. Only the constructor clears it.
+            ' Set on any cell edit. The constructor and a successful save clear it.
             Bekle = True
         Catch ex As Exception
 
