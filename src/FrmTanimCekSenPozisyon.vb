@@ -85,6 +85,7 @@ Public Class FrmTanimCekSenPozisyon
 
             If e.Control AndAlso e.KeyCode = Keys.Delete Then
                 GridView1.DeleteRow(GridView1.FocusedRowHandle)
+                Bekle = True
             End If
         Catch ex As Exception
         End Try
@@ -199,7 +200,7 @@ Public Class FrmTanimCekSenPozisyon
                 ' The whole list is replaced: every stored row is deleted and the grid rows are
                 ' inserted again. Both steps share one transaction, so a failure restores the
                 ' previous list.
-                cmd.CommandText = "delete from CSNPOZTIP"
+                cmd.CommandText = "delete from " & SirketName & "..CSNPOZTIP"
                 cmd.ExecuteNonQuery()
 
                 Dim i As Integer = 0
@@ -239,6 +240,7 @@ Public Class FrmTanimCekSenPozisyon
                 Next
 
                 tran.Commit()
+                Bekle = False
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
                 Msg.Mesaj(Msg.Saved, False)
