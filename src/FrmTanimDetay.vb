@@ -73,6 +73,7 @@ Public Class FrmTanimDetay
 
             If e.Control = True AndAlso e.KeyCode = Keys.Delete Then
                 GridViewDetay.DeleteRow(GridViewDetay.FocusedRowHandle)
+                Bekle = True
             End If
         Catch ex As Exception
         End Try
