@@ -8,6 +8,7 @@ Imports ObredexCommon.Obredex.Views
 Imports System.Data.SqlClient
 Imports DevExpress.XtraReports.UI
 Imports System.IO
+Imports System.Text.RegularExpressions
 
 Public Class FrmTanimDizaynTip
 
@@ -105,15 +106,15 @@ Public Class FrmTanimDizaynTip
             ElseIf txtSrg.Text.ToString.IndexOf("@PARAM3") > -1 And txtParam3.Text.Trim = "" Then
                 Msg.Mesaj("Lütfen Parametre 3 Belirtiniz ...", True)
                 Return
-            ElseIf txtSrg.Text.Trim.ToUpper.IndexOf("DELETE") <> -1 Then
+            ElseIf Regex.IsMatch(txtSrg.Text, "\bDELETE\b", RegexOptions.IgnoreCase) Then
                 Msg.Mesaj("Sorgu İçerisinde Silme İşlemi Gerçekleştirilemez ...", True)
                 txtSrg.Focus()
                 Return
-            ElseIf txtSrg.Text.Trim.ToUpper.IndexOf("UPDATE") <> -1 Then
+            ElseIf Regex.IsMatch(txtSrg.Text, "\bUPDATE\b", RegexOptions.IgnoreCase) Then
                 Msg.Mesaj("Sorgu İçerisinde Update İşlemi Gerçekleştirilemez ...", True)
                 txtSrg.Focus()
                 Return
-            ElseIf txtSrg.Text.Trim.ToUpper.IndexOf("INSERT") <> -1 Then
+            ElseIf Regex.IsMatch(txtSrg.Text, "\bINSERT\b", RegexOptions.IgnoreCase) Then
                 Msg.Mesaj("Sorgu İçerisinde Insert İşlemi Gerçekleştirilemez ...", True)
                 txtSrg.Focus()
                 Return
@@ -256,7 +257,7 @@ WHERE
             If txtDizaynCaption.Text.Trim = "" Then
 
                 Msg.Mesaj("Lütfen Dizayn Tanımı Belirtiniz ...", True)
-                txtDizaynName.Focus()
+                txtDizaynCaption.Focus()
                 Exit Sub
             End If
             If Msg.Sor(Msg.AskSave, False) = DialogResult.OK Then
@@ -500,6 +501,7 @@ WHERE DESMODUL=@DESMODUL"
 
                     Next
                 Next
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
             End If
         Catch ex As Exception
