@@ -24,7 +24,7 @@ Partial Public Class FrmTanimFisTip
                 Case Moduller.Stok
 
                     ' Failures outside the inner Try, such as in the prompt, Open or
-                    ' BeginTransaction, end in this case's outer Catch, which shows no message.
+                    ' BeginTransaction, end in this case's outer Catch, which shows the error.
                     Try
                         ' Any answer other than OK skips the save and changes nothing.
                         Dim cevap As DialogResult : cevap = Msg.Sor(Msg.AskSave, False)
@@ -44,6 +44,8 @@ Partial Public Class FrmTanimFisTip
                                 ' edit still open in it. Without this, the value being typed could
                                 ' be missed when the cells are read below.
                                 GridView1.FocusedRowHandle = -1
+                                ' Clearing the filter lets every row of the grid be counted below.
+                                GridView1.ClearColumnsFilter()
                                 ' There is no WHERE clause, so the whole table is emptied
                                 ' regardless of the module value its rows carry, then refilled
                                 ' from the grid. An empty grid leaves the table empty after
@@ -53,7 +55,7 @@ Partial Public Class FrmTanimFisTip
                                 cmd.ExecuteNonQuery()
 
                                 ' Row handles 0 to DataRowCount - 1 are the data rows in the
-                                ' view's current order. Rows hidden by an active filter are not
+                                ' view's current order. The filter was cleared above, so every row is
                                 ' counted. With zero rows the loop body never runs.
                                 For i As Integer = 0 To GridView1.DataRowCount - 1
                                     ' A row with a blank number is not inserted, and because the
@@ -103,13 +105,14 @@ Partial Public Class FrmTanimFisTip
                             Catch ex As Exception
                                 ' This undoes the delete and any inserts already run, so the table
                                 ' keeps its previous rows. If Rollback itself throws, that
-                                ' exception goes to the outer Catch and Msg.Hata is not called.
+                                ' exception goes to the outer Catch, which shows it instead.
                                 transaction.Rollback()
                                 Msg.Hata(ex)
                             End Try
 
                         End If
                     Catch ex As Exception
+                        Msg.Hata(ex)
                     End Try
 
                 Case Moduller.Cari
@@ -126,6 +129,7 @@ Partial Public Class FrmTanimFisTip
                                 ' GridView2 and CARFISTIP. The focus, delete, skip and parameter
                                 ' rules described there apply here too.
                                 GridView2.FocusedRowHandle = -1
+                                GridView2.ClearColumnsFilter()
                                 cmd.CommandText = "delete from CARFISTIP"
                                 cmd.ExecuteNonQuery()
 
@@ -163,6 +167,7 @@ Partial Public Class FrmTanimFisTip
                         End If
 
                     Catch ex As Exception
+                        Msg.Hata(ex)
                     End Try
 
                 Case Moduller.Faturalar
@@ -176,6 +181,7 @@ Partial Public Class FrmTanimFisTip
                             Dim transaction As SqlTransaction : transaction = Baglan.BeginTransaction : cmd.Transaction = transaction
                             Try
                                 GridView3.FocusedRowHandle = -1
+                                GridView3.ClearColumnsFilter()
                                 cmd.CommandText = "delete from FATFISTIP"
                                 cmd.ExecuteNonQuery()
 
@@ -228,8 +234,8 @@ Partial Public Class FrmTanimFisTip
 
                         End If
                     Catch ex As Exception
-                        ' Only this module reports failures that happen outside the transaction's
-                        ' own Try, such as a failed Open or BeginTransaction.
+                        ' As in every module, failures that happen outside the transaction's
+                        ' own Try, such as a failed Open or BeginTransaction, are reported here.
                         Msg.Hata(ex)
                     End Try
 
@@ -244,6 +250,7 @@ Partial Public Class FrmTanimFisTip
                             Dim transaction As SqlTransaction : transaction = Baglan.BeginTransaction : cmd.Transaction = transaction
                             Try
                                 GridView4.FocusedRowHandle = -1
+                                GridView4.ClearColumnsFilter()
                                 cmd.CommandText = "delete from MUHFISTIP"
                                 cmd.ExecuteNonQuery()
 
@@ -278,7 +285,7 @@ Partial Public Class FrmTanimFisTip
 
                         End If
                     Catch ex As Exception
-
+                        Msg.Hata(ex)
                     End Try
 
                 Case Moduller.CSN
@@ -292,6 +299,7 @@ Partial Public Class FrmTanimFisTip
                             Dim transaction As SqlTransaction : transaction = Baglan.BeginTransaction : cmd.Transaction = transaction
                             Try
                                 GridView5.FocusedRowHandle = -1
+                                GridView5.ClearColumnsFilter()
                                 cmd.CommandText = "delete from CSNFISTIP"
                                 cmd.ExecuteNonQuery()
 
@@ -336,6 +344,7 @@ Partial Public Class FrmTanimFisTip
                         End If
 
                     Catch ex As Exception
+                        Msg.Hata(ex)
                     End Try
 
                 Case Moduller.Irsaliyeler
@@ -349,6 +358,7 @@ Partial Public Class FrmTanimFisTip
                             Dim transaction As SqlTransaction : transaction = Baglan.BeginTransaction : cmd.Transaction = transaction
                             Try
                                 GridView6.FocusedRowHandle = -1
+                                GridView6.ClearColumnsFilter()
                                 cmd.CommandText = "delete from IRSFISTIP"
                                 cmd.ExecuteNonQuery()
 
@@ -393,6 +403,7 @@ Partial Public Class FrmTanimFisTip
                         End If
 
                     Catch ex As Exception
+                        Msg.Hata(ex)
                     End Try
 
                 Case Moduller.Transfer
@@ -406,6 +417,7 @@ Partial Public Class FrmTanimFisTip
                             Dim transaction As SqlTransaction : transaction = Baglan.BeginTransaction : cmd.Transaction = transaction
                             Try
                                 GridView7.FocusedRowHandle = -1
+                                GridView7.ClearColumnsFilter()
                                 ' The table is TURTFISTIP, while its columns and the grid fields
                                 ' use the URT prefix. The module value written is
                                 ' Moduller.Transfer.
@@ -446,6 +458,7 @@ Partial Public Class FrmTanimFisTip
                         End If
 
                     Catch ex As Exception
+                        Msg.Hata(ex)
                     End Try
 
                 Case Moduller.Siparisler
@@ -459,6 +472,7 @@ Partial Public Class FrmTanimFisTip
                             Dim transaction As SqlTransaction : transaction = Baglan.BeginTransaction : cmd.Transaction = transaction
                             Try
                                 GridView9.FocusedRowHandle = -1
+                                GridView9.ClearColumnsFilter()
                                 cmd.CommandText = "delete from SIPFISTIP"
                                 cmd.ExecuteNonQuery()
 
@@ -506,6 +520,7 @@ Partial Public Class FrmTanimFisTip
                         End If
 
                     Catch ex As Exception
+                        Msg.Hata(ex)
                     End Try
 
                 Case Moduller.Kasa
@@ -518,6 +533,7 @@ Partial Public Class FrmTanimFisTip
                             Dim transaction As SqlTransaction : transaction = Baglan.BeginTransaction : cmd.Transaction = transaction
                             Try
                                 GridView10.FocusedRowHandle = -1
+                                GridView10.ClearColumnsFilter()
                                 cmd.CommandText = "delete from KASFISTIP"
                                 cmd.ExecuteNonQuery()
 
@@ -554,7 +570,7 @@ Partial Public Class FrmTanimFisTip
 
                         End If
                     Catch ex As Exception
-
+                        Msg.Hata(ex)
                     End Try
 
                 Case Moduller.Banka
@@ -567,6 +583,7 @@ Partial Public Class FrmTanimFisTip
                             Dim transaction As SqlTransaction : transaction = Baglan.BeginTransaction : cmd.Transaction = transaction
                             Try
                                 GridView11.FocusedRowHandle = -1
+                                GridView11.ClearColumnsFilter()
                                 cmd.CommandText = "delete from BANFISTIP"
                                 cmd.ExecuteNonQuery()
 
@@ -604,7 +621,7 @@ Partial Public Class FrmTanimFisTip
 
                         End If
                     Catch ex As Exception
-
+                        Msg.Hata(ex)
                     End Try
 
                 Case Moduller.Satislar
@@ -617,6 +634,7 @@ Partial Public Class FrmTanimFisTip
                             Dim transaction As SqlTransaction : transaction = Baglan.BeginTransaction : cmd.Transaction = transaction
                             Try
                                 GridView13.FocusedRowHandle = -1
+                                GridView13.ClearColumnsFilter()
                                 cmd.CommandText = "delete from SATFISTIP"
                                 cmd.ExecuteNonQuery()
 
@@ -659,12 +677,12 @@ Partial Public Class FrmTanimFisTip
 
                         End If
                     Catch ex As Exception
-
+                        Msg.Hata(ex)
                     End Try
 
             End Select
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
