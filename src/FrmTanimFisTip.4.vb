@@ -96,7 +96,7 @@ Partial Public Class FrmTanimFisTip
     End Sub
     ''' <summary>
     ''' Opens a picker for the Cari grid, and only when Mdl is Cari. Any exception here is caught
-    ''' and not reported.
+    ''' and passed to Msg.Hata.
     ''' </summary>
     Private Sub carbttn_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles carbttn.ButtonClick
         Try
@@ -131,6 +131,7 @@ Partial Public Class FrmTanimFisTip
 
             End Select
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     ''' <summary>
@@ -228,6 +229,7 @@ Partial Public Class FrmTanimFisTip
 
             End Select
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     ''' <summary>
