@@ -25,52 +25,58 @@ Partial Public Class FrmTanimFisTip
 
                     ' A choice is written only when the picker closes with OK. Cancelling leaves
                     ' the cell as it was. Only the first selected entry, Result(0), is used.
-                    Dim x As New FrmListEvrakNo(Enums.Moduller.Banka)
-                    If x.ShowDialog = DialogResult.OK Then
-                        GridView11.SetFocusedRowCellValue(GridView11.FocusedColumn.FieldName, x.Result(0).EvrSiraNo)
-                    End If
+                    Using x As New FrmListEvrakNo(Enums.Moduller.Banka)
+                        If x.ShowDialog = DialogResult.OK Then
+                            GridView11.SetFocusedRowCellValue(GridView11.FocusedColumn.FieldName, x.Result(0).EvrSiraNo)
+                        End If
+                    End Using
                 End If
                 If FildName = GridColumn83.FieldName Then
 
-                    Dim x As New FrmBankaFisTipList
-                    If x.ShowDialog = DialogResult.OK Then
-                        GridView11.SetFocusedRowCellValue(GridView11.FocusedColumn.FieldName, x.Result(0).FisTipNo)
+                    Using x As New FrmBankaFisTipList
+                        If x.ShowDialog = DialogResult.OK Then
+                            GridView11.SetFocusedRowCellValue(GridView11.FocusedColumn.FieldName, x.Result(0).FisTipNo)
 
-                    End If
+                        End If
+                    End Using
                 End If
                 If FildName = GridColumn84.FieldName Then
 
-                    Dim x As New FrmMuhFisTipList
-                    If x.ShowDialog = DialogResult.OK Then
-                        GridView11.SetFocusedRowCellValue(GridView11.FocusedColumn.FieldName, x.Result(0).FisTipNo)
+                    Using x As New FrmMuhFisTipList
+                        If x.ShowDialog = DialogResult.OK Then
+                            GridView11.SetFocusedRowCellValue(GridView11.FocusedColumn.FieldName, x.Result(0).FisTipNo)
 
-                    End If
+                        End If
+                    End Using
                 End If
                 If FildName = GridColumn85.FieldName Then
 
-                    Dim x As New FrmKasaFisTipList
-                    If x.ShowDialog = DialogResult.OK Then
-                        GridView11.SetFocusedRowCellValue(GridView11.FocusedColumn.FieldName, x.Result(0).FisTipNo)
+                    Using x As New FrmKasaFisTipList
+                        If x.ShowDialog = DialogResult.OK Then
+                            GridView11.SetFocusedRowCellValue(GridView11.FocusedColumn.FieldName, x.Result(0).FisTipNo)
 
-                    End If
+                        End If
+                    End Using
                 End If
                 If FildName = GridColumn86.FieldName Then
 
-                    Dim x As New FrmCarFisTipList
-                    If x.ShowDialog = DialogResult.OK Then
-                        GridView11.SetFocusedRowCellValue(GridView11.FocusedColumn.FieldName, x.Result(0).FisTipNo)
+                    Using x As New FrmCarFisTipList
+                        If x.ShowDialog = DialogResult.OK Then
+                            GridView11.SetFocusedRowCellValue(GridView11.FocusedColumn.FieldName, x.Result(0).FisTipNo)
 
-                    End If
+                        End If
+                    End Using
                 End If
                 If FildName = GridColumn149.FieldName Then
 
                     ' This column stores the account group code, not a voucher type number like
                     ' the columns above.
-                    Dim x As New FrmListMuhSınıfGrup
-                    If x.ShowDialog = DialogResult.OK Then
-                        GridView11.SetFocusedRowCellValue(GridView11.FocusedColumn.FieldName, x.Result(0).GrupKod)
+                    Using x As New FrmListMuhSınıfGrup
+                        If x.ShowDialog = DialogResult.OK Then
+                            GridView11.SetFocusedRowCellValue(GridView11.FocusedColumn.FieldName, x.Result(0).GrupKod)
 
-                    End If
+                        End If
+                    End Using
                 End If
 
         End Select
@@ -91,34 +97,38 @@ Partial Public Class FrmTanimFisTip
 
                     ' Lists numbering series for the offer module and writes the chosen series
                     ' number into the focused row's cell.
-                    Dim x As New FrmListEvrakNo(Enums.Moduller.Teklif)
-                    If x.ShowDialog = DialogResult.OK Then
-                        GridView13.SetFocusedRowCellValue(GridView13.FocusedColumn.FieldName, x.Result(0).EvrSiraNo)
-                    End If
+                    Using x As New FrmListEvrakNo(Enums.Moduller.Teklif)
+                        If x.ShowDialog = DialogResult.OK Then
+                            GridView13.SetFocusedRowCellValue(GridView13.FocusedColumn.FieldName, x.Result(0).EvrSiraNo)
+                        End If
+                    End Using
                 End If
                 If FildName = GridColumn153.FieldName Then
 
-                    Dim x As New FrmIrsFisTipList
-                    If x.ShowDialog = DialogResult.OK Then
-                        GridView13.SetFocusedRowCellValue(GridView13.FocusedColumn.FieldName, x.Result(0).FisTipNo)
+                    Using x As New FrmIrsFisTipList
+                        If x.ShowDialog = DialogResult.OK Then
+                            GridView13.SetFocusedRowCellValue(GridView13.FocusedColumn.FieldName, x.Result(0).FisTipNo)
 
-                    End If
+                        End If
+                    End Using
                 End If
                 If FildName = GridColumn154.FieldName Then
 
-                    Dim x As New FrmFatFisTipList
-                    If x.ShowDialog = DialogResult.OK Then
-                        GridView13.SetFocusedRowCellValue(GridView13.FocusedColumn.FieldName, x.Result(0).FisTipNo)
+                    Using x As New FrmFatFisTipList
+                        If x.ShowDialog = DialogResult.OK Then
+                            GridView13.SetFocusedRowCellValue(GridView13.FocusedColumn.FieldName, x.Result(0).FisTipNo)
 
-                    End If
+                        End If
+                    End Using
                 End If
                 If FildName = GridColumn155.FieldName Then
 
-                    Dim x As New FrmSipFisTipList
-                    If x.ShowDialog = DialogResult.OK Then
-                        GridView13.SetFocusedRowCellValue(GridView13.FocusedColumn.FieldName, x.Result(0).FisTipNo)
+                    Using x As New FrmSipFisTipList
+                        If x.ShowDialog = DialogResult.OK Then
+                            GridView13.SetFocusedRowCellValue(GridView13.FocusedColumn.FieldName, x.Result(0).FisTipNo)
 
-                    End If
+                        End If
+                    End Using
                 End If
 
         End Select
