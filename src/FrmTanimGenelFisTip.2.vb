@@ -492,9 +492,22 @@ Partial Public Class FrmTanimGenelFisTip
             ' unbound grids.
             XtraTabControl1.ShowTabHeader = DevExpress.Utils.DefaultBoolean.True
 
-            ' The list setting with the value 50 is applied to GridView1 whichever module the form
+            ' The list setting with the value 50 is applied to the grid of the module the form
             ' was opened for.
-            Dim wgrid As ObredexCommon.Obredex.Views.Grid = New ObredexCommon.Obredex.Views.Grid(GridView1)
+            Dim wgrid As ObredexCommon.Obredex.Views.Grid
+            Select Case Mdl
+                Case Obredex.Enums.Moduller.Cari : wgrid = New ObredexCommon.Obredex.Views.Grid(GridView2)
+                Case Obredex.Enums.Moduller.Fatura : wgrid = New ObredexCommon.Obredex.Views.Grid(GridView3)
+                Case Obredex.Enums.Moduller.Muhasebe : wgrid = New ObredexCommon.Obredex.Views.Grid(GridView4)
+                Case Obredex.Enums.Moduller.CekSenet : wgrid = New ObredexCommon.Obredex.Views.Grid(GridView5)
+                Case Obredex.Enums.Moduller.Irsaliye : wgrid = New ObredexCommon.Obredex.Views.Grid(GridView6)
+                Case Obredex.Enums.Moduller.Uretim : wgrid = New ObredexCommon.Obredex.Views.Grid(GridView7)
+                Case Obredex.Enums.Moduller.Siparis : wgrid = New ObredexCommon.Obredex.Views.Grid(GridView9)
+                Case Obredex.Enums.Moduller.Kasa : wgrid = New ObredexCommon.Obredex.Views.Grid(GridView10)
+                Case Obredex.Enums.Moduller.Banka : wgrid = New ObredexCommon.Obredex.Views.Grid(GridView11)
+                Case Obredex.Enums.Moduller.SatinAlma : wgrid = New ObredexCommon.Obredex.Views.Grid(GridView13)
+                Case Else : wgrid = New ObredexCommon.Obredex.Views.Grid(GridView1)
+            End Select
             wgrid.VeriListeAyar(50)
 
 
