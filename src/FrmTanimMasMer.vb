@@ -32,7 +32,8 @@ Public Class FrmTanimMasMer
             Command.CommandText = "select * from " & SirketName & "..MASRAFMER with(nolock) ORDER BY MASMERKOD"
             DataFill.View(Command, GridControl1)
         Catch ex As Exception
-
+            BarButtonItem1.Enabled = False
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -87,7 +88,7 @@ Public Class FrmTanimMasMer
                     ' Every row is deleted first, so after a save the table holds exactly the
                     ' grid's rows. Rows removed with Ctrl+Del, or never loaded, are gone once this
                     ' commits.
-                    Komut.CommandText = "delete from MASRAFMER "
+                    Komut.CommandText = "delete from " & SirketName & "..MASRAFMER "
                     Komut.ExecuteNonQuery()
                     Dim Kod As Integer = 0
                     For i As Integer = 0 To GridView1.DataRowCount - 1
@@ -126,6 +127,7 @@ Public Class FrmTanimMasMer
                         End If
                     Next
                     Tran.Commit()
+                    Bekle = False
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Msg.Mesaj(Msg.Saved, False)
                     GridView1.FocusedRowHandle = 0
