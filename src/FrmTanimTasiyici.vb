@@ -106,6 +106,11 @@ Public Class FrmTanimTasiyici
         Try
             ' Of the three title lines at least one must be filled, and the same holds for the
             ' three contact lines. Each tax field and the ID number is required on its own.
+            If txtTasKod.Text.Trim = "" Then
+                Msg.Mesaj("Lütfen Taşıyıcı Kodunu Giriniz ...", True)
+                txtTasKod.Focus()
+                Exit Sub
+            End If
             If txtTasUnvan.Text = "" And txtTasUnvan2.Text = "" And txtTasUnvan3.Text = "" Then
                 Msg.Mesaj("Lütfen Taşıyıcı Ünvanı Giriniz ...", True)
                 txtTasUnvan.Focus()
