@@ -220,6 +220,7 @@ Public Class FrmTanimTeslimat
             Dim rs As DialogResult
             rs = Msg.Sor(Msg.AskDelete, True)
             If rs <> DialogResult.OK Then
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Exit Sub
             End If
             komut.CommandText = "Delete from " & SirketName & "..TTANTESLIMAT Where TESLIMID =@id"
