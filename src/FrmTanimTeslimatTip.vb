@@ -125,6 +125,10 @@ Public Class FrmTanimTeslimatTip
             Msg.Mesaj(Msg.Saved, False)
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            If Baglan.State = ConnectionState.Open Then
+                Baglan.Close()
+            End If
         End Try
     End Sub
 
@@ -134,7 +138,7 @@ Public Class FrmTanimTeslimatTip
             If GridView1.FocusedRowHandle >= 0 Then
                 txtId.Text = GridView1.GetFocusedRowCellValue("TESID").ToString.Trim
                 txtAciklama.Text = GridView1.GetFocusedRowCellValue("TESACIKLAMA").ToString.Trim
-                txtGcFlag.EditValue = GridView1.GetFocusedRowCellValue("TESGCFLAG").ToString.Trim
+                txtGcFlag.EditValue = Convert.ToInt32(GridView1.GetFocusedRowCellValue("TESGCFLAG"))
             End If
         Catch ex As Exception
         End Try
