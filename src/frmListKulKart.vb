@@ -54,6 +54,7 @@ Public Class FrmListKulKart
             ObredexCommon.Obredex.Data.DataFill.View(Command, GridControl1)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -79,18 +80,18 @@ Public Class FrmListKulKart
                 If GridViewListKulkart.SelectedRowsCount = 0 Then
                     Dim DR As DataRow = GridViewListKulkart.GetDataRow(GridViewListKulkart.FocusedRowHandle)
                     Result.Add(New IResult With {
-                               .KulKod = DR("KULKOD"),
-                               .KulAdı = DR("KULADI"),
-                               .Departman = DR("KULDEPARTMAN")
+                               .KulKod = DR("KULKOD").ToString(),
+                               .KulAdı = DR("KULADI").ToString(),
+                               .Departman = DR("KULDEPARTMAN").ToString()
                                })
                 Else
                     For I = 0 To GridViewListKulkart.DataRowCount - 1
                         If GridViewListKulkart.IsRowSelected(I) Then
                             Dim DR As DataRow = GridViewListKulkart.GetDataRow(I)
                             Result.Add(New IResult With {
-                               .KulKod = DR("KULKOD"),
-                               .KulAdı = DR("KULADI"),
-                               .Departman = DR("KULDEPARTMAN")
+                               .KulKod = DR("KULKOD").ToString(),
+                               .KulAdı = DR("KULADI").ToString(),
+                               .Departman = DR("KULDEPARTMAN").ToString()
                                })
                         End If
                     Next
