@@ -305,7 +305,7 @@ Partial Public Class FrmProfil
                 BenimMenuKaydiEkle(hedefTablo, 3, openFileDialogDis.FileName, IO.Path.GetFileNameWithoutExtension(dosyaBilgisi.Name), "")
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub txtSifre_Properties_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtSifre.ButtonClick
@@ -417,12 +417,13 @@ Partial Public Class FrmProfil
     End Sub
 
     Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTest.Click
+        Dim transaction As SqlTransaction = Nothing
         Try
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim StrSQL As New SqlCommand
             StrSQL.Connection = Baglan
-            Dim transaction As SqlTransaction = Baglan.BeginTransaction()
+            transaction = Baglan.BeginTransaction()
             StrSQL.Transaction = transaction
 
             If txtEposta.Text = "" Then
@@ -446,8 +447,7 @@ Partial Public Class FrmProfil
             End If
 
             Try
-                Dim Mail As New System.Net.Mail.MailMessage
-                Dim Smtp As New System.Net.Mail.SmtpClient
+                Using Mail As New System.Net.Mail.MailMessage, Smtp As New System.Net.Mail.SmtpClient
                 Mail.From = New System.Net.Mail.MailAddress(txtEposta.Text, txtEpostaAd.Text)
                 Mail.To.Add(txtEposta.Text)
                 Mail.IsBodyHtml = True
@@ -460,6 +460,7 @@ Partial Public Class FrmProfil
                 Smtp.Send(Mail)
                 transaction.Commit()
                 Msg.Mesaj("Başarıyla Gönderildi ...", False)
+                End Using
             Catch ex As Exception
                 Try
                     Msg.Mesaj("Lütfen E-Posta Bilgilerinizi Doğru Şekilde Doldurunuz ...", True)
@@ -470,7 +471,10 @@ Partial Public Class FrmProfil
                 Msg.Hata(ex)
             End Try
         Catch ex As Exception
-
+            Msg.Hata(ex)
+        Finally
+            If transaction IsNot Nothing Then transaction.Dispose()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
 
