@@ -184,7 +184,7 @@ Partial Class FrmListIsyeri
         Me.GridColumn1.Caption = "İşyeri Kodu"
         Me.GridColumn1.FieldName = "ISYKOD"
         Me.GridColumn1.Name = "GridColumn1"
-        Me.GridColumn1.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(CType((DevExpress.Data.SummaryItemType.Count Or DevExpress.Data.SummaryItemType.Count), DevExpress.Data.SummaryItemType), "MASMERKOD", "{0}")})
+        Me.GridColumn1.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(CType((DevExpress.Data.SummaryItemType.Count Or DevExpress.Data.SummaryItemType.Count), DevExpress.Data.SummaryItemType), "ISYKOD", "{0}")})
         Me.GridColumn1.Visible = True
         Me.GridColumn1.VisibleIndex = 0
         Me.GridColumn1.Width = 77

@@ -73,7 +73,7 @@ Partial Class FrmListOdeme
         Me.TEVNO.Caption = "Ödeme Kodu"
         Me.TEVNO.FieldName = "ODELISKOD"
         Me.TEVNO.Name = "TEVNO"
-        Me.TEVNO.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "TEVNO", "{0}")})
+        Me.TEVNO.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "ODELISKOD", "{0}")})
         Me.TEVNO.Visible = True
         Me.TEVNO.VisibleIndex = 0
         Me.TEVNO.Width = 202
