@@ -480,8 +480,9 @@ VALUES(" & 1 & ",@Kod,@Ad,@Aciklama,@ItemNo,@StkTip,
     Private Sub XtraTabControl1_CustomHeaderButtonClick(sender As Object, e As DevExpress.XtraTab.ViewInfo.CustomHeaderButtonEventArgs) Handles XtraTabControl1.CustomHeaderButtonClick
         Try
             ' The export always takes the price grid, whichever tab is showing.
-            Dim Disaridan As New FrmExport(GridViewCarFiyat, Text)
-            Disaridan.ShowDialog()
+            Using Disaridan As New FrmExport(GridViewCarFiyat, Text)
+                Disaridan.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -551,6 +552,7 @@ order by CARKOD"
 
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

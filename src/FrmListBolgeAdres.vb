@@ -121,14 +121,16 @@ Public Class FrmListBolgeAdres
             DataFill.View(Command, GridControl1)
             komut.Parameters.Clear()
         Catch ex As Exception
+            komut.Parameters.Clear()
             Msg.Hata(ex)
         End Try
     End Sub
 
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim Export As New FrmExport(GridView1, Name)
-            Export.ShowDialog()
+            Using Export As New FrmExport(GridView1, Name)
+                Export.ShowDialog()
+            End Using
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

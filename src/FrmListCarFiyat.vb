@@ -82,7 +82,7 @@ Public Class FrmListCarFiyat
             saveRestore.EventObject(GridViewCarFiyList, Name)
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Public Sub List()
@@ -94,6 +94,7 @@ Public Class FrmListCarFiyat
             Islemler.Command.CommandText = "select * from " & Islemler.SirketName & "..CARFIYAT WITH(NOLOCK) WHERE CARFIYKOD + ' ' + CARFIYADI + ' ' + CARFIYACIKLAMA LIKE '%' + '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "'+'%'"
             Obredex.Data.DataFill.View(Islemler.Command, GridControl1)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

@@ -53,8 +53,9 @@ Public Class FrmListCarGrup
     End Sub
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim exportData As New FrmExport(GridView1, Text)
-            exportData.ShowDialog()
+            Using exportData As New FrmExport(GridView1, Text)
+                exportData.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -100,6 +101,7 @@ Public Class FrmListCarGrup
             If e.KeyCode = Keys.Up Then
                 If GridView1.FocusedRowHandle = 0 Then
                     GridView1.FocusedRowHandle = GridView1.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.Prior Then
                 If GridView1.FocusedRowHandle = 0 Then
@@ -107,6 +109,7 @@ Public Class FrmListCarGrup
                 End If
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Next) And GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 Then
                 GridView1.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 ' Enter uses the same selection path as a double-click.
                 GridControl1_DoubleClick(sender, e)

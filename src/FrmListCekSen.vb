@@ -83,8 +83,9 @@ Public Class FrmListCekSen
 
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim frm As New FrmExport(GridView1, Name)
-            frm.ShowDialog()
+            Using frm As New FrmExport(GridView1, Name)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -110,6 +111,7 @@ Public Class FrmListCekSen
                 ' Up on the first row wraps to the last row.
                 If GridView1.FocusedRowHandle = 0 Then
                     GridView1.FocusedRowHandle = GridView1.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.Prior Then
                 If GridView1.FocusedRowHandle = 0 Then
@@ -118,6 +120,7 @@ Public Class FrmListCekSen
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Next) And GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 Then
                 ' Down or PageDown on the last row wraps to the first row.
                 GridView1.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 GridControl1_DoubleClick(sender, e)
             ElseIf e.KeyCode = Keys.Escape Then

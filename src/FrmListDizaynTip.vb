@@ -153,6 +153,7 @@ Public Class FrmListDizaynTip
         Catch ex As Exception
             Call Msg.Hata(ex)
         Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
     Public Sub PrintGridData(DizName As String)
@@ -415,8 +416,9 @@ Public Class FrmListDizaynTip
                 Case 1
                     XtReport.PrintDialog()
                 Case 2
-                    Dim Form1 As New FrmExport(XtReport, DizCaption)
-                    Form1.ShowDialog()
+                    Using Form1 As New FrmExport(XtReport, DizCaption)
+                        Form1.ShowDialog()
+                    End Using
             End Select
         Catch ex As Exception
             Call Msg.Hata(ex)

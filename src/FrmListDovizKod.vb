@@ -41,8 +41,9 @@ Public Class FrmListDovizKod
 
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim dis As New FrmExport(GridViewDovList, Name)
-            dis.ShowDialog()
+            Using dis As New FrmExport(GridViewDovList, Name)
+                dis.ShowDialog()
+            End Using
         Catch ex As Exception
 
         End Try
@@ -71,6 +72,7 @@ Public Class FrmListDovizKod
             If e.KeyCode = Keys.Up Then
                 If GridViewDovList.FocusedRowHandle = 0 Then
                     GridViewDovList.FocusedRowHandle = GridViewDovList.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.Prior Then
                 If GridViewDovList.FocusedRowHandle = 0 Then
@@ -78,6 +80,7 @@ Public Class FrmListDovizKod
                 End If
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Next) And GridViewDovList.FocusedRowHandle = GridViewDovList.DataRowCount - 1 Then
                 GridViewDovList.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 GridControl1_DoubleClick(sender, e)
             ElseIf e.KeyCode = Keys.Escape Then

@@ -90,8 +90,9 @@ Public Class FrmListDovizKurlari
 
     Private Sub btnDisaVer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisaVer.ItemClick
         Try
-            Dim frmExport As New FrmExport(GridViewDovKurList, "Döviz Kurları")
-            frmExport.ShowDialog()
+            Using frmExport As New FrmExport(GridViewDovKurList, "Döviz Kurları")
+                frmExport.ShowDialog()
+            End Using
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

@@ -16,7 +16,7 @@ Public Class FrmListDovizTur
             Dim Set_ As New ObredexCommon.Obredex.Editors.SaveRestore(ObredexCommon.Islemler.LayoutPath, ObredexCommon.Islemler.KulKod)
             Set_.EventObject(GridViewDovTur, Name)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Sub List()
@@ -34,8 +34,9 @@ Public Class FrmListDovizTur
 
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim Form As New FrmExport(GridViewDovTur, Name)
-            Form.ShowDialog()
+            Using Form As New FrmExport(GridViewDovTur, Name)
+                Form.ShowDialog()
+            End Using
         Catch ex As Exception
 
         End Try
@@ -69,6 +70,7 @@ Public Class FrmListDovizTur
                 ' Up on the first row wraps to the last row.
                 If GridViewDovTur.FocusedRowHandle = 0 Then
                     GridViewDovTur.FocusedRowHandle = Me.GridViewDovTur.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.Prior Then '33
                 If GridViewDovTur.FocusedRowHandle = 0 Then
@@ -76,6 +78,7 @@ Public Class FrmListDovizTur
                 End If
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Next) And GridViewDovTur.FocusedRowHandle = Me.GridViewDovTur.DataRowCount - 1 Then '40 aşağı ok '34 sayfa aşağı
                 GridViewDovTur.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 ' Enter picks the row the same way as a double-click.
                 GridControl1_DoubleClick(sender, e)

@@ -28,7 +28,7 @@ Public Class FrmListEvrakNo
             'BİTTİ-SatırDüzeniKayıtGeri
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Sub List()
@@ -46,8 +46,9 @@ Public Class FrmListEvrakNo
 
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim Ftx As New FrmExport(GridView1, Me.Name)
-            Ftx.ShowDialog()
+            Using Ftx As New FrmExport(GridView1, Me.Name)
+                Ftx.ShowDialog()
+            End Using
         Catch ex As Exception
 
         End Try
@@ -77,6 +78,7 @@ Public Class FrmListEvrakNo
                 '-------------------------------------------
                 If GridView1.FocusedRowHandle = 0 Then
                     GridView1.FocusedRowHandle = GridView1.DataRowCount - 1
+                    e.Handled = True
                 End If
                 '-------------------------------------------
             ElseIf e.KeyCode = Keys.PageUp Then
@@ -88,6 +90,7 @@ Public Class FrmListEvrakNo
             ElseIf (e.KeyCode = System.Windows.Forms.Keys.Down Or e.KeyCode = Keys.PageDown) And GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 Then
                 '-------------------------------------------
                 GridView1.FocusedRowHandle = 0
+                e.Handled = True
                 '-------------------------------------------
             ElseIf e.KeyCode = Keys.Enter Then
                 '-------------------------------------------

@@ -73,7 +73,7 @@ Public Class FrmListHizmet
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             GridControl1.DataSource = Tablo
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -209,8 +209,9 @@ Public Class FrmListHizmet
 
     Private Sub btnDisaVer_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnDisaVer.ItemClick
         Try
-            Dim Export As New FrmExport(GridViewHizList, Me.Text)
-            Export.ShowDialog()
+            Using Export As New FrmExport(GridViewHizList, Me.Text)
+                Export.ShowDialog()
+            End Using
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

@@ -76,8 +76,9 @@ Public Class FrmListIstisna
 
         Try
 
-            Dim frm As New FrmExport(GridViewIstisna, "İstisna Listesi")
-            frm.ShowDialog()
+            Using frm As New FrmExport(GridViewIstisna, "İstisna Listesi")
+                frm.ShowDialog()
+            End Using
 
         Catch ex As Exception
             Msg.Hata(ex)
@@ -129,6 +130,7 @@ Public Class FrmListIstisna
             If e.KeyCode = Keys.Up Then
                 If GridViewIstisna.FocusedRowHandle = 0 Then
                     GridViewIstisna.FocusedRowHandle = GridViewIstisna.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.PageUp Then
                 If GridViewIstisna.FocusedRowHandle = 0 Then
@@ -136,6 +138,7 @@ Public Class FrmListIstisna
                 End If
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown) And GridViewIstisna.FocusedRowHandle = GridViewIstisna.DataRowCount - 1 Then
                 GridViewIstisna.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 GridControl1_DoubleClick(sender, e)
             ElseIf e.KeyCode = Keys.Escape Then

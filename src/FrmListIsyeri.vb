@@ -34,7 +34,7 @@ Public Class FrmListIsyeri
     End Class
     Sub List()
 
-        ' Failures here are not reported; the grid keeps whatever it showed before.
+        ' A failure here is reported; the grid keeps whatever it showed before.
         Try
             ' The filter runs against code, a space and title joined together, so one search can
             ' span both, e.g. "001 Mer". A NULL title is treated as empty, so such a row still
@@ -52,6 +52,7 @@ Public Class FrmListIsyeri
             Obredex.Data.DataFill.View(Command, GridControl1)
             Command.Parameters.Clear()
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     Public Sub New(ByVal _FormDialog As Boolean)
@@ -80,7 +81,7 @@ Public Class FrmListIsyeri
             grid.ListeAyar(50, True)
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -134,6 +135,7 @@ Public Class FrmListIsyeri
             If e.KeyCode = 38 Then
                 If GridViewIsyeriList.FocusedRowHandle = 0 Then
                     GridViewIsyeriList.FocusedRowHandle = GridViewIsyeriList.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = 33 Then
                 If GridViewIsyeriList.FocusedRowHandle = 0 Then
@@ -141,6 +143,7 @@ Public Class FrmListIsyeri
                 End If
             ElseIf (e.KeyCode = 40 Or e.KeyCode = 34) And GridViewIsyeriList.FocusedRowHandle = GridViewIsyeriList.DataRowCount - 1 Then
                 GridViewIsyeriList.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = 13 Then
                 ' Enter takes the same path as double-click, so it picks in dialog mode and edits
                 ' otherwise.
@@ -211,8 +214,9 @@ Public Class FrmListIsyeri
     Private Sub btnDisaVer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisaVer.ItemClick
         Try
 
-            Dim export As New FrmExport(GridViewIsyeriList, "İşyeri Listesi")
-            export.ShowDialog()
+            Using export As New FrmExport(GridViewIsyeriList, "İşyeri Listesi")
+                export.ShowDialog()
+            End Using
 
         Catch ex As Exception
             Msg.Hata(ex)

@@ -32,6 +32,7 @@ Public Class FrmListMasMer
             ' Grid layout is kept per user code and form name.
             _GridLayout.EventObject(GridView1, Name)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Sub List()
@@ -48,7 +49,9 @@ Public Class FrmListMasMer
     End Sub
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim _disaAktar As New FrmExport(GridView1, Name) : _disaAktar.ShowDialog()
+            Using _disaAktar As New FrmExport(GridView1, Name)
+                _disaAktar.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -82,11 +85,12 @@ Public Class FrmListMasMer
         Try
             If e.KeyCode = Keys.Up Then
                 ' Up on the first row wraps to the last row.
-                If GridView1.FocusedRowHandle = 0 Then GridView1.FocusedRowHandle = GridView1.DataRowCount - 1
+                If GridView1.FocusedRowHandle = 0 Then GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 : e.Handled = True
             ElseIf e.KeyCode = Keys.PageUp Then
                 If GridView1.FocusedRowHandle = 0 Then txtAra.Focus()
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown) And GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 Then
                 GridView1.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 GridControl1_DoubleClick(sender, e)
             ElseIf e.KeyCode = Keys.Escape Then

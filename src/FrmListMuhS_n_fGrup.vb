@@ -26,6 +26,7 @@ Public Class FrmListMuhSınıfGrup
             Dim SaveR As New Editors.SaveRestore(Islemler.LayoutPath, Islemler.KulKod)
             SaveR.EventObject(GridView1, Me.Name)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -38,14 +39,16 @@ Public Class FrmListMuhSınıfGrup
 
             Data.DataFill.View(Islemler.Command, GridControl1)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
 
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim Frm As New FrmExport(GridView1, Me.Name)
-            Frm.ShowDialog()
+            Using Frm As New FrmExport(GridView1, Me.Name)
+                Frm.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -63,6 +66,7 @@ Public Class FrmListMuhSınıfGrup
                 Me.DialogResult = DialogResult.OK
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -81,6 +85,7 @@ Public Class FrmListMuhSınıfGrup
                 If GridView1.FocusedRowHandle = 0 Then
                     ' Up on the first row wraps to the last row.
                     GridView1.FocusedRowHandle = GridView1.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.PageUp Then
                 If GridView1.FocusedRowHandle = 0 Then
@@ -88,6 +93,7 @@ Public Class FrmListMuhSınıfGrup
                 End If
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown) And GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 Then
                 GridView1.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 GridControl1_DoubleClick(sender, e)
             ElseIf e.KeyCode = Keys.Escape Then

@@ -45,7 +45,7 @@ Public Class FrmListOdeme
                 _Grid.EditSettings()
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -142,8 +142,9 @@ Public Class FrmListOdeme
 
     Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
         Try
-            Dim Frm As New FrmExport(GridView1, "Uluslararası Ödeme Çeşitleri")
-            Frm.ShowDialog()
+            Using Frm As New FrmExport(GridView1, "Uluslararası Ödeme Çeşitleri")
+                Frm.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -170,6 +171,7 @@ Public Class FrmListOdeme
                 ' last row jumps to the first.
                 If GridView1.FocusedRowHandle = 0 Then
                     GridView1.FocusedRowHandle = GridView1.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.PageUp Then
                 If GridView1.FocusedRowHandle = 0 Then
@@ -177,6 +179,7 @@ Public Class FrmListOdeme
                 End If
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown) And GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 Then
                 GridView1.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 GridControl1_DoubleClick(sender, e)
             ElseIf e.KeyCode = Keys.Escape Then

@@ -27,6 +27,7 @@ Public Class FrmListOperator
             GridViewListOperator.OptionsSelection.MultiSelectMode = DevExpress.XtraGrid.Views.Grid.GridMultiSelectMode.RowSelect
             GridViewListOperator.OptionsSelection.MultiSelect = True
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -48,8 +49,9 @@ Public Class FrmListOperator
 
     Private Sub GroupControl2_CustomButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim Export As New FrmExport(GridViewListOperator, Name)
-            Export.ShowDialog()
+            Using Export As New FrmExport(GridViewListOperator, Name)
+                Export.ShowDialog()
+            End Using
 
         Catch ex As Exception
 
@@ -76,13 +78,14 @@ Public Class FrmListOperator
         Try
             If e.KeyCode = Keys.Up Then
                 ' Up on the first row wraps to the last row.
-                If GridViewListOperator.FocusedRowHandle = 0 Then GridViewListOperator.FocusedRowHandle = GridViewListOperator.DataRowCount - 1
+                If GridViewListOperator.FocusedRowHandle = 0 Then GridViewListOperator.FocusedRowHandle = GridViewListOperator.DataRowCount - 1 : e.Handled = True
 
             ElseIf e.KeyCode = Keys.PageUp Then
                 If GridViewListOperator.FocusedRowHandle = 0 Then txtAra.Focus()
 
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown) And GridViewListOperator.FocusedRowHandle = GridViewListOperator.DataRowCount - 1 Then
                 GridViewListOperator.FocusedRowHandle = 0
+                e.Handled = True
 
             ElseIf e.KeyCode = Keys.Enter Then
                 ' Enter returns the focused row the same way as a double-click.

@@ -115,12 +115,13 @@ Public Class FrmListOzkod
         Try
             If e.KeyCode = Keys.Up Then
                 ' Up on the first row wraps to the last row.
-                If GridView1.FocusedRowHandle = 0 Then GridView1.FocusedRowHandle = GridView1.DataRowCount - 1
+                If GridView1.FocusedRowHandle = 0 Then GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 : e.Handled = True
             ElseIf e.KeyCode = Keys.PageUp Then
                 ' PageUp on the first row returns to the search box.
                 If GridView1.FocusedRowHandle = 0 Then txtAra.Focus()
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown) And GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 Then
                 GridView1.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 Call GridControl1_DoubleClick(sender, e)
             ElseIf e.KeyCode = Keys.Escape Then

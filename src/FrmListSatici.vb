@@ -21,7 +21,7 @@ Public Class FrmListSatici
             layout.EventObject(GridView1, Me.Name)
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Sub List()
@@ -33,12 +33,14 @@ Public Class FrmListSatici
                                             vbCrLf + "WHERE ISNULL(SATPLSKOD,'') + ' ' + ISNULL(SATPLSUNVAN,'') + ' ' + ISNULL(SATPLSUNVAN2,'') LIKE '%' + '" + txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") + "'+'%'"
             ObredexCommon.Obredex.Data.DataFill.View(Islemler.Command, GridControl1)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim frm As New FrmExport(GridView1, Me.Name)
-            frm.ShowDialog()
+            Using frm As New FrmExport(GridView1, Me.Name)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -58,6 +60,7 @@ Public Class FrmListSatici
                 Me.DialogResult = DialogResult.OK
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
@@ -69,6 +72,7 @@ Public Class FrmListSatici
             If e.KeyCode = Keys.Up Then
                 If GridView1.FocusedRowHandle = 0 Then
                     GridView1.FocusedRowHandle = GridView1.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.Prior Then
                 If GridView1.FocusedRowHandle = 0 Then
@@ -76,6 +80,7 @@ Public Class FrmListSatici
                 End If
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Next) And GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 Then
                 GridView1.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 ' Enter picks the row exactly as a double click does.
                 GridControl1_DoubleClick(sender, e)

@@ -25,7 +25,7 @@ Public Class FrmListSirket
             List()
             Call New SaveRestore(LayoutPath, KulKod).EventObject(GridView1, MyBase.Name)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Sub List()
@@ -69,6 +69,7 @@ Public Class FrmListSirket
                 ' Up on the first row wraps to the last row.
                 If GridView1.FocusedRowHandle = 0 Then
                     GridView1.FocusedRowHandle = GridView1.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.Prior Then
                 ' Page Up on the first row hands focus back to the search box.
@@ -77,6 +78,7 @@ Public Class FrmListSirket
                 End If
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Next) And GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 Then
                 GridView1.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 GridControl1_DoubleClick(sender, e)
             ElseIf e.KeyCode = Keys.Escape Then

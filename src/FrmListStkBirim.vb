@@ -21,6 +21,7 @@ Public Class FrmListStkBirim
             Dim Layout As New Obredex.Editors.SaveRestore(Islemler.LayoutPath, Islemler.KulKod)
             Layout.EventObject(GridView1, Name)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -38,8 +39,9 @@ Public Class FrmListStkBirim
 
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim Export As New FrmExport(GridView1, Name)
-            Export.ShowDialog()
+            Using Export As New FrmExport(GridView1, Name)
+                Export.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub

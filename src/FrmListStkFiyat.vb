@@ -26,6 +26,7 @@ Public Class FrmListStkFiyat
             Dim ObredexSave As Obredex.Editors.SaveRestore = New Obredex.Editors.SaveRestore(Islemler.LayoutPath, Islemler.KulKod)
             ObredexSave.EventObject(GridView1StkFiyat, Name)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Sub List()
@@ -45,8 +46,9 @@ WHERE STKFIYSTKKOD='" + StkKod.Replace("'", "''") + "' AND STKFIYDEPKOD + ' ' + 
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
 
-            Dim frmexp As FrmExport = New FrmExport(GridView1StkFiyat, Me.Name)
-            frmexp.ShowDialog()
+            Using frmexp As FrmExport = New FrmExport(GridView1StkFiyat, Me.Name)
+                frmexp.ShowDialog()
+            End Using
 
         Catch ex As Exception
 
@@ -107,6 +109,7 @@ WHERE STKFIYSTKKOD='" + StkKod.Replace("'", "''") + "' AND STKFIYDEPKOD + ' ' + 
                 If GridView1StkFiyat.FocusedRowHandle = 0 Then
                     ' Up on the first row wraps to the last row.
                     GridView1StkFiyat.FocusedRowHandle = GridView1StkFiyat.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.PageUp Then
                 ' PageUp on the first row returns to the search box.
@@ -117,6 +120,7 @@ WHERE STKFIYSTKKOD='" + StkKod.Replace("'", "''") + "' AND STKFIYDEPKOD + ' ' + 
                 ' Down or PageDown on the last row wraps to the first row.
                 If GridView1StkFiyat.FocusedRowHandle = GridView1StkFiyat.DataRowCount - 1 Then
                     GridView1StkFiyat.FocusedRowHandle = 0
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.Enter Then
                 GridControl1_DoubleClick(sender, e)

@@ -62,8 +62,9 @@ Public Class FrmListStkFiyatTip
     End Sub
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim frm As New FrmExport(Me.GridView1, Me.Name)
-            frm.ShowDialog()
+            Using frm As New FrmExport(Me.GridView1, Me.Name)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -72,8 +73,8 @@ Public Class FrmListStkFiyatTip
             ' Negative handles are not data rows, so GetDataRow would give no row.
             If Me.GridView1.FocusedRowHandle < 0 Then Exit Sub
             Dim r As DataRow = Me.GridView1.GetDataRow(Me.GridView1.FocusedRowHandle)
-            ' A NULL column fails its conversion. The exception is swallowed, so nothing is added
-            ' and the dialog stays open.
+            ' A NULL column fails its conversion. The exception is reported, nothing is added and
+            ' the dialog stays open.
             Me.Result.Add(New IResult With {.FiyNo = r("STKFTFIYNO"),
                           .FiyAdi = r("STKFTFIYADI"),
                           .FiyAciklama = r("STKFTFIYACK"),
@@ -91,6 +92,7 @@ Public Class FrmListStkFiyatTip
             ' Setting DialogResult closes a form that was opened with ShowDialog.
             Me.DialogResult = DialogResult.OK
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -98,11 +100,12 @@ Public Class FrmListStkFiyatTip
         Try
             If e.KeyCode = Keys.Up Then
                 ' Up on the first row wraps to the last.
-                If Me.GridView1.FocusedRowHandle = 0 Then Me.GridView1.FocusedRowHandle = Me.GridView1.DataRowCount - 1
+                If Me.GridView1.FocusedRowHandle = 0 Then Me.GridView1.FocusedRowHandle = Me.GridView1.DataRowCount - 1 : e.Handled = True
             ElseIf e.KeyCode = Keys.Prior Then
                 If Me.GridView1.FocusedRowHandle = 0 Then Me.txtAra.Focus()
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Next) And Me.GridView1.FocusedRowHandle = Me.GridView1.DataRowCount - 1 Then
                 Me.GridView1.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Return Then
                 GridControl1_DoubleClick(sender, e)
             ElseIf e.KeyCode = Keys.Escape Then

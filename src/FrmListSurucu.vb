@@ -113,8 +113,9 @@ Public Class FrmListSurucu
 
     Private Sub btnDisaVer_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnDisaVer.ItemClick
         Try
-            Dim frm As New FrmExport(GridViewSurucuList, "Sürücü Listesi")
-            frm.ShowDialog()
+            Using frm As New FrmExport(GridViewSurucuList, "Sürücü Listesi")
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

@@ -63,6 +63,7 @@ Public Class FrmListTasiyici
             If e.KeyCode = 38 Then   'yukarı ok  38  / Yukarı Sayıfa Geri  33  / Sağ Sayıfa İleri 34 
                 If GridView1.FocusedRowHandle = 0 Then
                     GridView1.FocusedRowHandle = GridView1.DataRowCount - 1
+                    e.Handled = True
                 Else
 
                 End If
@@ -73,6 +74,7 @@ Public Class FrmListTasiyici
                 End If
             ElseIf (e.KeyCode = 40 Or e.KeyCode = 34) And GridView1.FocusedRowHandle = GridView1.DataRowCount - 1 Then
                 GridView1.FocusedRowHandle = 0
+                e.Handled = True
 
             ElseIf e.KeyCode = 13 Then
                 ' Enter goes through the double-click path, so in picker mode it picks the focused

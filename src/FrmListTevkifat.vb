@@ -56,7 +56,7 @@ Public Class FrmListTevkifat
                 View.EditSettings()
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Public Sub Liste()
@@ -160,8 +160,9 @@ VALUES(@TEVNO,@TEVACIKLAMA,@TEVCARPAN,@TEVBOLEN,@TEVKOD,@TEVDETAYACK)"
     End Sub
     Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
         Try
-            Dim __frm As New FrmExport(GridView1, Text)
-            __frm.ShowDialog()
+            Using __frm As New FrmExport(GridView1, Text)
+                __frm.ShowDialog()
+            End Using
         Catch ex As Exception
 
         End Try
@@ -180,7 +181,7 @@ VALUES(@TEVNO,@TEVACIKLAMA,@TEVCARPAN,@TEVBOLEN,@TEVKOD,@TEVDETAYACK)"
                 End If
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 

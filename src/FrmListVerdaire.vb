@@ -35,8 +35,9 @@ Public Class FrmListVerdaire
 
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim frm As New FrmExport(VergiDaireGridView1, Name)
-            frm.ShowDialog()
+            Using frm As New FrmExport(VergiDaireGridView1, Name)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -52,6 +53,7 @@ Public Class FrmListVerdaire
                 DialogResult = DialogResult.OK
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -61,6 +63,7 @@ Public Class FrmListVerdaire
                 ' Up on the first row wraps to the last row.
                 If VergiDaireGridView1.FocusedRowHandle = 0 Then
                     VergiDaireGridView1.FocusedRowHandle = VergiDaireGridView1.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.PageUp Then
                 ' PageUp on the first row hands focus back to the search box.
@@ -70,6 +73,7 @@ Public Class FrmListVerdaire
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown) And VergiDaireGridView1.FocusedRowHandle = VergiDaireGridView1.DataRowCount - 1 Then
                 ' Down or PageDown on the last row wraps to the first row.
                 VergiDaireGridView1.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 ' Enter uses the same path as double-click.
                 GridControl1_DoubleClick(sender, e)

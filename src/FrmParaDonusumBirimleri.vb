@@ -47,8 +47,9 @@ DOVBRMKOD,DOVBRMDONACK,DOVBRMSIRANO from " & Islemler.MasterName & "..TDOVBIRIMD
 
     Private Sub BtnDisaVer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnDisaVer.ItemClick
         Try
-            Dim frm As New FrmExport(GridViewParaDonusum, Name)
-            frm.ShowDialog()
+            Using frm As New FrmExport(GridViewParaDonusum, Name)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             msg.Hata(ex)
         End Try

@@ -28,7 +28,7 @@ Public Class FrmTanGTIP
             Grid.EditSettings()
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -183,38 +183,38 @@ Public Class FrmTanIsyeri
                 txtIsyeriKodu.Focus()
                 Exit Sub
             End If
-            If txtIsyeriUnvani.Text = "" Then
+            If txtIsyeriUnvani.Text.Trim = "" Then
                 Msg.Mesaj("Lütfen İş Yeri Ünvanını Giriniz ...", True)
                 txtIsyeriUnvani.Focus()
                 Exit Sub
             End If
 
-            If txtIsyeriUnvani2.Text = "" Then
+            If txtIsyeriUnvani2.Text.Trim = "" Then
                 Msg.Mesaj("Lütfen İş Yeri Ünvanı 2 Giriniz ...", True)
                 txtIsyeriUnvani2.Focus()
                 Exit Sub
             End If
 
-            If txtIsyeriSicilNo.Text = "" Then
+            If txtIsyeriSicilNo.Text.Trim = "" Then
                 Msg.Mesaj("Lütfen İş Yeri Sicil No Giriniz ...", True)
                 txtIsyeriSicilNo.Focus()
                 Exit Sub
             End If
 
             ' At least one of the three authorised-person fields must be filled.
-            If txtIsyeriYetkili.Text = "" And txtIsyeriYetkili2.Text = "" And txtIsyeriYetkili3.Text = "" Then
+            If txtIsyeriYetkili.Text.Trim = "" And txtIsyeriYetkili2.Text.Trim = "" And txtIsyeriYetkili3.Text.Trim = "" Then
                 Msg.Mesaj("Lütfen İş Yeri İçin Yetkili Giriniz ...", True)
                 txtIsyeriYetkili.Focus()
                 Exit Sub
             End If
 
-            If txtIsyeriVergiDairesiKodu.Text = "" Then
+            If txtIsyeriVergiDairesiKodu.Text.Trim = "" Then
                 Msg.Mesaj("Lütfen İş Yeri Vergi Dairesi Kodunu Giriniz ...", True)
                 txtIsyeriVergiDairesiKodu.Focus()
                 Exit Sub
             End If
 
-            If txtIsyeriVergiDairesiAdi.Text = "" Then
+            If txtIsyeriVergiDairesiAdi.Text.Trim = "" Then
                 Msg.Mesaj("Lütfen İş Yeri Vergi Dairesinin Adını Giriniz ...", True)
                 txtIsyeriVergiDairesiAdi.Focus()
                 Exit Sub

@@ -50,7 +50,7 @@ Public Class FrmTanimMasMer
                 GridView1.AddNewRow()
             End If
             If e.Control AndAlso e.KeyCode = Keys.Delete Then
-                GridView1.DeleteRow(GridView1.FocusedRowHandle)
+                GridView1.DeleteRow(GridView1.FocusedRowHandle) : Bekle = True
             End If
         Catch ex As Exception
 

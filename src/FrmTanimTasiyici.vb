@@ -347,8 +347,11 @@ Public Class FrmTanimTasiyici
                     Msg.Mesaj(Msg.Deleted, False)
                     YeniTasiyici()
                 Else
+                    If baglan.State = ConnectionState.Open Then baglan.Close()
                     Exit Sub
                 End If
+            Else
+                If baglan.State = ConnectionState.Open Then baglan.Close()
             End If
         Catch ex As Exception
             Msg.Hata(ex)

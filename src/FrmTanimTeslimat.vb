@@ -146,8 +146,9 @@ Public Class FrmTanimTeslimat
 
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
-            Dim FE As New FrmExport(GridViewTeslimatSekli, "Teslimat Şekli Listesi")
-            FE.ShowDialog()
+            Using FE As New FrmExport(GridViewTeslimatSekli, "Teslimat Şekli Listesi")
+                FE.ShowDialog()
+            End Using
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

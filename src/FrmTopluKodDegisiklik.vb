@@ -202,8 +202,9 @@ Public Class FrmTopluKodDegisiklik
 
     Private Sub btnDisaVer_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnDisaVer.ItemClick
         Try
-            Dim Frmy As New FrmExport(GridViewTopluKodDegisimi, "Kod Değişim Listesi")
-            Frmy.ShowDialog()
+            Using Frmy As New FrmExport(GridViewTopluKodDegisimi, "Kod Değişim Listesi")
+                Frmy.ShowDialog()
+            End Using
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

@@ -61,8 +61,9 @@ Public Class FrmListKulKart
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
 
-            Dim FrmEx As New FrmExport(GridViewListKulkart, Me.Name)
-            FrmEx.ShowDialog()
+            Using FrmEx As New FrmExport(GridViewListKulkart, Me.Name)
+                FrmEx.ShowDialog()
+            End Using
 
         Catch ex As Exception
         End Try
@@ -102,6 +103,7 @@ Public Class FrmListKulKart
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -113,6 +115,7 @@ Public Class FrmListKulKart
                 ' wraps to the first.
                 If GridViewListKulkart.FocusedRowHandle = 0 Then
                     GridViewListKulkart.FocusedRowHandle = GridViewListKulkart.DataRowCount - 1
+                    e.Handled = True
                 End If
             ElseIf e.KeyCode = Keys.PageUp Then
                 If GridViewListKulkart.FocusedRowHandle = 0 Then
@@ -120,6 +123,7 @@ Public Class FrmListKulKart
                 End If
             ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown) And GridViewListKulkart.FocusedRowHandle = GridViewListKulkart.DataRowCount - 1 Then
                 GridViewListKulkart.FocusedRowHandle = 0
+                e.Handled = True
             ElseIf e.KeyCode = Keys.Enter Then
                 GridControl1_DoubleClick(sender, e)
             ElseIf e.KeyCode = Keys.Escape Then
