@@ -84,6 +84,8 @@ Public Class BildirimlerimTests
         Vt.Yap("INSERT INTO CARKART (CARKOD, CARUNVAN) VALUES ('ZQC1', 'ZQ Ticaret')")
         Dim id = Bildirim("ZQ cari", "ZQK9", "ADMIN", 202, "ZQC1")
         Vt.Yap("INSERT INTO TBILDIRIMAKT (BILDIRIMID, KULKOD) VALUES (-7, 'ADMIN')")
+        Vt.Yap("INSERT INTO CARKART (CARKOD, CARUNVAN) VALUES ('ZQC2', 'ZQ Giden')")
+        Dim giden = Bildirim("ZQ giden cari", "ADMIN", "ZQK1", 202, "ZQC2")
         Dim f = Oturum.Ac("FrmBildirimlerim")
         Dim gv = Uye(Of GridView)(f, "GridViewGelenBildirimler")
         Odakla(gv, "BILDIRIMID", id)
@@ -94,6 +96,13 @@ Public Class BildirimlerimTests
         Odakla(gv, "BILDIRIMID", -7)
         Ekran.Tikla(Uye(Of Object)(f, "btnKaydaGit"))
         Assert.Equal("Kayıt Bulunamadı ...", Ekran.Cevapla("OK"))
+        ' On the sent tab the focused sent notification's record opens.
+        Ekran.Yap(Sub() kart.Dispose())
+        Ekran.Yap(Sub() Uye(Of DevExpress.XtraTab.XtraTabControl)(f, "XtraTabControl1").SelectedTabPageIndex = 1)
+        Odakla(Uye(Of GridView)(f, "GridViewGidenBildirimler"), "BILDIRIMID", giden)
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydaGit"))
+        kart = Ekran.FormBekle(Of ObredexCariForms.FrmCariKart)(5)
+        Assert.Contains("ZQC2", Ekran.Al(Function() kart.Text))
     End Sub
 
     ' Job: "İlgili Kaydı Aç" opens the record of the other modules by the notification's module (and, for a CRM

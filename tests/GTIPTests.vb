@@ -51,6 +51,13 @@ Public Class GTIPTests
         Kaydet(f)
         Assert.Equal(0, Vt.Say("ERPMASTER..TGTIPKOD", "GTIPKODU='ZQ0101'"))
         Assert.Equal(1, Vt.Say("ERPMASTER..TGTIPKOD", "GTIPKODU='ZQ0102'"))
+
+        ' A save that fails on an over-long unit in the first row keeps the stored rows.
+        Ekran.HucreYazSatirdanCik(view, 0, "BIRIM", New String("x"c, 41))
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
+        Ekran.Cevapla("Yes")
+        Assert.Contains("truncated", Ekran.Cevapla("OK"))
+        Assert.Equal(1, Vt.Say("ERPMASTER..TGTIPKOD", "GTIPKODU='ZQ0102'"))
     End Sub
 
     <Fact>

@@ -55,5 +55,13 @@ Public Class IsletmeBilgileriTests
         Ekran.Cevapla("Yes")
         Ekran.Cevapla("OK")
         Assert.Equal(60, Vt.Say("TSABITLER", "SABITMODUL=25"))
+
+        ' A save that fails on an over-long text keeps the stored details.
+        Ekran.Yaz(Uye(Of Control)(f, "txtDigerUlke"), New String("x"c, 251))
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
+        Ekran.Cevapla("Yes")
+        Assert.Contains("truncated", Ekran.Cevapla("OK"))
+        Assert.Equal(60, Vt.Say("TSABITLER", "SABITMODUL=25"))
+        Assert.Equal("Türkiye", Sabit(159))
     End Sub
 End Class

@@ -20,6 +20,7 @@ Public Class KodDegisiklikTests
         Vt.Yap("DELETE FROM BANKAHAR WHERE BANHARHESKOD LIKE 'ZQ%'")
         Vt.Yap("DELETE FROM KASAKART WHERE KASKOD LIKE 'ZQ%'")
         Vt.Yap("DELETE FROM KASAHAR WHERE KASHARKASKOD LIKE 'ZQ%'")
+        Vt.Yap("DELETE FROM IRSFISTOPLAM WHERE IFTKARTKOD LIKE 'ZQ%'")
         Vt.Yap("DELETE FROM ERPMASTER..TKODLOG WHERE ESKIKOD LIKE 'ZQ%'")
     End Sub
 
@@ -52,15 +53,16 @@ Public Class KodDegisiklikTests
 
     ' Job for the other modules (customer, stock, bank account, cash register): the old code left fills the name from
     ' the module's card table, the save runs the module's own queries (the card and a movement row are renamed) and
-    ' logs the module in TKODLOG.
+    ' logs the module in TKODLOG. The delivery-note totals are renamed only in the rows of the module's card type.
     <Theory>
-    <InlineData("Cari", "CARKART", "CARKOD", "CARUNVAN", "CARHAR", "CARHARCARKOD", 2)>
-    <InlineData("Stok", "STKKART", "STKKOD", "STKCINSI", "STKFIYAT", "STKFIYSTKKOD", 1)>
-    <InlineData("Banka", "BANKHESAP", "BANHESKOD", "BANHESADI", "BANKAHAR", "BANHARHESKOD", 39)>
-    <InlineData("Kasa", "KASAKART", "KASKOD", "KASADI", "KASAHAR", "KASHARKASKOD", 38)>
-    Public Sub ModulKoduDegisir(modul As String, kart As String, kod As String, ad As String, hareket As String, hareketKod As String, modulNo As Integer)
+    <InlineData("Cari", "CARKART", "CARKOD", "CARUNVAN", "CARHAR", "CARHARCARKOD", 2, 0)>
+    <InlineData("Stok", "STKKART", "STKKOD", "STKCINSI", "STKFIYAT", "STKFIYSTKKOD", 1, 0)>
+    <InlineData("Banka", "BANKHESAP", "BANHESKOD", "BANHESADI", "BANKAHAR", "BANHARHESKOD", 39, 6)>
+    <InlineData("Kasa", "KASAKART", "KASKOD", "KASADI", "KASAHAR", "KASHARKASKOD", 38, 2)>
+    Public Sub ModulKoduDegisir(modul As String, kart As String, kod As String, ad As String, hareket As String, hareketKod As String, modulNo As Integer, toplamTipi As Integer)
         Vt.Yap("INSERT INTO " & kart & " (" & kod & ", " & ad & ") VALUES ('ZQC1', 'Deneme Ticaret')")
         Vt.Yap("INSERT INTO " & hareket & " (" & hareketKod & ") VALUES ('ZQC1')")
+        Vt.Yap("INSERT INTO IRSFISTOPLAM (IFTKARTKOD, IFTTAMSAYI2) VALUES ('ZQC1', 2), ('ZQC1', 6)")
         Dim f = Oturum.Ac("FrmKodDegisiklik_" & modul)
         Ekran.Yaz(Alan(f, "txtEskiKod"), "ZQC1")
         Ekran.Ayril(Alan(f, "txtEskiKod"))
@@ -72,6 +74,8 @@ Public Class KodDegisiklikTests
         Assert.Equal({"ZQC2"}, Vt.Tablo("SELECT " & kod & " FROM " & kart & " WHERE " & kod & " LIKE 'ZQ%'").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
         Assert.Equal({"ZQC2"}, Vt.Tablo("SELECT " & hareketKod & " FROM " & hareket & " WHERE " & hareketKod & " LIKE 'ZQ%'").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
         Assert.Equal(1, Vt.Say("ERPMASTER..TKODLOG", "ESKIKOD='ZQC1' AND YENIKOD='ZQC2' AND ESKIAD='Deneme Ticaret' AND KODMODUL=@p0", {modulNo}))
+        Assert.Equal(String.Join(";", {2, 6}.Select(Function(t) If(t = toplamTipi, "ZQC2", "ZQC1") & "|" & t)),
+                     String.Join(";", Vt.Tablo("SELECT IFTKARTKOD, IFTTAMSAYI2 FROM IRSFISTOPLAM WHERE IFTKARTKOD LIKE 'ZQ%' ORDER BY IFTTAMSAYI2").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & "|" & r(1).ToString)))
     End Sub
 
     ' Job: the old code is picked from the module's list (the field's button): code and name are filled.

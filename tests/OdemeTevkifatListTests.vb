@@ -77,6 +77,19 @@ Public Class OdemeTevkifatListTests
         Assert.Equal("6Z2", dt.Rows(0)(3))
     End Sub
 
+    ' Job: a save with a search typed keeps the rows that the search hides.
+    <Theory>
+    <InlineData("FrmListOdeme", "ODEMELIS", "ODELISACK", "INSERT INTO ERPMASTER..ODEMELIS (ODELISKOD, ODELISACK, ODELISSIRANO) VALUES (9921, 'ZQ Acik', 1), (9922, 'ZQ Gizli', 2)")>
+    <InlineData("FrmListTevkifat", "TEVKIFAT", "TEVACIKLAMA", "INSERT INTO ERPMASTER..TEVKIFAT (TEVNO, TEVACIKLAMA, TEVKOD, TEVDETAYACK, TEVCARPAN, TEVBOLEN) VALUES (971, 'ZQ Acik', '6X1', 'ZQ d', 1, 10), (972, 'ZQ Gizli', '6X2', 'ZQ d', 2, 10)")>
+    Public Sub AramaliKayitGizlenenSatirlariKorur(ekranAdi As String, tablo As String, aciklama As String, veri As String)
+        Vt.Yap(veri)
+        Dim f = Ekran.Goster(Function() If(ekranAdi = "FrmListOdeme", CType(New FrmListOdeme(FrmListOdeme.Tip.Tanim), Form), New FrmListTevkifat(FrmListTevkifat.Tip.Tanim)))
+        Ekran.Yaz(Uye(Of Control)(f, "txtAra"), "ZQ Acik")
+        Assert.Equal(1, Ekran.Al(Function() Uye(Of GridView)(f, "GridView1").DataRowCount))
+        Assert.Equal("Kayıt başarıyla kaydedildi.", KaydetEvet(Uye(Of Object)(f, "BarButtonItem1")))
+        Assert.Equal(2, Vt.Say("ERPMASTER.." & tablo, aciklama & " IN ('ZQ Acik', 'ZQ Gizli')"))
+    End Sub
+
     ' Job: the pick-list's keys: Up on the first row goes to the last, Down on the last back to the first, any other key
     ' sends the typing to the search box.
     <Theory>

@@ -23,6 +23,11 @@ Public Class TanPathTests
         Vt.Yap("DELETE FROM TPATH")
         Vt.Yap("INSERT INTO TPATH (PATHMODUL, PATHKONU, PATH) VALUES (207, 1, '/zq/dizayn'), (210, 3, '/zq/ndt')")
         Dim f = Oturum.Ac("FrmTanPath")
+        ' A save before a company's folders are read is refused, and the stored folders stay.
+        Ekran.Yaz(Uye(Of ButtonEdit)(f, "txtPath1_1"), "/zq/urun")
+        Ekran.Tikla(Ekran.Bul(f, "BarButtonItem1"))
+        Assert.Equal("Lütfen şirket seçimi yapınız ...", Ekran.Cevapla("OK"))
+        Assert.Equal(2, Vt.Say("TPATH"))
         Dim liste = Uye(Of DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)(f, "RepositoryItemLookUpEdit1")
         Assert.Contains("SIRKET01", Ekran.Al(Function() CType(liste.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("SIRDBNAME")).Trim()).ToList()))
         Dim sirket = Uye(Of BarEditItem)(f, "secSirket")

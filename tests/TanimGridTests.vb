@@ -198,5 +198,10 @@ Public Class TanimGridTuslariTests
         ' the user goes back to the first row: a row being added is added to the list then
         Ekran.Yap(Sub() v.FocusedRowHandle = 0)
         Assert.Equal(once + fark, Ekran.Al(Function() v.DataRowCount))
+        ' A removed row is an unsaved change: closing asks first.
+        If fark < 0 Then
+            Ekran.Kapat(f)
+            Assert.Equal("Kaydedilmemiş değişiklikler kaybolacak. Yine de kapatılsın mı?", Ekran.Cevapla("No"))
+        End If
     End Sub
 End Class

@@ -58,6 +58,8 @@ Public Class TasiyiciTests
     <Fact>
     Public Sub KaydetUyarilari()
         Dim f = Oturum.Ac("FrmTanimTasiyici")
+        Ekran.Tikla(Uye(Of Object)(f, "btnKaydet"))
+        Assert.Contains("Taşıyıcı Kodunu", Ekran.Cevapla("OK"))
         Ekran.AlanlaraYaz(f, "txtTasKod", "ZQW1B")
         For Each adim In {({"", "Ünvanı"}), ({"txtTasUnvan3", "Yetkilisini"}), ({"txtTasYetkili3", "Vergi Kodunu"}), ({"txtTasVergiKod", "Vergi Hesap No"}),
                           ({"txtTasVergiHesNo", "Vergi Dairesi Adını"}), ({"txtTasVergiDaireAdi", "TC No"})}
