@@ -348,7 +348,7 @@ VALUES(" & 1 & ",@Kod,@Ad,@Aciklama,@ItemNo,@StkTip,
 #End Region
 
 #Region "Events"
-    Private Sub GridView1_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridViewCarFiyat.CellValueChanged
+    Private Sub GridViewCarFiyat_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridViewCarFiyat.CellValueChanged
         Try
             Bekle = True
             ' KodGetir sets YanBekle while it writes the code and description. Without this check,

@@ -356,7 +356,7 @@ Public Class FrmAgirlikHesaplama
         End Try
     End Sub
 
-    Private Sub XtraForm1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmAgirlikHesaplama_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             txtmiktar.EditValue = 1D
         Catch ex As Exception

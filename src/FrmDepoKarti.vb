@@ -22,9 +22,9 @@ Public Class FrmDepoKarti
     Private Genel As New ObredexCommon.Obredex.Data.Eta.Genel(Command)
 
     ''' <summary>
-    ''' Closing goes through depo_FormClosing, so unsaved changes still raise the prompt.
+    ''' Closing goes through FrmDepoKarti_FormClosing, so unsaved changes still raise the prompt.
     ''' </summary>
-    Private Sub BarButtonItem8_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnKapat.ItemClick
+    Private Sub btnKapat_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnKapat.ItemClick
         Try
             Me.Close()
         Catch ex As Exception
@@ -32,7 +32,7 @@ Public Class FrmDepoKarti
         End Try
     End Sub
 
-    Private Sub BarButtonItem6_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnList.ItemClick
+    Private Sub btnList_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnList.ItemClick
         Try
             If Yetki.Depo(Obredex.Yetki.Depo.Listeleme, True) = False Then
                 Exit Sub
@@ -55,7 +55,7 @@ Public Class FrmDepoKarti
         End Try
     End Sub
 
-    Private Sub depo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmDepoKarti_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' Only the colours are set on load. Button states follow durum_EditValueChanged.
             If Me.durum.Text.Trim = "Eski Kart" Then
@@ -102,7 +102,7 @@ Public Class FrmDepoKarti
         End Try
     End Sub
 
-    Private Sub BarButtonItem5_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnSil.ItemClick
+    Private Sub btnSil_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnSil.ItemClick
         Try
             ' Deletion is possible only for a card loaded from the database.
             If Me.durum.Text = "Eski Kart" Then
@@ -462,7 +462,7 @@ Public Class FrmDepoKarti
         End Try
     End Sub
 
-    Private Sub BarButtonItem7_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnKayitBilgi.ItemClick
+    Private Sub btnKayitBilgi_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnKayitBilgi.ItemClick
         Try
             If Me.durum.Text = "Eski Kart" Then
                 ' Record info is shown only for a saved card, keyed by module and code.
@@ -480,7 +480,7 @@ Public Class FrmDepoKarti
     ''' With unsaved changes, OK on the prompt lets the form close. Any other answer cancels
     ''' closing.
     ''' </summary>
-    Private Sub depo_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FrmDepoKarti_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             If Bekle = True Then
                 If Msg.Sor(Msg.AskCloseSave, True) = System.Windows.Forms.DialogResult.OK Then
@@ -572,7 +572,7 @@ Public Class FrmDepoKarti
         End Try
     End Sub
 
-    Private Sub depo_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub FrmDepoKarti_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
 
     End Sub
 

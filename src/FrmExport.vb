@@ -98,7 +98,7 @@ Public Class FrmExport
     ''' Despite its name, this handles the button on txtYol and fills the folder path. The trailing
     ''' separator is added here, and callers join names onto it.
     ''' </summary>
-    Private Sub txtDosyaAdi_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtYol.ButtonClick
+    Private Sub txtYol_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtYol.ButtonClick
         Try
             Dim FFolder As New FolderBrowserDialog
             If FFolder.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -825,7 +825,7 @@ Public Class FrmExport
     Private Sub LabelControl1_Click(sender As Object, e As EventArgs) Handles LabelControl1.Click
         Try
             ' e is passed as Nothing, which is fine because the handler never reads it.
-            txtDosyaAdi_ButtonClick(sender, Nothing)
+            txtYol_ButtonClick(sender, Nothing)
         Catch ex As Exception
 
         End Try

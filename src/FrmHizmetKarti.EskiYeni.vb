@@ -107,7 +107,7 @@ Partial Public Class FrmHizmetKarti
         End Try
     End Sub
 
-    Private Sub BarButtonItem6_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKapat.ItemClick
+    Private Sub btnKapat_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKapat.ItemClick
         Try
             Me.Close()
         Catch ex As Exception
@@ -115,7 +115,7 @@ Partial Public Class FrmHizmetKarti
         End Try
     End Sub
 
-    Private Sub BarButtonItem3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeni.ItemClick
+    Private Sub btnYeni_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeni.ItemClick
         Try
             ' When Bekle is True, the user must confirm with OK before the card is cleared. Any
             ' other answer keeps the current data.

@@ -259,7 +259,7 @@ VALUES(@HIZKOD,@HIZADI,@HIZGRUPKOD,@HIZBIRIM
         End Try
     End Sub
 
-    Private Sub BarButtonItem5_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnList.ItemClick
+    Private Sub btnList_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnList.ItemClick
         Try
 
             If Yetki.Hizmet(Obredex.Yetki.Hizmet.List, True) Then
@@ -291,7 +291,7 @@ VALUES(@HIZKOD,@HIZADI,@HIZGRUPKOD,@HIZBIRIM
     End Sub
 
 
-    Private Sub BarButtonItem4_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSil.ItemClick
+    Private Sub btnSil_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSil.ItemClick
         Try
 
             ' Delete applies only to a loaded card. For a new card the click exits without a

@@ -21,7 +21,7 @@ Public Class FrmImports
         Text = "Dışarıdan Al - " & Modul.ToString
     End Sub
 
-    Private Sub FrmImport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmImports_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
         Catch ex As Exception
 

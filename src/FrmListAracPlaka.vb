@@ -63,7 +63,7 @@ Public Class FrmListAracPlaka
         End Try
     End Sub
 
-    Private Sub FrmAracPlaka_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmListAracPlaka_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             If formdialog Then
                 Bar1.Visible = False
@@ -92,7 +92,7 @@ Public Class FrmListAracPlaka
         End Try
     End Sub
 
-    Private Sub FrmAracPlaka_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmListAracPlaka_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             If Bekle = True Then
                 If Msg.Sor(Msg.AskCloseSave, True) = DialogResult.OK Then

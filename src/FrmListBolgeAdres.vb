@@ -53,7 +53,7 @@ Public Class FrmListBolgeAdres
         ' InitializeComponent() çağrısından sonra gerekli ilk başlatmaları yapın.
         Me.Flag = Bolge.Ulke
     End Sub
-    Private Sub FrmListAdresBolge_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmListBolgeAdres_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
             Dim View As New ObredexCommon.Obredex.Views.Grid(GridView1)

@@ -103,7 +103,7 @@ Public Class FrmListIstisna
         End Try
 
     End Sub
-    Private Sub FrmListSirket_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmListIstisna_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Dim save As New Obredex.Editors.SaveRestore(Islemler.LayoutPath, Islemler.MasterName)
             save.EventObject(GridViewIstisna, Name)

@@ -60,7 +60,7 @@ Public Class FrmListIsyeri
         InitializeComponent()
         FormDialog = _FormDialog
     End Sub
-    Private Sub FrmIsyeriKodList_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmListIsyeri_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
 

@@ -18,7 +18,7 @@ Public Class FrmListMuhSınıfGrup
         InitializeComponent()
     End Sub
 
-    Private Sub FrmListMuhGrup_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmListMuhSınıfGrup_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             Dim Gv As New Views.Grid(GridView1)
             Gv.Indicator()

@@ -46,7 +46,7 @@ Public Class FrmListSurucu
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
-    Private Sub FrmSurucuListe_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmListSurucu_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             Dim sets As New Obredex.Editors.SaveRestore(Islemler.LayoutPath, Islemler.KulKod)
             sets.EventObject(GridViewSurucuList, Me.Name)

@@ -93,7 +93,7 @@ Public Class FrmListTasiyici
         End Try
     End Sub
 
-    Private Sub FrmTasiyiciList_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmListTasiyici_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
             ' Picker mode hides the toolbar, so double-click and Enter are the only ways to act.
@@ -179,7 +179,7 @@ Public Class FrmListTasiyici
         End Try
     End Sub
 
-    Private Sub FrmTasiyiciList_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FrmListTasiyici_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             ' While Bekle is set, closing needs confirmation; declining cancels the close.
             If Bekle Then

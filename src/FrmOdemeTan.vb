@@ -140,14 +140,14 @@ Public Class FrmOdemeTan
         End Try
     End Sub
 
-    Private Sub FrmKategoriTan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmOdemeTan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Dim Grid As New Obredex.Views.Grid(GridViewOdemeSekli) : Grid.Indicator()
         Catch ex As Exception : Msg.Hata(ex)
         End Try
     End Sub
 
-    Private Sub FrmKategoriTan_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FrmOdemeTan_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             If Bekle = True Then If Msg.Sor(Msg.AskCloseSave, True) = DialogResult.OK Then e.Cancel = False Else e.Cancel = True Else e.Cancel = False
         Catch ex As Exception : Msg.Hata(ex)

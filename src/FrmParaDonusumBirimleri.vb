@@ -55,7 +55,7 @@ DOVBRMKOD,DOVBRMDONACK,DOVBRMSIRANO from " & Islemler.MasterName & "..TDOVBIRIMD
         End Try
     End Sub
 
-    Private Sub FrmBirimDonusumBilgileri_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmParaDonusumBirimleri_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
             If baglan.State = ConnectionState.Open Then baglan.Close()

@@ -416,7 +416,7 @@ Partial Public Class FrmProfil
         End Try
     End Sub
 
-    Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTest.Click
+    Private Sub btnTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTest.Click
         Dim transaction As SqlTransaction = Nothing
         Try
             If Baglan.State = ConnectionState.Open Then Baglan.Close()

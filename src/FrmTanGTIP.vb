@@ -115,7 +115,7 @@ Public Class FrmTanGTIP
         End Try
     End Sub
 
-    Private Sub gridGTIPTANIM_CellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles GridViewGTIPTanim.CellValueChanged
+    Private Sub GridViewGTIPTanim_CellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles GridViewGTIPTanim.CellValueChanged
         Try
             Bekle = True
         Catch ex As Exception
@@ -123,7 +123,7 @@ Public Class FrmTanGTIP
         End Try
     End Sub
 
-    Private Sub BarButtonItem1_ItemClick_1(sender As Object, e As ItemClickEventArgs) Handles btnSatirEkle.ItemClick
+    Private Sub btnSatirEkle_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnSatirEkle.ItemClick
         Try
             Grid.ArayaSatir(GridViewGTIPTanim)
         Catch ex As Exception
@@ -132,7 +132,7 @@ Public Class FrmTanGTIP
 
     End Sub
 
-    Private Sub BarButtonItem2_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnSatirSil.ItemClick
+    Private Sub btnSatirSil_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnSatirSil.ItemClick
         Try
             ' Negative handles (no focused row, new-item row, group rows) are not data rows and
             ' are skipped.
@@ -153,7 +153,7 @@ Public Class FrmTanGTIP
         End Try
     End Sub
 
-    Private Sub BarButtonItem3_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnSutunGenislik.ItemClick
+    Private Sub btnSutunGenislik_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnSutunGenislik.ItemClick
         Try
             GridViewGTIPTanim.BestFitColumns()
         Catch ex As Exception
@@ -161,7 +161,7 @@ Public Class FrmTanGTIP
         End Try
     End Sub
 
-    Private Sub BarButtonItem8_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnDisardanAl.ItemClick
+    Private Sub btnDisardanAl_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnDisardanAl.ItemClick
         Try
             Dim frm As FrmImports = New FrmImports(GridViewGTIPTanim, Moduller.StokModulu)
             frm.ShowDialog()

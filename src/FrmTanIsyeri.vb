@@ -129,7 +129,7 @@ Public Class FrmTanIsyeri
         End Try
     End Sub
 
-    Private Sub btnKapat_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSubeKapat.ItemClick
+    Private Sub btnSubeKapat_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSubeKapat.ItemClick
         Try
             Me.Close()
         Catch ex As Exception

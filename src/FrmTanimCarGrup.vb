@@ -187,7 +187,7 @@ VALUES(@CARGRPKOD,@CARGRPADI,@CARGRPADI2,
         End Try
     End Sub
 
-    Private Sub GridView1_CellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles GridViewCarGrup.CellValueChanged
+    Private Sub GridViewCarGrup_CellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles GridViewCarGrup.CellValueChanged
         Try
             ' Set on any cell edit. The constructor and a successful save clear it.
             Bekle = True

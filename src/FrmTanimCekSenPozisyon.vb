@@ -92,7 +92,7 @@ Public Class FrmTanimCekSenPozisyon
     End Sub
 
 
-    Private Sub frmozkodtanim_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmTanimCekSenPozisyon_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Dim gridX As New ObredexCommon.Obredex.Views.Grid(GridView1)
             gridX.VeriListeAyar(50)
@@ -271,7 +271,7 @@ Public Class FrmTanimCekSenPozisyon
         End Try
     End Sub
 
-    Private Sub RcpFrmTanOzKod_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FrmTanimCekSenPozisyon_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Try
 
             ' With pending edits, only an OK answer lets the form close. Any other answer cancels

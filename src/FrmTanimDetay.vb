@@ -80,7 +80,7 @@ Public Class FrmTanimDetay
 
     End Sub
 
-    Private Sub frmozkodtanim_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmTanimDetay_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Dim Grids As New Obredex.Views.Grid(GridViewDetay)
             Grids.VeriListeAyar(50)
@@ -186,7 +186,7 @@ Public Class FrmTanimDetay
         End Try
     End Sub
 
-    Private Sub GridView1_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridViewDetay.CellValueChanged
+    Private Sub GridViewDetay_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridViewDetay.CellValueChanged
         Try
             Bekle = True
         Catch ex As Exception
@@ -194,7 +194,7 @@ Public Class FrmTanimDetay
     End Sub
 
 
-    Private Sub FrmTanimOzKod_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmTanimDetay_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' The form stays open unless the user confirms the prompt.
             If Bekle Then

@@ -139,7 +139,7 @@ Partial Public Class FrmTanimFisTip
     ''' take effect. Modules with no case below keep the default focus. Any exception is caught, so
     ''' opening the form continues.
     ''' </summary>
-    Private Sub frmmodulfistiptanim_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub FrmTanimFisTip_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Try
             Select Case Mdl
 

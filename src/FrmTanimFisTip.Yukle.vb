@@ -254,7 +254,7 @@ Partial Public Class FrmTanimFisTip
         End Try
     End Sub
 
-    Private Sub frmmodulfistiptanim_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmTanimFisTip_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Try
             ' Tab headers are shown from Load on. The page picked in the constructor stays

@@ -18,7 +18,7 @@ Partial Public Class FrmTanimGenelFisTip
     ''' Focus is set in Shown because controls can take focus only once the form is visible. The
     ''' grid for the module in Mdl is focused; a module with no case here leaves focus where it was.
     ''' </summary>
-    Private Sub frmgenelfistiptanim_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub FrmTanimGenelFisTip_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Try
             Select Case Mdl
                 Case ObredexCommon.Obredex.Enums.Moduller.Stok

@@ -484,7 +484,7 @@ Partial Public Class FrmTanimGenelFisTip
         End Try
     End Sub
 
-    Private Sub Frmfistiptanim_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FrmTanimGenelFisTip_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
 
             ' Tab headers are turned on after construction. The selected page is already the

@@ -257,7 +257,7 @@ Public Class FrmTanimTasiyici
         End Try
     End Sub
 
-    Private Sub FrmTasiyiciTanim_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmTanimTasiyici_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             If Bekle = True Then
                 ' OK lets the form close; any other answer keeps it open with the edits.

@@ -241,7 +241,7 @@ Public Class FrmTanimTeslimat
         End Try
     End Sub
 
-    Private Sub FrmKategoriTan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmTanimTeslimat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Dim GridViewOzellik As New Grid(GridViewTeslimatSekli)
             GridViewOzellik.Indicator()
@@ -250,7 +250,7 @@ Public Class FrmTanimTeslimat
         End Try
     End Sub
 
-    Private Sub FrmKategoriTan_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmTanimTeslimat_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' OK lets the form close without saving; any other answer cancels the close.
             If Bekle = True Then
@@ -269,7 +269,7 @@ Public Class FrmTanimTeslimat
         End Try
     End Sub
 
-    Private Sub txtaciklama_TextChanged(sender As Object, e As EventArgs) Handles txtaciklamaKod.TextChanged
+    Private Sub txtaciklamaKod_TextChanged(sender As Object, e As EventArgs) Handles txtaciklamaKod.TextChanged
         Try
             Bekle = True
         Catch ex As Exception
