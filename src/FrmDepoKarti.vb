@@ -112,7 +112,7 @@ Public Class FrmDepoKarti
 
                 ' State 1 is ConnectionState.Open. The shared connection is closed first so that
                 ' Open does not throw.
-                If Baglan.State = 1 Then Baglan.Close()
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Baglan.Open()
                 Dim sql As New SqlClient.SqlCommand
                 sql.Connection = Baglan
@@ -251,7 +251,7 @@ Public Class FrmDepoKarti
                 ' "YAO" is accepted as a price number without a lookup in STKFIYTIP.
                 If Me.txtdepofiyat.Text.Trim = "YAO" Then
                 Else
-                    If Baglan.State = 1 Then Baglan.Close()
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Baglan.Open()
                     Dim sqlk As New SqlClient.SqlCommand
                     sqlk.Connection = Baglan
@@ -272,7 +272,7 @@ Public Class FrmDepoKarti
 
             ' The duplicate-code check runs only for new cards. A loaded card's code is read-only.
             If Me.durum.Text = "Yeni Kart" Then
-                If Baglan.State = 1 Then Baglan.Close()
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Baglan.Open()
                 Dim sqll As New SqlClient.SqlCommand
                 sqll.Connection = Baglan
@@ -306,7 +306,7 @@ Public Class FrmDepoKarti
             ' All DEPO and LOCKTABLE writes below share one transaction; the change log is written
             ' after commit. An exception before commit rolls every step back and leaves the form as it was.
             If Msg.Sor(Msg.AskSave, False) = Windows.Forms.DialogResult.OK Then
-                If Baglan.State = 1 Then Baglan.Close()
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Baglan.Open()
                 Dim sql As New SqlClient.SqlCommand
                 Dim trans As SqlClient.SqlTransaction = Baglan.BeginTransaction
@@ -394,13 +394,13 @@ Public Class FrmDepoKarti
                     End If
                 Catch ex As Exception
                     If trans.Connection IsNot Nothing Then trans.Rollback()
-                    If Baglan.State = 1 Then Baglan.Close()
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Msg.Hata(ex)
                 End Try
 
             End If
         Catch ex As Exception
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -414,7 +414,7 @@ Public Class FrmDepoKarti
             If Yetki.Depo(Obredex.Yetki.Depo.Goruntuleme, True) = False Then
                 Exit Sub
             End If
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim sql As New SqlClient.SqlCommand
             sql.Connection = Baglan
@@ -457,7 +457,7 @@ Public Class FrmDepoKarti
             End If
             Baglan.Close()
         Catch ex As Exception
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -602,7 +602,7 @@ Public Class FrmDepoKarti
         Try
             If Me.txtdepokodu.Text.Trim = "" Then Exit Sub
             If Me.durum.Text.Trim = "Eski Kart" Then Exit Sub
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim sql As New SqlClient.SqlCommand
             sql.CommandTimeout = 0
@@ -644,7 +644,7 @@ Public Class FrmDepoKarti
                     End If
 
                 End If
-                If Baglan.State = 1 Then Baglan.Close()
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Baglan.Open()
                 Dim sql As New SqlClient.SqlCommand
                 sql.Connection = Baglan
@@ -666,11 +666,11 @@ Public Class FrmDepoKarti
                 If dra.Read = True Then
                     Dim bufferkod As String = dra("DEPKOD").ToString.Trim
                     dra.Close()
-                    If Baglan.State = 1 Then Baglan.Close()
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     eski_depo(bufferkod)
                 Else
                     dra.Close()
-                    If Baglan.State = 1 Then Baglan.Close()
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Msg.Mesaj("Kayıt Bulunamadı ...", True)
                 End If
             End If
@@ -725,7 +725,7 @@ Public Class FrmDepoKarti
                 End If
             ElseIf e.Button.Index = 1 Then
                 If Me.txtdepokodu.Text.Trim = "" Then
-                    If Baglan.State = 1 Then Baglan.Close()
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Baglan.Open()
                     Dim sqlf As New SqlClient.SqlCommand
                     sqlf.Connection = Baglan
@@ -736,14 +736,14 @@ Public Class FrmDepoKarti
                     If drr.Read = True Then
                         Dim son_eklenen As String = drr("SIRLOGKYTKODU").ToString
                         drr.Close()
-                        If Baglan.State = 1 Then Baglan.Close()
+                        If Baglan.State = ConnectionState.Open Then Baglan.Close()
                         ' This only puts the code into the field and marks the card unsaved. The
                         ' record itself is not loaded here.
                         Me.txtdepokodu.Text = son_eklenen
                     Else
                         drr.Close()
                         Me.txtdepokodu.Focus()
-                        If Baglan.State = 1 Then Baglan.Close()
+                        If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     End If
 
 

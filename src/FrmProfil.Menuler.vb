@@ -44,7 +44,7 @@ Partial Public Class FrmProfil
     Public Sub yetkidoldur()
         Try
             ' State 1 is Open. An open connection is closed and reopened before each query.
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim command As New SqlCommand
 
@@ -68,7 +68,7 @@ Partial Public Class FrmProfil
     Public Sub GorevDoldur()
         Try
 
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim command As New SqlCommand
 
@@ -83,7 +83,7 @@ Partial Public Class FrmProfil
             da.Fill(dt)
 
             GridControl3.DataSource = dt
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
         Catch ex As Exception
             Msg.Hata(ex)
@@ -93,7 +93,7 @@ Partial Public Class FrmProfil
     Public Sub kisitdoldur()
         Try
 
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim command As New SqlCommand
 
@@ -219,7 +219,7 @@ Partial Public Class FrmProfil
             ' not affect the other.
             GridControlAcilisKaynak.DataSource = dt.Copy()
             If menuDuzenlemeAktif Then
-                If Baglan.State = 1 Then Baglan.Close()
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Baglan.Open()
                 Dim komut As New SqlClient.SqlCommand
                 komut.Connection = Baglan
