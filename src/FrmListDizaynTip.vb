@@ -315,14 +315,14 @@ Public Class FrmListDizaynTip
                     If rowDt Is Nothing OrElse rowDt.Rows.Count = 0 Then Continue For  ' Boş tabloyu atla
 
                     Using tekilReport As New XtraReport()
-                    tekilReport.LoadLayoutFromXml(Path.DizaynPath + "\" + DizName)
-                    tekilReport.DataSource = rowDt
-                    tekilReport.CreateDocument()
-                    If tekilReport.Pages.Count > 0 Then
-                        Dim raporBaslik = RaporDosyaAdiOlustur(DizCaption, rowVal, rowDt)
-                        tekilReport.ExportToPdf(PdfDosyaYoluOlustur(klasorDialog.SelectedPath, raporBaslik))
-                        Başarılı += 1
-                    End If
+                        tekilReport.LoadLayoutFromXml(Path.DizaynPath + "\" + DizName)
+                        tekilReport.DataSource = rowDt
+                        tekilReport.CreateDocument()
+                        If tekilReport.Pages.Count > 0 Then
+                            Dim raporBaslik = RaporDosyaAdiOlustur(DizCaption, rowVal, rowDt)
+                            tekilReport.ExportToPdf(PdfDosyaYoluOlustur(klasorDialog.SelectedPath, raporBaslik))
+                            Başarılı += 1
+                        End If
                     End Using
                 Next
 

@@ -448,18 +448,18 @@ Partial Public Class FrmProfil
 
             Try
                 Using Mail As New System.Net.Mail.MailMessage, Smtp As New System.Net.Mail.SmtpClient
-                Mail.From = New System.Net.Mail.MailAddress(txtEposta.Text, txtEpostaAd.Text)
-                Mail.To.Add(txtEposta.Text)
-                Mail.IsBodyHtml = True
-                Mail.Subject = "Test Mail"
-                Mail.Body = "Test Mail"
-                Smtp.EnableSsl = checkSSL.Checked
-                Smtp.Credentials = New System.Net.NetworkCredential(txtEposta.Text, txtEpostaSifre.Text)
-                Smtp.Port = txtPort.Text
-                Smtp.Host = txtHost.Text
-                Smtp.Send(Mail)
-                transaction.Commit()
-                Msg.Mesaj("Başarıyla Gönderildi ...", False)
+                    Mail.From = New System.Net.Mail.MailAddress(txtEposta.Text, txtEpostaAd.Text)
+                    Mail.To.Add(txtEposta.Text)
+                    Mail.IsBodyHtml = True
+                    Mail.Subject = "Test Mail"
+                    Mail.Body = "Test Mail"
+                    Smtp.EnableSsl = checkSSL.Checked
+                    Smtp.Credentials = New System.Net.NetworkCredential(txtEposta.Text, txtEpostaSifre.Text)
+                    Smtp.Port = txtPort.Text
+                    Smtp.Host = txtHost.Text
+                    Smtp.Send(Mail)
+                    transaction.Commit()
+                    Msg.Mesaj("Başarıyla Gönderildi ...", False)
                 End Using
             Catch ex As Exception
                 Try

@@ -36,41 +36,41 @@ Public Class FrmSeriBarkodGiris
                     Baglan.Open()
 
                     Using Command As New SqlCommand
-                    Command.Connection = Baglan
-                    ' The company name is joined in as the database name, while the barcode goes
-                    ' in as a parameter. With no ORDER BY, a barcode on several rows matches any
-                    ' one of them.
-                    Command.CommandText = "SELECT TOP 1 * FROM " & SirketName & "..STKBARKOD WITH(NOLOCK)" & vbCrLf &
-                                          "WHERE STKBARKOD=@BarKod"
-                    Command.Parameters.AddWithValue("@BarKod", txtBarKod.Text.Trim)
+                        Command.Connection = Baglan
+                        ' The company name is joined in as the database name, while the barcode goes
+                        ' in as a parameter. With no ORDER BY, a barcode on several rows matches any
+                        ' one of them.
+                        Command.CommandText = "SELECT TOP 1 * FROM " & SirketName & "..STKBARKOD WITH(NOLOCK)" & vbCrLf &
+                                              "WHERE STKBARKOD=@BarKod"
+                        Command.Parameters.AddWithValue("@BarKod", txtBarKod.Text.Trim)
 
-                    Using Oku As SqlDataReader = Command.ExecuteReader
+                        Using Oku As SqlDataReader = Command.ExecuteReader
 
-                    If Oku.Read Then
-                        StkKod = Oku("STKBARSTKKOD").ToString.Trim
-                        BarKod = Oku("STKBARKOD").ToString.Trim
-                        Miktar = If(String.IsNullOrWhiteSpace(Convert.ToString(txtMiktar.EditValue)), 0D, CDec(txtMiktar.EditValue))
-                        Dim ClsType As Type
-                        ClsType = Grid.GetType
-                        Select Case ClsType
-                            Case GetType(GridView)
-                                Dim Grd = TryCast(Grid, DevExpress.XtraGrid.Views.Grid.GridView)
-                                Dim focused As Integer = Grd.FocusedRowHandle
-                        End Select
-                        Oku.Close()
-                        txtBarKod.Text = ""
-                        ' The quantity carries over to the next scan unless reset is checked.
-                        If chkMiktar.Checked Then
-                            txtMiktar.EditValue = 0D
-                        End If
-                        txtBarKod.Focus()
-                    Else
-                        Oku.Close()
-                        StkKod = ""
-                        BarKod = ""
-                        txtBarKod.Focus()
-                    End If
-                    End Using
+                            If Oku.Read Then
+                                StkKod = Oku("STKBARSTKKOD").ToString.Trim
+                                BarKod = Oku("STKBARKOD").ToString.Trim
+                                Miktar = If(String.IsNullOrWhiteSpace(Convert.ToString(txtMiktar.EditValue)), 0D, CDec(txtMiktar.EditValue))
+                                Dim ClsType As Type
+                                ClsType = Grid.GetType
+                                Select Case ClsType
+                                    Case GetType(GridView)
+                                        Dim Grd = TryCast(Grid, DevExpress.XtraGrid.Views.Grid.GridView)
+                                        Dim focused As Integer = Grd.FocusedRowHandle
+                                End Select
+                                Oku.Close()
+                                txtBarKod.Text = ""
+                                ' The quantity carries over to the next scan unless reset is checked.
+                                If chkMiktar.Checked Then
+                                    txtMiktar.EditValue = 0D
+                                End If
+                                txtBarKod.Focus()
+                            Else
+                                Oku.Close()
+                                StkKod = ""
+                                BarKod = ""
+                                txtBarKod.Focus()
+                            End If
+                        End Using
                     End Using
                 Else
                     txtBarKod.Focus()
