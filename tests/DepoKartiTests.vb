@@ -56,12 +56,13 @@ Public Class DepoKartiTests
         Yaz("txtdepoadres1", "Sanayi Cad. 5")
         Yaz("txtdepotelefon", "0212 555 00 00")
         Yaz("txtdepoozkod2", "OZ2")
+        Yaz("txtdepofiyat", "YAO")
         Bas("btnKaydet")
         Assert.Equal("Kayıt yapılacaktır. Onaylıyor musunuz?", Ekran.Cevapla("Yes"))
         Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
         Dim r = Vt.Tablo("SELECT * FROM DEPO WHERE DEPKOD='ZQD1'").Rows.Cast(Of DataRow).Single()
-        Assert.Equal({"Ana Depo", "Sanayi Cad. 5", "0212 555 00 00", "OZ2"},
-                     {r("DEPADI").ToString, r("DEPADRES1").ToString, r("DEPTELEFON").ToString, r("DEPOZKOD2").ToString})
+        Assert.Equal({"Ana Depo", "Sanayi Cad. 5", "0212 555 00 00", "OZ2", "YAO"},
+                     {r("DEPADI").ToString, r("DEPADRES1").ToString, r("DEPTELEFON").ToString, r("DEPOZKOD2").ToString, r("DEPOFIYATNO").ToString})
         Assert.Equal(1, Vt.Say("SIRKETLOG", "SIRLOGKYTKODU='ZQD1'"))
         Assert.Equal("Eski Kart", Metin("durum"))
         Assert.True(Ekran.Al(Function() CBool(CallByName(Ekran.Bul(F, "btnSil"), "Enabled", CallType.Get))))
@@ -107,6 +108,19 @@ Public Class DepoKartiTests
         Assert.Null(Ekran.MesajBekle(0.5))
         Assert.Equal(once, Vt.Say("DEPO"))
         Assert.Equal("Var Olan", Vt.Deger("SELECT DEPADI FROM DEPO WHERE DEPKOD='ZQDVAR'"))
+    End Sub
+
+    ' A code saved by another user while the save question is open is refused, and that card stays as it was.
+    <Fact>
+    Public Sub SoruAcikkenBaskasininKaydettigiKodYazilmaz()
+        Yaz("txtdepoadi", "Benim")
+        Yaz("txtdepokodu", "ZQD5")
+        Bas("btnKaydet")
+        Assert.NotNull(Ekran.MesajBekle())
+        DepoEkle("ZQD5", "Başkasının")
+        Assert.Equal("Kayıt yapılacaktır. Onaylıyor musunuz?", Ekran.Cevapla("Yes"))
+        Assert.StartsWith("Belirtmiş Olduğunuz Depo Kodu Daha Önce Tanımlanmış.", Ekran.Cevapla("OK"))
+        Assert.Equal("Başkasının", Vt.Deger("SELECT DEPADI FROM DEPO WHERE DEPKOD='ZQD5'"))
     End Sub
 
     ' Job: a card never used in stock movements is deleted after confirmation, with its log rows; the screen clears.
