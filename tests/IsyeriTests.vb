@@ -53,6 +53,8 @@ Public Class IsyeriTests
     <Fact>
     Public Sub KaydetUyarilari()
         Dim f = Oturum.Ac("FrmTanIsyeri")
+        ' a code of only spaces counts as none
+        Ekran.AlanlaraYaz(f, "txtIsyeriKodu", "   ")
         For Each adim In {({"", "İş Yeri Kodu"}), ({"txtIsyeriKodu", "Ünvanını"}), ({"txtIsyeriUnvani", "Ünvanı 2"}), ({"txtIsyeriUnvani2", "Sicil No"}),
                           ({"txtIsyeriSicilNo", "İçin Yetkili"}), ({"txtIsyeriYetkili3", "Vergi Dairesi Kodunu"}), ({"txtIsyeriVergiDairesiKodu", "Vergi Dairesinin Adını"})}
             If adim(0) <> "" Then Ekran.AlanlaraYaz(f, adim(0), "ZQW1C")

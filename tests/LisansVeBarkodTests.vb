@@ -39,6 +39,11 @@ Public Class LisansVeBarkodTests
                                  End Function)
         Dim f = d.Form
         Dim barkod = Uye(Of Control)(f, "txtBarKod")
+        ' A scan before any quantity is typed is taken without an error.
+        Ekran.Yaz(barkod, "ZQ8690001")
+        Ekran.Tus(barkod, Keys.Enter)
+        Assert.Null(Ekran.MesajBekle(0.5))
+        Assert.Equal("ZQSTK1", Ekran.Al(Function() f.StkKod))
         Ekran.Yaz(Uye(Of Control)(f, "txtMiktar"), "3")
         Ekran.Yap(Sub() Uye(Of DevExpress.XtraEditors.CheckEdit)(f, "chkMiktar").Checked = True)
         Ekran.Yaz(barkod, "ZQ8690001")
