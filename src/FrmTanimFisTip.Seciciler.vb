@@ -38,15 +38,16 @@ Partial Public Class FrmTanimFisTip
                         ' The numbering list is built for the Stok module. The Cari, Fatura,
                         ' Muhasebe and other grids each pass their own module, so the same list
                         ' class serves every grid.
-                        Dim lst As New FrmListEvrakNo(Moduller.Stok)
+                        Using lst As New FrmListEvrakNo(Moduller.Stok)
 
-                        If lst.ShowDialog() = DialogResult.OK Then
-                            ' The dialog is modal, so the focused row and column cannot change
-                            ' while it is open. That means the value lands in the cell whose
-                            ' button was pressed. Only Result(0) is used, so any further
-                            ' selections are ignored.
-                            GridView1.SetFocusedRowCellValue(GridView1.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
-                        End If
+                            If lst.ShowDialog() = DialogResult.OK Then
+                                ' The dialog is modal, so the focused row and column cannot change
+                                ' while it is open. That means the value lands in the cell whose
+                                ' button was pressed. Only Result(0) is used, so any further
+                                ' selections are ignored.
+                                GridView1.SetFocusedRowCellValue(GridView1.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
+                            End If
+                        End Using
                     End If
 
                     ' These checks are separate Ifs, not ElseIf. Only one runs because a focused
@@ -60,31 +61,34 @@ Partial Public Class FrmTanimFisTip
                         ' The price-type list is built from the row's STKGENFTTIP value. The row
                         ' must therefore have that field filled before this column's button is
                         ' used.
-                        Dim Lst As New FrmListStkFiyatTip(ft)
+                        Using Lst As New FrmListStkFiyatTip(ft)
 
-                        If Lst.ShowDialog() = DialogResult.OK Then
-                            GridView1.SetFocusedRowCellValue(GridView1.FocusedColumn.FieldName, Lst.Result(0).FiyNo)
-                        End If
+                            If Lst.ShowDialog() = DialogResult.OK Then
+                                GridView1.SetFocusedRowCellValue(GridView1.FocusedColumn.FieldName, Lst.Result(0).FiyNo)
+                            End If
+                        End Using
                     End If
 
                     ' The accounting voucher-type list returns FisTipNo, while the account-group
                     ' list below returns GrupKod. Each column gets the key its picker produces.
                     If col = GridColumn95.FieldName Then
 
-                        Dim lst As New FrmMuhFisTipList
+                        Using lst As New FrmMuhFisTipList
 
-                        If lst.ShowDialog() = DialogResult.OK Then
-                            GridView1.SetFocusedRowCellValue(GridView1.FocusedColumn.FieldName, lst.Result(0).FisTipNo)
-                        End If
+                            If lst.ShowDialog() = DialogResult.OK Then
+                                GridView1.SetFocusedRowCellValue(GridView1.FocusedColumn.FieldName, lst.Result(0).FisTipNo)
+                            End If
+                        End Using
                     End If
 
                     If col = GridColumn96.FieldName Then
 
-                        Dim lst As New FrmListMuhSınıfGrup
+                        Using lst As New FrmListMuhSınıfGrup
 
-                        If lst.ShowDialog() = DialogResult.OK Then
-                            GridView1.SetFocusedRowCellValue(GridView1.FocusedColumn.FieldName, lst.Result(0).GrupKod)
-                        End If
+                            If lst.ShowDialog() = DialogResult.OK Then
+                                GridView1.SetFocusedRowCellValue(GridView1.FocusedColumn.FieldName, lst.Result(0).GrupKod)
+                            End If
+                        End Using
                     End If
 
 
@@ -108,25 +112,28 @@ Partial Public Class FrmTanimFisTip
 
                     If col = GridColumn14.FieldName Then
 
-                        Dim lst As New FrmListEvrakNo(Moduller.Cari)
+                        Using lst As New FrmListEvrakNo(Moduller.Cari)
 
-                        If lst.ShowDialog() = DialogResult.OK Then
-                            GridView2.SetFocusedRowCellValue(GridView2.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
-                        End If
+                            If lst.ShowDialog() = DialogResult.OK Then
+                                GridView2.SetFocusedRowCellValue(GridView2.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
+                            End If
+                        End Using
                     End If
                     If col = GridColumn16.FieldName Then
-                        Dim Lst As New FrmMuhFisTipList
+                        Using Lst As New FrmMuhFisTipList
 
-                        If Lst.ShowDialog() = DialogResult.OK Then
-                            GridView2.SetFocusedRowCellValue(GridView2.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                        End If
+                            If Lst.ShowDialog() = DialogResult.OK Then
+                                GridView2.SetFocusedRowCellValue(GridView2.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                            End If
+                        End Using
                     End If
                     If col = GridColumn97.FieldName Then
-                        Dim Lst As New FrmListMuhSınıfGrup
+                        Using Lst As New FrmListMuhSınıfGrup
 
-                        If Lst.ShowDialog() = DialogResult.OK Then
-                            GridView2.SetFocusedRowCellValue(GridView2.FocusedColumn.FieldName, Lst.Result(0).GrupKod)
-                        End If
+                            If Lst.ShowDialog() = DialogResult.OK Then
+                                GridView2.SetFocusedRowCellValue(GridView2.FocusedColumn.FieldName, Lst.Result(0).GrupKod)
+                            End If
+                        End Using
                     End If
 
             End Select
@@ -149,19 +156,21 @@ Partial Public Class FrmTanimFisTip
                 Case Obredex.Enums.Moduller.Fatura
 
                     If col = GridColumn162.FieldName Then
-                        Dim lst As New FrmListEvrakNo(Moduller.Fatura)
+                        Using lst As New FrmListEvrakNo(Moduller.Fatura)
 
-                        If lst.ShowDialog() = DialogResult.OK Then
-                            GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
-                        End If
+                            If lst.ShowDialog() = DialogResult.OK Then
+                                GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
+                            End If
+                        End Using
                     End If
 
                     If col = GridColumn22.FieldName Then
-                        Dim lst As New FrmListMuhSınıfGrup
+                        Using lst As New FrmListMuhSınıfGrup
 
-                        If lst.ShowDialog() = DialogResult.OK Then
-                            GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, lst.Result(0).GrupKod)
-                        End If
+                            If lst.ShowDialog() = DialogResult.OK Then
+                                GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, lst.Result(0).GrupKod)
+                            End If
+                        End Using
                     End If
 
                     If col = GridColumn23.FieldName Then
@@ -170,47 +179,52 @@ Partial Public Class FrmTanimFisTip
                         ' grid uses the parameterless constructor and the Uretim grid passes (1,
                         ' 0, 1) and (2, 0, 1), so changing these arguments changes only this
                         ' column's list.
-                        Dim Lst As New ObredexStokForms.FrmStkFisTipList(0, -1, -1)
-                        If Lst.ShowDialog() = DialogResult.OK Then
-                            GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                        End If
+                        Using Lst As New ObredexStokForms.FrmStkFisTipList(0, -1, -1)
+                            If Lst.ShowDialog() = DialogResult.OK Then
+                                GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                            End If
+                        End Using
                     End If
 
                     If col = GridColumn24.FieldName Then
 
-                        Dim Lst As New ObredexCariForms.FrmCarFisTipList
+                        Using Lst As New ObredexCariForms.FrmCarFisTipList
 
-                        If Lst.ShowDialog() = DialogResult.OK Then
-                            GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                        End If
+                            If Lst.ShowDialog() = DialogResult.OK Then
+                                GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                            End If
+                        End Using
                     End If
 
                     If col = GridColumn25.FieldName Then
 
-                        Dim Lst As New AllaRex.FrmMuhFisTipList
+                        Using Lst As New AllaRex.FrmMuhFisTipList
 
-                        If Lst.ShowDialog() = DialogResult.OK Then
-                            GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                        End If
+                            If Lst.ShowDialog() = DialogResult.OK Then
+                                GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                            End If
+                        End Using
                     End If
 
 
                     If col = GridColumn26.FieldName Then
 
-                        Dim Lst As New ObredexKasaForms.FrmKasaFisTipList
+                        Using Lst As New ObredexKasaForms.FrmKasaFisTipList
 
-                        If Lst.ShowDialog() = DialogResult.OK Then
-                            GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                        End If
+                            If Lst.ShowDialog() = DialogResult.OK Then
+                                GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                            End If
+                        End Using
                     End If
 
                     If col = GridColumn27.FieldName Then
 
-                        Dim Lst As New ObredexBankaForms.FrmBankaFisTipList
+                        Using Lst As New ObredexBankaForms.FrmBankaFisTipList
 
-                        If Lst.ShowDialog() = DialogResult.OK Then
-                            GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                        End If
+                            If Lst.ShowDialog() = DialogResult.OK Then
+                                GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                            End If
+                        End Using
                     End If
 
                     ' This second column opens the same Fatura numbering list as GridColumn162.
@@ -218,10 +232,11 @@ Partial Public Class FrmTanimFisTip
                     ' whichever column is focused.
                     If col = GridColumn109.FieldName Then
 
-                        Dim lst As New FrmListEvrakNo(Moduller.Fatura)
-                        If lst.ShowDialog() = DialogResult.OK Then
-                            GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
-                        End If
+                        Using lst As New FrmListEvrakNo(Moduller.Fatura)
+                            If lst.ShowDialog() = DialogResult.OK Then
+                                GridView3.SetFocusedRowCellValue(GridView3.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
+                            End If
+                        End Using
 
                     End If
 
@@ -245,10 +260,11 @@ Partial Public Class FrmTanimFisTip
 
                 If col = GridColumn32.FieldName Then
 
-                    Dim lst As New FrmListEvrakNo(Moduller.Muhasebe)
-                    If lst.ShowDialog() = DialogResult.OK Then
-                        GridView4.SetFocusedRowCellValue(GridView4.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
-                    End If
+                    Using lst As New FrmListEvrakNo(Moduller.Muhasebe)
+                        If lst.ShowDialog() = DialogResult.OK Then
+                            GridView4.SetFocusedRowCellValue(GridView4.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
+                        End If
+                    End Using
                 End If
         End Select
     End Sub
@@ -266,67 +282,74 @@ Partial Public Class FrmTanimFisTip
 
                 If col = GridColumn39.FieldName Then
 
-                    Dim lst As New FrmListEvrakNo(Moduller.Ceksenet)
-                    If lst.ShowDialog() = DialogResult.OK Then
-                        GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
-                    End If
+                    Using lst As New FrmListEvrakNo(Moduller.Ceksenet)
+                        If lst.ShowDialog() = DialogResult.OK Then
+                            GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
+                        End If
+                    End Using
                 End If
 
                 If col = GridColumn42.FieldName Then
 
-                    Dim Lst As New ObredexCariForms.FrmCarFisTipList
+                    Using Lst As New ObredexCariForms.FrmCarFisTipList
 
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
                 End If
 
                 If col = GridColumn115.FieldName Then
 
-                    Dim Lst As New ObredexCariForms.FrmCarFisTipList
+                    Using Lst As New ObredexCariForms.FrmCarFisTipList
 
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
                 End If
 
 
                 If col = GridColumn43.FieldName Then
 
-                    Dim Lst As New AllaRex.FrmMuhFisTipList
+                    Using Lst As New AllaRex.FrmMuhFisTipList
 
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
                 End If
 
 
                 If col = GridColumn44.FieldName Then
 
-                    Dim Lst As New ObredexKasaForms.FrmKasaFisTipList
+                    Using Lst As New ObredexKasaForms.FrmKasaFisTipList
 
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
                 End If
 
                 If col = GridColumn45.FieldName Then
 
-                    Dim Lst As New ObredexBankaForms.FrmBankaFisTipList
+                    Using Lst As New ObredexBankaForms.FrmBankaFisTipList
 
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
                 End If
 
 
                 If col = GridColumn116.FieldName Then
 
-                    Dim Lst As New ObredexBankaForms.FrmBankaFisTipList
+                    Using Lst As New ObredexBankaForms.FrmBankaFisTipList
 
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView5.SetFocusedRowCellValue(GridView5.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
                 End If
 
         End Select
@@ -345,27 +368,30 @@ Partial Public Class FrmTanimFisTip
 
                 If col = GridColumn50.FieldName Then
 
-                    Dim lst As New FrmListEvrakNo(Moduller.Irsaliye)
-                    If lst.ShowDialog() = DialogResult.OK Then
-                        GridView6.SetFocusedRowCellValue(GridView6.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
-                    End If
+                    Using lst As New FrmListEvrakNo(Moduller.Irsaliye)
+                        If lst.ShowDialog() = DialogResult.OK Then
+                            GridView6.SetFocusedRowCellValue(GridView6.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
+                        End If
+                    End Using
                 End If
 
                 If col = GridColumn52.FieldName Then
 
-                    Dim Lst As New ObredexStokForms.FrmStkFisTipList
+                    Using Lst As New ObredexStokForms.FrmStkFisTipList
 
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView6.SetFocusedRowCellValue(GridView6.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView6.SetFocusedRowCellValue(GridView6.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
                 End If
 
                 If col = GridColumn119.FieldName Then
 
-                    Dim Lst As New ObredexFaturaForms.FrmFatFisTipList
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView6.SetFocusedRowCellValue(GridView6.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                    Using Lst As New ObredexFaturaForms.FrmFatFisTipList
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView6.SetFocusedRowCellValue(GridView6.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
 
                 End If
 
@@ -375,10 +401,11 @@ Partial Public Class FrmTanimFisTip
                 If col = GridColumn127.FieldName Then
 
 
-                    Dim lst As New FrmListEvrakNo(Moduller.Irsaliye)
-                    If lst.ShowDialog() = DialogResult.OK Then
-                        GridView6.SetFocusedRowCellValue(GridView6.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
-                    End If
+                    Using lst As New FrmListEvrakNo(Moduller.Irsaliye)
+                        If lst.ShowDialog() = DialogResult.OK Then
+                            GridView6.SetFocusedRowCellValue(GridView6.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
+                        End If
+                    End Using
 
                 End If
 
@@ -398,19 +425,21 @@ Partial Public Class FrmTanimFisTip
 
                     ' The two stock voucher-type columns differ only in the first constructor
                     ' argument, 1 here and 2 below. Keep each column paired with its own argument.
-                    Dim Lst As New ObredexStokForms.FrmStkFisTipList(1, 0, 1)
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView7.SetFocusedRowCellValue(GridView7.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                    Using Lst As New ObredexStokForms.FrmStkFisTipList(1, 0, 1)
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView7.SetFocusedRowCellValue(GridView7.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
 
                 End If
 
                 If col = GridColumn59.FieldName Then
 
-                    Dim Lst As New ObredexStokForms.FrmStkFisTipList(2, 0, 1)
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView7.SetFocusedRowCellValue(GridView7.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                    Using Lst As New ObredexStokForms.FrmStkFisTipList(2, 0, 1)
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView7.SetFocusedRowCellValue(GridView7.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
 
                 End If
 
@@ -418,19 +447,21 @@ Partial Public Class FrmTanimFisTip
                 ' focused column's FieldName, so each of the three cells gets its own value.
                 If col = GridColumn60.FieldName Or col = GridColumn131.FieldName Or col = GridColumn132.FieldName Then
 
-                    Dim Lst As New AllaRex.FrmMuhFisTipList
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView7.SetFocusedRowCellValue(GridView7.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                    Using Lst As New AllaRex.FrmMuhFisTipList
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView7.SetFocusedRowCellValue(GridView7.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
 
                 End If
 
                 If col = GridColumn129.FieldName Then
 
-                    Dim lst As New FrmListEvrakNo(Moduller.Uretim)
-                    If lst.ShowDialog() = DialogResult.OK Then
-                        GridView7.SetFocusedRowCellValue(GridView7.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
-                    End If
+                    Using lst As New FrmListEvrakNo(Moduller.Uretim)
+                        If lst.ShowDialog() = DialogResult.OK Then
+                            GridView7.SetFocusedRowCellValue(GridView7.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
+                        End If
+                    End Using
 
                 End If
 
@@ -449,29 +480,32 @@ Partial Public Class FrmTanimFisTip
 
                 If col = GridColumn134.FieldName Then
 
-                    Dim lst As New FrmListEvrakNo(Moduller.Siparis)
-                    If lst.ShowDialog() = DialogResult.OK Then
-                        GridView9.SetFocusedRowCellValue(GridView9.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
-                    End If
+                    Using lst As New FrmListEvrakNo(Moduller.Siparis)
+                        If lst.ShowDialog() = DialogResult.OK Then
+                            GridView9.SetFocusedRowCellValue(GridView9.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
+                        End If
+                    End Using
 
                 End If
 
                 If col = GridColumn136.FieldName Then
 
-                    Dim Lst As New ObredexIrsaliyeForms.FrmIrsFisTipList
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView9.SetFocusedRowCellValue(GridView9.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                    Using Lst As New ObredexIrsaliyeForms.FrmIrsFisTipList
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView9.SetFocusedRowCellValue(GridView9.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
 
                 End If
 
 
                 If col = GridColumn137.FieldName Then
 
-                    Dim Lst As New ObredexFaturaForms.FrmFatFisTipList
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView9.SetFocusedRowCellValue(GridView9.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                    Using Lst As New ObredexFaturaForms.FrmFatFisTipList
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView9.SetFocusedRowCellValue(GridView9.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
 
                 End If
 
@@ -492,47 +526,52 @@ Partial Public Class FrmTanimFisTip
 
                 If col = GridColumn71.FieldName Then
 
-                    Dim lst As New FrmListEvrakNo(Moduller.Kasa)
+                    Using lst As New FrmListEvrakNo(Moduller.Kasa)
 
-                    If lst.ShowDialog() = DialogResult.OK Then
-                        GridView10.SetFocusedRowCellValue(GridView10.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
-                    End If
+                        If lst.ShowDialog() = DialogResult.OK Then
+                            GridView10.SetFocusedRowCellValue(GridView10.FocusedColumn.FieldName, lst.Result(0).EvrSiraNo)
+                        End If
+                    End Using
                 End If
 
                 If col = GridColumn73.FieldName Then
 
-                    Dim Lst As New ObredexCariForms.FrmCarFisTipList
+                    Using Lst As New ObredexCariForms.FrmCarFisTipList
 
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView10.SetFocusedRowCellValue(GridView10.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView10.SetFocusedRowCellValue(GridView10.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
                 End If
 
                 If col = GridColumn74.FieldName Then
 
-                    Dim Lst As New AllaRex.FrmMuhFisTipList
+                    Using Lst As New AllaRex.FrmMuhFisTipList
 
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView10.SetFocusedRowCellValue(GridView10.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView10.SetFocusedRowCellValue(GridView10.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
                 End If
 
                 If col = GridColumn75.FieldName Then
 
-                    Dim Lst As New ObredexKasaForms.FrmKasaFisTipList
+                    Using Lst As New ObredexKasaForms.FrmKasaFisTipList
 
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView10.SetFocusedRowCellValue(GridView10.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
-                    End If
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView10.SetFocusedRowCellValue(GridView10.FocusedColumn.FieldName, Lst.Result(0).FisTipNo)
+                        End If
+                    End Using
                 End If
 
                 If col = GridColumn76.FieldName Then
 
-                    Dim Lst As New AllaRex.FrmListMuhSınıfGrup
+                    Using Lst As New AllaRex.FrmListMuhSınıfGrup
 
-                    If Lst.ShowDialog() = DialogResult.OK Then
-                        GridView10.SetFocusedRowCellValue(GridView10.FocusedColumn.FieldName, Lst.Result(0).GrupKod)
-                    End If
+                        If Lst.ShowDialog() = DialogResult.OK Then
+                            GridView10.SetFocusedRowCellValue(GridView10.FocusedColumn.FieldName, Lst.Result(0).GrupKod)
+                        End If
+                    End Using
                 End If
 
 
