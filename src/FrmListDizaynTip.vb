@@ -149,7 +149,6 @@ Public Class FrmListDizaynTip
             Dim listeDt As New System.Data.DataTable
             dayListe.Fill(listeDt)
             GridControl3.DataSource = listeDt
-            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
             Call Msg.Hata(ex)
         Finally

@@ -24,8 +24,7 @@ Public Class FrmListDovKurGecmis
     Private Sub Liste(ByVal Tarih As Date)
         Try
             If IsNothing(Tarih) Then Tarih = Now
-            ' Open throws on a connection that is already open, which an earlier failed load can
-            ' leave behind.
+            ' Open throws on a connection that is already open, so an open one is closed first.
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim Sorgu As New SqlClient.SqlCommand
@@ -39,7 +38,6 @@ Public Class FrmListDovKurGecmis
             Dim Dt As New DataTable
             da.Fill(Dt)
             GridControl1.DataSource = Dt
-            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
             GridControl1.DataSource = Nothing
             Msg.Hata(ex)
