@@ -101,6 +101,9 @@ Public Class FrmTanDovKur
 
             Dim kom As New SqlClient.SqlCommand
             kom.Connection = Baglan
+            ' The delete and the inserts are one transaction, so a failed insert puts the day's
+            ' old rates back.
+            kom.Transaction = Baglan.BeginTransaction
             kom.CommandText = "SELECT COUNT(*)  FROM " & Islemler.MasterName & "..DOVHAR WITH(NOLOCK) WHERE DOVHARTAR='" & CDate(txtTarih.EditValue).ToString("yyyyMMdd") & "'"
             Dim Sayi As Integer = kom.ExecuteScalar
             ' All rows for this date are removed first, so saving again replaces the rates instead
@@ -117,16 +120,19 @@ Public Class FrmTanDovKur
                     kom.Parameters.AddWithValue("@KOD", GridViewDovKur.GetRowCellValue(i, "DOVTANESLKOD") & "")
                     ' The stored type is the column's FieldName. It must match the DOVHARTUR codes
                     ' that liste reads back.
-                    kom.Parameters.AddWithValue("@TUR", GridViewDovKur.GetVisibleColumn(y).FieldName & "")
+                    kom.Parameters.AddWithValue("@TUR", GridViewDovKur.Columns(y).FieldName & "")
                     ' An empty cell is stored as 0.
-                    kom.Parameters.AddWithValue("@TUT", CStr(If(GridViewDovKur.GetRowCellValue(i, GridViewDovKur.GetVisibleColumn(y).FieldName) Is Nothing, 0, con.DecimalToSting(GridViewDovKur.GetRowCellValue(i, GridViewDovKur.GetVisibleColumn(y).FieldName)))))
+                    kom.Parameters.AddWithValue("@TUT", CStr(If(GridViewDovKur.GetRowCellValue(i, GridViewDovKur.Columns(y).FieldName) Is Nothing, 0, con.DecimalToSting(GridViewDovKur.GetRowCellValue(i, GridViewDovKur.Columns(y).FieldName)))))
                     kom.ExecuteNonQuery()
                 Next
             Next
+            kom.Transaction.Commit()
             Msg.Mesaj(Msg.Saved, False)
             ' Clear the unsaved flag so closing the form does not ask again.
             Bekle = False
         Catch ex As Exception
+            ' Closing the connection rolls back a save that failed part way.
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub

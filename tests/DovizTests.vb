@@ -52,6 +52,17 @@ Public Class DovizTests
         Dim f2 = KurEkrani()
         Dim v2 = Uye(Of GridView)(f2, "GridViewDovKur")
         Assert.Equal(12.5D, Ekran.Al(Function() CDec(v2.GetRowCellValue(Satir(v2, "DOVTANESLKOD", "ZQA"), "MBNKALS"))))
+        ' With a column hidden the save still writes every rate of the day.
+        Ekran.Yap(Sub() v2.Columns("MBNKALS").Visible = False)
+        Try
+            Ekran.HucreYazSatirdanCik(v2, Satir(v2, "DOVTANESLKOD", "ZQA"), "MBNKSAT", "7")
+            Ekran.Tikla(Uye(Of Object)(f2, "btnKaydet"))
+            Assert.Equal("Kayıt başarıyla kaydedildi.", Ekran.Cevapla("OK"))
+        Finally
+            Ekran.Yap(Sub() v2.Columns("MBNKALS").VisibleIndex = 0) ' the layout is kept for the next opening
+        End Try
+        Assert.Equal(12.5D, CDec(Kur("MBNKALS")))
+        Assert.Equal(7D, CDec(Kur("MBNKSAT")))
     End Sub
 
     <Fact>
