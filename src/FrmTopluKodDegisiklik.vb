@@ -169,7 +169,7 @@ Public Class FrmTopluKodDegisiklik
                     Select Case Kolonlar.Length
                         Case 0
                         Case 1
-                            tblYapistir.Rows.Add(Kolonlar(0), 0)
+                            tblYapistir.Rows.Add(Kolonlar(0), "")
                         Case 2
                             tblYapistir.Rows.Add(Kolonlar(0), Kolonlar(1))
                     End Select

@@ -81,12 +81,15 @@ Public Class TopluKodTests
     <Fact>
     Public Sub PanodanYapistirilanKodlarDegisir()
         Dim f = Oturum.Ac("FrmTopluKodDegisiklik_Stok")
-        Ekran.Calistir(Sub() Clipboard.SetText("ZQSTK1" & vbTab & "ZQSTK7" & vbCrLf & "ZQSTK3" & vbTab & "ZQSTK9" & vbCrLf))
+        Ekran.Calistir(Sub() Clipboard.SetText("ZQSTK1" & vbTab & "ZQSTK7" & vbCrLf & "ZQSTK3" & vbTab & "ZQSTK9" & vbCrLf & "ZQSTK2" & vbCrLf))
         Ekran.Tikla(Uye(Of Object)(f, "btnYapistir"))
         Dim view = Uye(Of GridView)(f, "GridViewTopluKodDegisimi")
         Assert.Equal("ZQ Pul", Ekran.Al(Function() view.GetRowCellValue(1, "ESKIAD").ToString))
+        ' A line with only the old code leaves the new code empty, to be typed.
+        Assert.Equal("", Ekran.Al(Function() view.GetRowCellValue(2, "YENIKOD").ToString))
+        Ekran.HucreYazSatirdanCik(view, 2, "YENIKOD", "ZQSTK8")
         Assert.Equal("Kayıt başarıyla kaydedildi.", Kaydet(f))
-        Assert.Equal(2, Vt.Say("STKKART", "STKKOD IN ('ZQSTK7','ZQSTK9')"))
+        Assert.Equal(3, Vt.Say("STKKART", "STKKOD IN ('ZQSTK7','ZQSTK8','ZQSTK9')"))
     End Sub
 
     <Fact>
