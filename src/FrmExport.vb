@@ -47,35 +47,36 @@ Public Class FrmExport
 
     ''' <summary>
     ''' The checks run only in "Windows İle Aç" mode (index 0), because only that mode writes to the
-    ''' chosen folder. Preview mode writes to the temp folder under the given name.
+    ''' chosen folder. Preview mode writes to the temp folder under the given name. After a
+    ''' warning it returns False and the export button stops.
     ''' </summary>
-    Sub Kontrol()
+    Function Kontrol() As Boolean
         Try
             If RadioGroup1.SelectedIndex = 0 Then
                 If txtYol.Text.Trim = "" Then
                     Msg.Mesaj("Dosyanın Kayıt Edileceği " & Chr(34) & "Dosya Yolu" & Chr(34) & " Bulunamadı ...",  True)
-                    Exit Sub
+                    Return False
                 End If
 
                 If txtDosyaAdi.Text.Trim = "" Then
                     Msg.Mesaj("Lütfen Dosya Adı Belirtiniz ...",  True)
-                    Exit Sub
+                    Return False
                 End If
             End If
         Catch ex As Exception
         End Try
-
-    End Sub
+        Return True
+    End Function
 
 
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
         Try
 
-            Kontrol()
+            If Kontrol() = False Then Exit Sub
 
             Dim Dizin = txtYol.Text.Trim
 
-            ' If no folder is given, the export falls back to the user's temp folder.
+            ' In preview mode no folder is needed, and the export falls back to the user's temp folder.
             If String.IsNullOrEmpty(Dizin) = True Then Dizin = Path.GetTempPath()
 
             Dim FileName As String = txtDosyaAdi.Text.Trim
@@ -110,7 +111,7 @@ Public Class FrmExport
 
     Private Sub SimpleButton4_Click(sender As Object, e As EventArgs) Handles SimpleButton4.Click
         Try
-            Kontrol()
+            If Kontrol() = False Then Exit Sub
 
             Dim Dizin = txtYol.Text.Trim
 
@@ -127,7 +128,7 @@ Public Class FrmExport
     Private Sub SimpleButton5_Click(sender As Object, e As EventArgs) Handles SimpleButton5.Click
         Try
 
-            Kontrol()
+            If Kontrol() = False Then Exit Sub
 
             Dim Dizin = txtYol.Text.Trim
 
@@ -146,7 +147,7 @@ Public Class FrmExport
     Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
         Try
 
-            Kontrol()
+            If Kontrol() = False Then Exit Sub
 
             Dim Dizin = txtYol.Text.Trim
 
@@ -170,9 +171,13 @@ Public Class FrmExport
     ''' Each character in ReplaceChars becomes a space, so the name keeps its length.
     ''' </summary>
     Function ReplaceFileName(FileName As String) As String
-        Dim Info As New FileInfo(FileName)
+        ' The name is what follows the last backslash, the one the export buttons put before
+        ' it, so a slash or colon in the name is replaced below instead of splitting the path or
+        ' making FileInfo throw.
+        Dim LastSeparator As Integer = FileName.LastIndexOf("\")
+        Dim Info As New FileInfo(FileName.Substring(0, LastSeparator + 1))
 
-        Dim NewName = Info.Name
+        Dim NewName = FileName.Substring(LastSeparator + 1)
 
         ' The doubled quote in this literal stands for a single quote character, so the set is
         ' backslash, slash, colon, asterisk, question mark, quote, less-than, greater-than and
@@ -188,10 +193,9 @@ Public Class FrmExport
 
     Sub Excel(ByVal grid As DevExpress.XtraGrid.Views.Grid.GridView, FileName As String, Format As Obredex.Editors.Exports.ExcelFormat)
         Try
-            ' The preview copy is named from the file name as it arrives here, before
-            ' ReplaceFileName runs. TempFileName is a form field that each export overwrites
-            ' before use.
-            TempFileName = Path.GetFileName(FileName)
+            ' The preview copy takes the same cleaned name as the saved file. TempFileName is a
+            ' form field that each export overwrites before use.
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
 
 
@@ -248,7 +252,7 @@ Public Class FrmExport
 
     Sub Excel(ByVal grid As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView, FileName As String, Format As Obredex.Editors.Exports.ExcelFormat)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
 
             Dim xlsx As DevExpress.XtraPrinting.XlsxExportOptionsEx = New DevExpress.XtraPrinting.XlsxExportOptionsEx
@@ -290,7 +294,7 @@ Public Class FrmExport
 
     Sub Excel(ByVal Grid As DevExpress.XtraPivotGrid.PivotGridControl, FileName As String, Format As Obredex.Editors.Exports.ExcelFormat)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
 
             Dim xlsx As DevExpress.XtraPrinting.XlsxExportOptionsEx = New DevExpress.XtraPrinting.XlsxExportOptionsEx
@@ -331,7 +335,7 @@ Public Class FrmExport
 
     Sub Excel(ByVal grid As DevExpress.XtraTreeList.TreeList, FileName As String, Format As Obredex.Editors.Exports.ExcelFormat)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
 
             Dim xlsx As DevExpress.XtraPrinting.XlsxExportOptionsEx = New DevExpress.XtraPrinting.XlsxExportOptionsEx
@@ -372,7 +376,7 @@ Public Class FrmExport
 
     Sub Excel(ByVal Rpr As DevExpress.XtraReports.UI.XtraReport, FileName As String, Format As Obredex.Editors.Exports.ExcelFormat)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 If Format = Obredex.Editors.Exports.ExcelFormat.xls Then
@@ -405,7 +409,7 @@ Public Class FrmExport
 
     Sub Word(ByVal grid As DevExpress.XtraGrid.Views.Grid.GridView, FileName As String, Format As Obredex.Editors.Exports.WordFormat)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 ' The doc choice writes RTF content under the .doc extension; only docx writes a
@@ -438,7 +442,7 @@ Public Class FrmExport
 
     Sub Word(ByVal grid As DevExpress.XtraTreeList.TreeList, FileName As String, Format As Obredex.Editors.Exports.WordFormat)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 If Format = Obredex.Editors.Exports.WordFormat.doc Then
@@ -469,7 +473,7 @@ Public Class FrmExport
 
     Sub Word(ByVal grid As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView, FileName As String, Format As Obredex.Editors.Exports.WordFormat)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 If Format = Obredex.Editors.Exports.WordFormat.doc Then
@@ -500,7 +504,7 @@ Public Class FrmExport
 
     Sub Word(ByVal grid As DevExpress.XtraPivotGrid.PivotGridControl, FileName As String, Format As Obredex.Editors.Exports.WordFormat)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 If Format = Obredex.Editors.Exports.WordFormat.doc Then
@@ -531,7 +535,7 @@ Public Class FrmExport
 
     Sub Word(ByVal Rpr As DevExpress.XtraReports.UI.XtraReport, FileName As String, Format As Obredex.Editors.Exports.WordFormat)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 If Format = Obredex.Editors.Exports.WordFormat.doc Then
@@ -562,7 +566,7 @@ Public Class FrmExport
 
     Sub Pdf(ByVal grid As DevExpress.XtraGrid.Views.Grid.GridView, FileName As String)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             Dim options As DevExpress.XtraPrinting.PdfExportOptions = New DevExpress.XtraPrinting.PdfExportOptions()
 
             ' The export call below receives only options, not this printing system.
@@ -595,7 +599,7 @@ Public Class FrmExport
 
     Sub Pdf(ByVal grid As DevExpress.XtraTreeList.TreeList, FileName As String)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
 
             If RadioGroup1.SelectedIndex = 0 Then
@@ -621,7 +625,7 @@ Public Class FrmExport
 
     Sub Pdf(ByVal grid As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView, FileName As String)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
 
             FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
@@ -647,7 +651,7 @@ Public Class FrmExport
 
     Sub Pdf(ByVal grid As DevExpress.XtraPivotGrid.PivotGridControl, FileName As String)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 grid.ExportToPdf(FileName)
@@ -672,7 +676,7 @@ Public Class FrmExport
 
     Sub Pdf(ByVal Rpr As DevExpress.XtraReports.UI.XtraReport, FileName As String)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
 
             If RadioGroup1.SelectedIndex = 0 Then
@@ -698,7 +702,7 @@ Public Class FrmExport
 
     Sub Csv(ByVal grid As DevExpress.XtraGrid.Views.Grid.GridView, FileName As String)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 grid.ExportToCsv(FileName)
@@ -724,7 +728,7 @@ Public Class FrmExport
 
     Sub Csv(ByVal grid As DevExpress.XtraTreeList.TreeList, FileName As String)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 grid.ExportToCsv(FileName)
@@ -749,7 +753,7 @@ Public Class FrmExport
 
     Sub Csv(ByVal grid As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView, FileName As String)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 grid.ExportToCsv(FileName)
@@ -774,7 +778,7 @@ Public Class FrmExport
 
     Sub Csv(ByVal grid As DevExpress.XtraPivotGrid.PivotGridControl, FileName As String)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 grid.ExportToCsv(FileName)
@@ -799,7 +803,7 @@ Public Class FrmExport
 
     Sub Csv(ByVal Rpr As DevExpress.XtraReports.UI.XtraReport, FileName As String)
         Try
-            TempFileName = Path.GetFileName(FileName)
+            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 Rpr.ExportToCsv(FileName, Nothing)

@@ -65,7 +65,7 @@ Public Class ExportTests
         Assert.Contains(icerik, Metin(dosyalar(0)))
     End Sub
 
-    ''' <summary>"Windows İle Aç" without a folder or a name warns first (the export then goes on, into the temp folder).</summary>
+    ''' <summary>"Windows İle Aç" without a folder or a name warns, and nothing is exported.</summary>
     <Theory>
     <InlineData(False, "Dosyanın Kayıt Edileceği ""Dosya Yolu"" Bulunamadı ...")>
     <InlineData(True, "Lütfen Dosya Adı Belirtiniz ...")>
@@ -78,7 +78,8 @@ Public Class ExportTests
         Ekran.Yaz(Uye(Of Control)(f, "txtDosyaAdi"), If(yolVar, "", "zq uyari"))
         Ekran.Tikla(Uye(Of Object)(f, "SimpleButton5"))
         Assert.Equal(mesaj, Ekran.Cevapla("OK"))
-        Assert.Equal("Dosya kaydedildi. Şimdi açılsın mı?", Ekran.Cevapla("No"))
+        Assert.Null(Ekran.MesajBekle(1))
+        Assert.Empty(IO.Directory.GetFiles(IO.Path.GetTempPath(), "zq uyari.*"))
     End Sub
 
     <Theory>
@@ -113,6 +114,11 @@ Public Class ExportTests
         Ekran.Tikla(Uye(Of Object)(f, "SimpleButton5"))
         Assert.Equal("Dosya kaydedildi. Şimdi açılsın mı?", Ekran.Cevapla("No"))
         Assert.Contains("ZQB", IO.File.ReadAllText(IO.Path.Combine(Klasor, "zq secilen.csv")))
+        ' A slash in the name, as in a report title, is replaced and not taken as a folder.
+        Ekran.Yaz(Uye(Of Control)(f, "txtDosyaAdi"), "zq a/b")
+        Ekran.Tikla(Uye(Of Object)(f, "SimpleButton5"))
+        Assert.Equal("Dosya kaydedildi. Şimdi açılsın mı?", Ekran.Cevapla("No"))
+        Assert.True(IO.File.Exists(IO.Path.Combine(Klasor, "zq a b.csv")))
     End Sub
 
     ' Job: the Excel mode "Metin" writes the cells' displayed text, "Veri" their values, to the folder and for the preview
