@@ -135,9 +135,13 @@ Public Class FrmTanimDizaynTip
                 Com.Parameters.AddWithValue("@PARAM3", txtParam3.Text.Trim)
             End If
             Com.CommandText = txtSrg.Text.Trim
+            ' The query runs in a transaction that is always rolled back, so a statement that
+            ' changes data (a drop, a truncate, a procedure) leaves nothing changed.
+            Com.Transaction = Baglan.BeginTransaction
             Dim da As New SqlDataAdapter(Com)
             Dim dt As New DataTable
             da.Fill(dt)
+            Com.Transaction.Rollback()
             GridControl2.DataSource = dt
             '' Grid üzerinde filter sıfırla 
             If txtParam1.Text.Trim <> "" And txtSrg.Text.Trim.IndexOf("@PARAM1") <> -1 Then
@@ -149,6 +153,8 @@ Public Class FrmTanimDizaynTip
             GridView2.Columns(0).SummaryItem.DisplayFormat = "{0:n0}"
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            ' Closing the connection also rolls back a query that failed part way.
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub

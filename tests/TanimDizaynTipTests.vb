@@ -138,6 +138,14 @@ Public Class TanimDizaynTipTests
         Ekran.Tikla(Ekran.Bul(f, "BarButtonItem1"))
         Dim v = Uye(Of GridView)(f, "GridView2")
         Assert.Equal("ZQ5", Ekran.Al(Function() CStr(v.GetRowCellValue(0, "DEGER"))))
+        ' A query that also changes data shows its rows and leaves the data as it was.
+        Vt.Yap("CREATE TABLE ZQSORGU (A INT)")
+        Vt.Yap("INSERT INTO ZQSORGU (A) VALUES (1)")
+        Doldur(f, "", "TRUNCATE TABLE ZQSORGU SELECT COUNT(*) AS DEGER FROM ZQSORGU", "", Nothing)
+        Ekran.Tikla(Ekran.Bul(f, "BarButtonItem1"))
+        Assert.Equal(0, Ekran.Al(Function() CInt(v.GetRowCellValue(0, "DEGER"))))
+        Assert.Equal(1, Vt.Say("ZQSORGU"))
+        Vt.Yap("DROP TABLE ZQSORGU")
     End Sub
 
     ' The save refuses a design without a layout file or without a caption.
