@@ -57,6 +57,7 @@ from " & Islemler.SirketName & "..CARFIYAT WITH(NOLOCK) WHERE 1=1 " & If(GrupKod
 
             GridViewCarFiyat.FocusedRowHandle = 0
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub BarButtonItem3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
@@ -418,9 +419,9 @@ VALUES(" & 1 & ",@Kod,@Ad,@Aciklama,@ItemNo,@StkTip,
                                 komut.CommandText = "select top 1 HIZKOD from " & Islemler.SirketName & "..HIZMET WHERE HIZKOD + '' + HIZADI LIKE '%' + @Ara + '%'"
                                 GelenKod = komut.ExecuteScalar
                             Else
-                                Dim Stok As New ObredexStokForms.FrmListStk(True)
-                                If Stok.ShowDialog = DialogResult.OK Then
-                                    GelenKod = Stok.Result(0).StkKod
+                                Dim Hizmet As New FrmListHizmet(True)
+                                If Hizmet.ShowDialog = DialogResult.OK Then
+                                    GelenKod = Hizmet.Result(0).HizKod
                                 End If
                             End If
                             If GelenKod <> "" Then

@@ -15,6 +15,7 @@ Public Class CariFiyatTests
     Protected Overrides Sub Temizle()
         Vt.Yap("DELETE FROM CARFIYAT WHERE CARFIYKOD LIKE 'ZQ%'")
         Vt.Yap("DELETE FROM STKKART WHERE STKKOD LIKE 'ZQW2%'")
+        Vt.Yap("DELETE FROM HIZMET WHERE HIZKOD LIKE 'ZQW2%'")
         Vt.Yap("DELETE FROM STKFIYAT WHERE STKFIYSTKKOD LIKE 'ZQW2%'")
         Vt.Yap("DELETE FROM CARKART WHERE CARKOD LIKE 'ZQW2%'")
         Vt.Yap("DELETE FROM DEPO WHERE DEPKOD LIKE 'ZQW2%'")
@@ -158,7 +159,7 @@ Public Class CariFiyatTests
         If alan = "CARFIYSTKKOD" Then Assert.Equal("ZQ Vida", Ekran.Al(Function() gv.GetRowCellValue(i, "CARFIYSTKCINS").ToString))
     End Sub
 
-    ' Job: a typed stock code that is not exactly one card opens the stock list; the picked card fills the code and the name.
+    ' Job: a typed stock or service code that is not exactly one card opens that card list; the picked card fills the code and the name.
     <Fact>
     Public Sub BirdenCokEslesenStokListedenSecilir()
         Vt.Yap("INSERT INTO STKKART (STKKOD, STKCINSI) VALUES ('ZQW2S2', 'ZQ Somun')")
@@ -171,6 +172,13 @@ Public Class CariFiyatTests
         Assert.NotNull(l)
         Ekran.SecVeCiftTikla(l, "GridView1", "STKKOD", "ZQW2S2")
         Assert.Equal("ZQW2S2|ZQ Somun", Ekran.Al(Function() gv.GetRowCellValue(i, "CARFIYSTKKOD").ToString & "|" & gv.GetRowCellValue(i, "CARFIYSTKCINS").ToString))
+        ' A service row opens the service list instead.
+        Vt.Yap("INSERT INTO HIZMET (HIZKOD, HIZADI) VALUES ('ZQW2H1', 'ZQ Montaj'), ('ZQW2H2', 'ZQ Nakliye')")
+        i = BosSatir(gv, "CARFIYSTKKOD")
+        HucreYaz(gv, i, "CARFIYSTKTIP", "5")
+        HucreYaz(gv, i, "CARFIYSTKKOD", "ZQW2H")
+        Ekran.SecVeCiftTikla(Ekran.FormBekle(Of FrmListHizmet)(), "GridViewHizList", "HIZKOD", "ZQW2H2")
+        Assert.Equal("ZQW2H2|ZQ Nakliye", Ekran.Al(Function() gv.GetRowCellValue(i, "CARFIYSTKKOD").ToString & "|" & gv.GetRowCellValue(i, "CARFIYSTKCINS").ToString))
     End Sub
 
     ' Job: the customer tab shows while a price list code is typed and hides when the code is cleared.
