@@ -220,7 +220,9 @@ VALUES(@HIZKOD,@HIZADI,@HIZGRUPKOD,@HIZBIRIM
             End Try
 
         Catch ex As Exception
-
+            ' Closing the connection also closes a reader left open by a failed check.
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -345,9 +347,11 @@ VALUES(@HIZKOD,@HIZADI,@HIZGRUPKOD,@HIZBIRIM
                 Catch
                 End Try
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
+                Msg.Hata(ex)
             End Try
 
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
