@@ -276,6 +276,9 @@ WHERE
             Baglan.Open()
             Dim Com As New SqlCommand
             Com.Connection = Baglan
+            ' The design and its permissions are saved in one transaction, so a failed insert
+            ' keeps the old permission rows.
+            Com.Transaction = Baglan.BeginTransaction
             ' txtId is filled only by code, with a saved DESID or empty for a new design.
             Dim id As Integer = If(txtId.Text.Trim = "", 0, CInt(txtId.Text.Trim))
             If Com.Parameters.Count <> 0 Then Com.Parameters.Clear()
@@ -301,6 +304,7 @@ WHERE DESID='" & id & "'"
             ' permission rows.
             Dim ComD As New SqlCommand
             ComD.Connection = Baglan
+            ComD.Transaction = Com.Transaction
             ComD.CommandText = "DELETE FROM " & Islemler.SirketName & "..TDESIGNYETKI WHERE TDESYETKIDESID=@DESID"
             ComD.Parameters.AddWithValue("@DESID", id)
             ComD.ExecuteNonQuery()
@@ -328,12 +332,15 @@ WHERE DESID='" & id & "'"
                     Com.ExecuteNonQuery()
                 End If
             Next
+            Com.Transaction.Commit()
 
             txtId.Text = id.ToString
             btnSil.Enabled = True
             Msg.Mesaj(Msg.Saved, False)
             DizaynList()
         Catch ex As Exception
+            ' Closing the connection rolls back a save that failed part way.
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
