@@ -195,8 +195,8 @@ Public Class FrmExport
         Try
             ' The preview copy takes the same cleaned name as the saved file. TempFileName is a
             ' form field that each export overwrites before use.
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
 
 
             Dim xlsx As DevExpress.XtraPrinting.XlsxExportOptionsEx = New DevExpress.XtraPrinting.XlsxExportOptionsEx
@@ -252,8 +252,8 @@ Public Class FrmExport
 
     Sub Excel(ByVal grid As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView, FileName As String, Format As Obredex.Editors.Exports.ExcelFormat)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
 
             Dim xlsx As DevExpress.XtraPrinting.XlsxExportOptionsEx = New DevExpress.XtraPrinting.XlsxExportOptionsEx
             Dim xls As DevExpress.XtraPrinting.XlsExportOptionsEx = New DevExpress.XtraPrinting.XlsExportOptionsEx
@@ -294,8 +294,8 @@ Public Class FrmExport
 
     Sub Excel(ByVal Grid As DevExpress.XtraPivotGrid.PivotGridControl, FileName As String, Format As Obredex.Editors.Exports.ExcelFormat)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
 
             Dim xlsx As DevExpress.XtraPrinting.XlsxExportOptionsEx = New DevExpress.XtraPrinting.XlsxExportOptionsEx
             Dim xls As DevExpress.XtraPrinting.XlsExportOptionsEx = New DevExpress.XtraPrinting.XlsExportOptionsEx
@@ -335,8 +335,8 @@ Public Class FrmExport
 
     Sub Excel(ByVal grid As DevExpress.XtraTreeList.TreeList, FileName As String, Format As Obredex.Editors.Exports.ExcelFormat)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
 
             Dim xlsx As DevExpress.XtraPrinting.XlsxExportOptionsEx = New DevExpress.XtraPrinting.XlsxExportOptionsEx
             Dim xls As DevExpress.XtraPrinting.XlsExportOptionsEx = New DevExpress.XtraPrinting.XlsExportOptionsEx
@@ -376,8 +376,8 @@ Public Class FrmExport
 
     Sub Excel(ByVal Rpr As DevExpress.XtraReports.UI.XtraReport, FileName As String, Format As Obredex.Editors.Exports.ExcelFormat)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 If Format = Obredex.Editors.Exports.ExcelFormat.xls Then
                     ' Reports pass Nothing as options, unlike the grid overloads, so report
@@ -409,8 +409,8 @@ Public Class FrmExport
 
     Sub Word(ByVal grid As DevExpress.XtraGrid.Views.Grid.GridView, FileName As String, Format As Obredex.Editors.Exports.WordFormat)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 ' The doc choice writes RTF content under the .doc extension; only docx writes a
                 ' real Word document.
@@ -442,8 +442,8 @@ Public Class FrmExport
 
     Sub Word(ByVal grid As DevExpress.XtraTreeList.TreeList, FileName As String, Format As Obredex.Editors.Exports.WordFormat)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 If Format = Obredex.Editors.Exports.WordFormat.doc Then
                     grid.ExportToRtf(FileName)
@@ -473,8 +473,8 @@ Public Class FrmExport
 
     Sub Word(ByVal grid As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView, FileName As String, Format As Obredex.Editors.Exports.WordFormat)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 If Format = Obredex.Editors.Exports.WordFormat.doc Then
                     grid.ExportToRtf(FileName)
@@ -504,8 +504,8 @@ Public Class FrmExport
 
     Sub Word(ByVal grid As DevExpress.XtraPivotGrid.PivotGridControl, FileName As String, Format As Obredex.Editors.Exports.WordFormat)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 If Format = Obredex.Editors.Exports.WordFormat.doc Then
                     grid.ExportToRtf(FileName)
@@ -535,8 +535,8 @@ Public Class FrmExport
 
     Sub Word(ByVal Rpr As DevExpress.XtraReports.UI.XtraReport, FileName As String, Format As Obredex.Editors.Exports.WordFormat)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 If Format = Obredex.Editors.Exports.WordFormat.doc Then
                     Rpr.ExportToRtf(FileName, Nothing)
@@ -566,7 +566,8 @@ Public Class FrmExport
 
     Sub Pdf(ByVal grid As DevExpress.XtraGrid.Views.Grid.GridView, FileName As String)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
+            FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
             Dim options As DevExpress.XtraPrinting.PdfExportOptions = New DevExpress.XtraPrinting.PdfExportOptions()
 
             ' The export call below receives only options, not this printing system.
@@ -574,7 +575,6 @@ Public Class FrmExport
             printingSystem1.PageSettings.Landscape = True
             printingSystem1.PageSettings.PaperKind = DevExpress.Drawing.Printing.DXPaperKind.A4
 
-            FileName = ReplaceFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 grid.ExportToPdf(FileName, options)
             Else
@@ -599,8 +599,8 @@ Public Class FrmExport
 
     Sub Pdf(ByVal grid As DevExpress.XtraTreeList.TreeList, FileName As String)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
 
             If RadioGroup1.SelectedIndex = 0 Then
                 grid.ExportToPdf(FileName)
@@ -625,9 +625,9 @@ Public Class FrmExport
 
     Sub Pdf(ByVal grid As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView, FileName As String)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
-
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
+
             If RadioGroup1.SelectedIndex = 0 Then
                 grid.ExportToPdf(FileName)
             Else
@@ -651,8 +651,8 @@ Public Class FrmExport
 
     Sub Pdf(ByVal grid As DevExpress.XtraPivotGrid.PivotGridControl, FileName As String)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 grid.ExportToPdf(FileName)
             Else
@@ -676,8 +676,8 @@ Public Class FrmExport
 
     Sub Pdf(ByVal Rpr As DevExpress.XtraReports.UI.XtraReport, FileName As String)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
 
             If RadioGroup1.SelectedIndex = 0 Then
                 Rpr.ExportToPdf(FileName, Nothing)
@@ -702,8 +702,8 @@ Public Class FrmExport
 
     Sub Csv(ByVal grid As DevExpress.XtraGrid.Views.Grid.GridView, FileName As String)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 grid.ExportToCsv(FileName)
             Else
@@ -728,8 +728,8 @@ Public Class FrmExport
 
     Sub Csv(ByVal grid As DevExpress.XtraTreeList.TreeList, FileName As String)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 grid.ExportToCsv(FileName)
             Else
@@ -753,8 +753,8 @@ Public Class FrmExport
 
     Sub Csv(ByVal grid As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView, FileName As String)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 grid.ExportToCsv(FileName)
             Else
@@ -778,8 +778,8 @@ Public Class FrmExport
 
     Sub Csv(ByVal grid As DevExpress.XtraPivotGrid.PivotGridControl, FileName As String)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 grid.ExportToCsv(FileName)
             Else
@@ -803,8 +803,8 @@ Public Class FrmExport
 
     Sub Csv(ByVal Rpr As DevExpress.XtraReports.UI.XtraReport, FileName As String)
         Try
-            TempFileName = Path.GetFileName(ReplaceFileName(FileName))
             FileName = ReplaceFileName(FileName)
+            TempFileName = Path.GetFileName(FileName)
             If RadioGroup1.SelectedIndex = 0 Then
                 Rpr.ExportToCsv(FileName, Nothing)
             Else
